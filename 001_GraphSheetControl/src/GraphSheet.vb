@@ -40,7 +40,7 @@ Public Class GraphSheet
         Dim iX, iY As Single
         Try
             If bInitializedSheet = False Then initializeGraphSheet()
-            iX = ((x / Xscale_units) * Xaxis_scale + MarginX)
+            iX = (((x - Xscale_Min) / Xscale_units) * Xaxis_scale + MarginX)
             iY = (((Yscale_Max - y) / Yscale_units) * Yaxis_scale)
             ' This centres the dot on the point instead of placing its corner there.
             iX = iX - pointSize / 2
@@ -98,6 +98,7 @@ Public Class GraphSheet
             ' Each call creates a new bitmap, so anything plotted earlier is wiped.
             oGraph = New Bitmap(Width, Height, Imaging.PixelFormat.Format24bppRgb)
             oG = Graphics.FromImage(oGraph)
+            oG.Clear(Color.White)
 
             oPen = New Pen(Color.Black)
             oFont = New Font("Verdana", 7)
@@ -126,7 +127,7 @@ Public Class GraphSheet
                     iX = (i * Xaxis_scale + MarginX)
                     iY = pictureMain.Height - MarginY - 20
                     If displayXUnits = True Then
-                        oG.DrawString(CStr(i * Xscale_units), New Font("Verdana", fontSize), New SolidBrush(Color.Black), iX, iY)
+                        oG.DrawString(CStr(i * Xscale_units + Xscale_Min), New Font("Verdana", fontSize), New SolidBrush(Color.Black), iX, iY)
                     End If
                 Next
 
@@ -138,9 +139,6 @@ Public Class GraphSheet
                         ' This labels the line with the same value that line's position has under
                         ' the mapping in AddPoint.
                         oG.DrawString(CStr(Yscale_Max - i * Yscale_units), New Font("Verdana", fontSize, FontStyle.Bold), New SolidBrush(Color.Black), iX, iY)
-                    End If
-                    If displayXUnits = True Then
-                        oG.DrawString(CStr(i * Xscale_units + Xscale_Min), New Font("Verdana", fontSize), New SolidBrush(Color.Black), iX, iY)
                     End If
 
                 Next

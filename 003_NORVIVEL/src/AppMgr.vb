@@ -1,8 +1,8 @@
 Public Class AppMgr
 
     ''' <summary>
-    ''' This instance is created when the class is first touched. Main(arg) starts its own frmMain,
-    ''' so in that path this field is not the running main window.
+    ''' This instance is created when the class is first touched. Main(arg) puts the running main
+    ''' window in its place.
     ''' </summary>
     Public Shared frmMain As New frmMain
     Public Shared frmContact As frmContact
@@ -171,9 +171,9 @@ Public Class AppMgr
     ''' be called explicitly.
     ''' </summary>
     Public Shared Sub Main(ByVal arg() As String)
-        Dim x As New frmMain(arg)
-        x.Show()
-        System.Windows.Forms.Application.Run(x)
+        AppMgr.frmMain = New frmMain(arg)
+        AppMgr.frmMain.Show()
+        System.Windows.Forms.Application.Run(AppMgr.frmMain)
     End Sub
 
     ''' <summary>

@@ -225,7 +225,7 @@ Partial Module TALNORIXUtils
                 kurulusFaks = .FAKS
                 kurulusTel = .TELEFON
                 projeAdi = .PROJE_ADI
-                frmMain.Text = "TGÜB Isı Yalıtımı Programı - " + projeAdi
+                AppMgr.frmMain.Text = "TGÜB Isı Yalıtımı Programı - " + projeAdi
 
             End With
             sql = sqlbuilder.ToString()

@@ -1,5 +1,9 @@
 Public Class frmAbout
 
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
     Private Sub frmAbout_Disposed(sender As Object, e As System.EventArgs) Handles Me.Disposed
         If disposing Then
             If AppMgr.frmAbout IsNot Nothing Then

@@ -1,5 +1,9 @@
 Public Class frmArsivAd
 
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
 

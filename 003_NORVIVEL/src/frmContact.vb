@@ -1,4 +1,8 @@
 Public Class frmContact
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
     Private Sub frmContact_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         If disposing Then
             If AppMgr.frmContact IsNot Nothing Then

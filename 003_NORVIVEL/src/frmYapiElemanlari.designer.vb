@@ -1,6 +1,71 @@
 Partial Class frmYapiElemanlari
     Inherits System.Windows.Forms.Form
 
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents SiraNo1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Malzeme1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Kalinlik1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Yogunluk1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Lambda As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Mu As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ListID As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ID1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Resim1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Yogusma As System.Windows.Forms.ColumnHeader
+    Friend WithEvents btnDown As System.Windows.Forms.Button
+    Friend WithEvents btnUp As System.Windows.Forms.Button
+    Friend WithEvents SıraNo As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Aciklama As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Yogunluk As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Iletkenlik As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Difuzyon As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Resim As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Yogusma1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Aciklama_original As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents rtbkgm3 As System.Windows.Forms.RichTextBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents btnDelete As System.Windows.Forms.Button
+    Friend WithEvents btnAdd As System.Windows.Forms.Button
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents rtbMuDegeri As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbm2KW2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbm2KW1 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbWm2k As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbm2 As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbAlphaD As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbAlphaI As System.Windows.Forms.RichTextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents btnArsivdenSec As System.Windows.Forms.Button
+    Friend WithEvents btnArsiveEkle As System.Windows.Forms.Button
+    Friend WithEvents btnYogusma As System.Windows.Forms.Button
+    Friend WithEvents btnIptal As System.Windows.Forms.Button
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents pnlFooter As System.Windows.Forms.Panel
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.

@@ -20,6 +20,10 @@ Partial Public Class frmYapiElemanlari
     ''' </summary>
     Public Shared elemanID As String
 
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
     Friend WithEvents ID As System.Windows.Forms.ColumnHeader
     Friend WithEvents viewYapiEleman As System.Windows.Forms.ListView
     Friend WithEvents btnOK As System.Windows.Forms.Button

@@ -17,9 +17,11 @@ Public Class ListViewEx
         mSelectedItems = New ListViewExItemCollection(Me)
         ' Only Items drives height and redraw. Selection changes repaint from OnMouseDown instead.
         AddHandler mItems.Changed, AddressOf OnItemsChanged
+        ' Sets RowHeight and HeaderHeight from the current font, as TreeListView does.
+        MyBase.OnFontChanged(New EventArgs)
     End Sub
 
-    <ComponentModel.DesignerSerializationVisibility(ComponentModel.DesignerSerializationVisibility.Content)> _
+    <System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Content)> _
     ReadOnly Property Items() As ListViewExItemCollection
         Get
             Return mItems

@@ -183,8 +183,9 @@ Public Class Node
     End Sub
 
     Protected Friend Sub HitTest(ByVal e As System.Windows.Forms.MouseEventArgs)
-        ' Children are tested before this row, its box and its items.
-        mNodes.HitTest(e)
+        ' Children are tested before this row, its box and its items, and only while this row is
+        ' expanded, so no row, box or item in a collapsed branch is hit at its stale bounds.
+        If State = NodeState.Expanded Then mNodes.HitTest(e)
         ' Bounds under a collapsed parent are stale, so only top-level nodes and children of an
         ' expanded parent can be hit.
         If mParentNode Is Nothing OrElse mParentNode.State = NodeState.Expanded Then

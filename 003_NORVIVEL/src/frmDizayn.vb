@@ -1,0 +1,4 @@
+Public Class frmDizayn
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Public Class frmDogalHavalandirma
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Public Class frmExport
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Public Class frmImport
+    Inherits System.Windows.Forms.Form
+
+End Class

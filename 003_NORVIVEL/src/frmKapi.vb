@@ -1,0 +1,4 @@
+Public Class frmKapi
+    Inherits System.Windows.Forms.Form
+
+End Class

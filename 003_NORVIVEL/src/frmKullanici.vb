@@ -1,0 +1,4 @@
+Public Class frmKullanici
+    Inherits System.Windows.Forms.Form
+
+End Class

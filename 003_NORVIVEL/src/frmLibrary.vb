@@ -1,0 +1,4 @@
+Public Class frmLibrary
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,165 @@
+''' <summary>
+''' The program's main window: its menu opens the forms and runs the project commands.
+''' </summary>
+Public Class frmMain
+
+    Private Shared mesajlar As DataTable
+
+    ''' <summary>
+    ''' Runs inside AppMgr's type initializer (AppMgr.frmMain), so it touches neither AppMgr nor a database.
+    ''' </summary>
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    Public Sub New(ByVal arg() As String)
+        InitializeComponent()
+        ' The UI thread stores and reads numbers in the same culture as the report threads.
+        Threading.Thread.CurrentThread.CurrentCulture = AppMgr.ci
+    End Sub
+
+    Private Sub frmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.pnlFooter.BackColor = AppMgr.colorFooter
+    End Sub
+
+    ''' <summary>
+    ''' Shows message no of the MESAJ table, with ek in place of {0}. A question returns 1 for Yes; a
+    ''' message the user muted (and that is not mandatory) is not shown and returns 1.
+    ''' </summary>
+    Public Shared Function mesajVer(ByVal no As String, ByVal soru As Boolean, ByVal p3 As Boolean, ByVal ek As String) As Integer
+        If mesajlar Is Nothing OrElse AppMgr.mesajlarYenilendimi Then
+            mesajlar = TALNORIXUtils.selectMesaj()
+            AppMgr.mesajlarYenilendimi = False
+        End If
+        Dim satir() As DataRow = mesajlar.Select("MESAJ_NO = " & CInt(no))
+        If satir.Length = 0 Then Return 1
+        If Not CBool(satir(0)("MESAJ_STATU")) AndAlso Not CBool(satir(0)("MESAJ_GERCEK_STATU")) Then Return 1
+        Dim metin As String = String.Format(satir(0)("MESAJ_METNI").ToString, ek)
+        If soru Then
+            If MessageBox.Show(metin, "Isı Yalıtımı Programı", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then Return 1
+            Return 0
+        End If
+        MessageBox.Show(metin, "Isı Yalıtımı Programı", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Return 1
+    End Function
+
+    ''' <summary>
+    ''' Refreshes the main window after the project was stored under another id or name.
+    ''' </summary>
+    Public Shared Sub olayitetikle(ByVal s As String)
+        TALNORIXUtils.KayitDegisti_reset()
+        AppMgr.frmMain.Text = "Isı Yalıtımı Programı - " & AppMgr.projeAdi
+    End Sub
+
+    ''' <summary>
+    ''' Creates the form the AppMgr field holds, owned by the main window, or brings it forward.
+    ''' </summary>
+    Private Sub formAc(Of T As {Form, New})(ByRef frm As T)
+        If frm Is Nothing OrElse frm.IsDisposed Then
+            frm = New T
+            AppMgr.frmMain.AddOwnedForm(frm)
+            frm.Show()
+        Else
+            frm.Activate()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Runs a project command on a worker thread while progresbar shows its progress.
+    ''' </summary>
+    Private Sub ilerleyerekCalistir(ByVal yazi As String, ByVal islem As Threading.ThreadStart)
+        Dim pb As New progresbar
+        pb.ValueUst_yazi = yazi
+        pb.ValueAlt_yazi = AppMgr.projeAdi
+        pb.ValueUst = 100
+        pb.Show(Me)
+        Dim t As New Threading.Thread(islem)
+        t.CurrentCulture = AppMgr.ci
+        t.SetApartmentState(Threading.ApartmentState.STA)
+        t.Start()
+        Do While t.IsAlive
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+        pb.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Opens the saved project id: its rows are copied into the TMP tables.
+    ''' </summary>
+    Public Sub projeAc(ByVal id As String)
+        TALNORIXUtils.closeAllForms()
+        AppMgr.projectId = id
+        AppMgr.projeAdi = TALNORIXUtils.Tekdeger("PROJE", "PROJE_ID", id, "PROJE_ADI")
+        ilerleyerekCalistir("Proje açılıyor", AddressOf TALNORIXUtils.projeRealtoTemp)
+        TALNORIXUtils.KayitDegisti_reset()
+    End Sub
+
+    Private Sub mnuProjeAc_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuProjeAc.Click
+        formAc(AppMgr.frmProjeList)
+    End Sub
+
+    Private Sub mnuKaydet_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuKaydet.Click
+        ' A project that was never saved has no id of its own yet: it gets one through Save As.
+        If AppMgr.projectId = "0" Then
+            formAc(AppMgr.frmSaveAs)
+        Else
+            ilerleyerekCalistir("Proje kaydediliyor", AddressOf TALNORIXUtils.saveProje)
+            TALNORIXUtils.KayitDegisti_reset()
+        End If
+    End Sub
+
+    Private Sub mnuFarkliKaydet_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuFarkliKaydet.Click
+        formAc(AppMgr.frmSaveAs)
+    End Sub
+
+    Private Sub mnuProjeKapat_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuProjeKapat.Click
+        TALNORIXUtils.closeAllForms()
+        TALNORIXUtils.deleteTemp()
+        AppMgr.projectId = "0"
+        AppMgr.projeAdi = ""
+        Me.Text = "Isı Yalıtımı Programı"
+    End Sub
+
+    Private Sub mnuCikis_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCikis.Click
+        Me.Close()
+    End Sub
+
+    Private Sub mnuYeniYapiElemani_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuYeniYapiElemani.Click
+        AppMgr.blnYapiListesindenSec = False
+        formAc(AppMgr.frmYapiElemanlari)
+    End Sub
+
+    Private Sub mnuYapiElemanlariList_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuYapiElemanlariList.Click
+        formAc(AppMgr.frmYapiElemanlariList)
+    End Sub
+
+    Private Sub mnuQDegeri_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuQDegeri.Click
+        formAc(AppMgr.frmQDegeri)
+    End Sub
+
+    Private Sub mnuRaporListesi_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuRaporListesi.Click
+        formAc(AppMgr.frmRaporListesi)
+    End Sub
+
+    Private Sub mnuUyariList_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuUyariList.Click
+        formAc(AppMgr.frmUyariList)
+    End Sub
+
+    Private Sub mnuTavsiyeU_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuTavsiyeU.Click
+        formAc(AppMgr.frmTavsiyeU)
+    End Sub
+
+    Private Sub mnuTavsiyePencereU_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuTavsiyePencereU.Click
+        formAc(AppMgr.frmTavsiyePencereU)
+    End Sub
+
+    Private Sub mnuAbout_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuAbout.Click
+        formAc(AppMgr.frmAbout)
+    End Sub
+
+    Private Sub mnuContact_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuContact.Click
+        formAc(AppMgr.frmContact)
+    End Sub
+
+End Class

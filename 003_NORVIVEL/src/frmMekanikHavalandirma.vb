@@ -1,0 +1,4 @@
+Public Class frmMekanikHavalandirma
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Public Class frmMessage
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Public Class frmPencere
+    Inherits System.Windows.Forms.Form
+
+End Class

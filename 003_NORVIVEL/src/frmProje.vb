@@ -1,0 +1,4 @@
+Public Class frmProje
+    Inherits System.Windows.Forms.Form
+
+End Class
