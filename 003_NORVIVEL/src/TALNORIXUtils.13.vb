@@ -25,7 +25,7 @@ Partial Module TALNORIXUtils
     ''' Appends the sections of srcDoc to dstDoc.
     ''' </summary>
     Sub AppendDocument(ByVal dstDoc As Aspose.Words.Document, ByVal srcDoc As Aspose.Words.Document)
-        Throw New NotImplementedException()
+        dstDoc.AppendSections(srcDoc)
     End Sub
 
 End Module

@@ -16,6 +16,7 @@ Partial Class frmMain
 
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents mnuProje As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuYeniProje As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuProjeAc As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuKaydet As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuFarkliKaydet As System.Windows.Forms.ToolStripMenuItem
@@ -24,6 +25,10 @@ Partial Class frmMain
     Friend WithEvents mnuYapi As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuYeniYapiElemani As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuYapiElemanlariList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPencere As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuKapi As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDogalHavalandirma As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMekanikHavalandirma As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuHesap As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuQDegeri As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuRaporListesi As System.Windows.Forms.ToolStripMenuItem
@@ -43,6 +48,7 @@ Partial Class frmMain
     Private Sub InitializeComponent()
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip
         Me.mnuProje = New System.Windows.Forms.ToolStripMenuItem("Proje")
+        Me.mnuYeniProje = New System.Windows.Forms.ToolStripMenuItem("Yeni Proje...")
         Me.mnuProjeAc = New System.Windows.Forms.ToolStripMenuItem("Proje Aç...")
         Me.mnuKaydet = New System.Windows.Forms.ToolStripMenuItem("Kaydet")
         Me.mnuFarkliKaydet = New System.Windows.Forms.ToolStripMenuItem("Farklı Kaydet...")
@@ -51,6 +57,10 @@ Partial Class frmMain
         Me.mnuYapi = New System.Windows.Forms.ToolStripMenuItem("Yapı Elemanları")
         Me.mnuYeniYapiElemani = New System.Windows.Forms.ToolStripMenuItem("Yeni Yapı Elemanı...")
         Me.mnuYapiElemanlariList = New System.Windows.Forms.ToolStripMenuItem("Yapı Elemanları Listesi...")
+        Me.mnuPencere = New System.Windows.Forms.ToolStripMenuItem("Pencere...")
+        Me.mnuKapi = New System.Windows.Forms.ToolStripMenuItem("Kapı...")
+        Me.mnuDogalHavalandirma = New System.Windows.Forms.ToolStripMenuItem("Doğal Havalandırma...")
+        Me.mnuMekanikHavalandirma = New System.Windows.Forms.ToolStripMenuItem("Mekanik Havalandırma...")
         Me.mnuHesap = New System.Windows.Forms.ToolStripMenuItem("Hesaplama")
         Me.mnuQDegeri = New System.Windows.Forms.ToolStripMenuItem("Yıllık Isıtma Enerjisi (Q)...")
         Me.mnuRaporListesi = New System.Windows.Forms.ToolStripMenuItem("Raporlar...")
@@ -68,8 +78,8 @@ Partial Class frmMain
         'MenuStrip1
         '
         Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuProje, Me.mnuYapi, Me.mnuHesap, Me.mnuAyarlar, Me.mnuYardim})
-        Me.mnuProje.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuProjeAc, Me.mnuKaydet, Me.mnuFarkliKaydet, Me.mnuProjeKapat, Me.mnuCikis})
-        Me.mnuYapi.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuYeniYapiElemani, Me.mnuYapiElemanlariList})
+        Me.mnuProje.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuYeniProje, Me.mnuProjeAc, Me.mnuKaydet, Me.mnuFarkliKaydet, Me.mnuProjeKapat, Me.mnuCikis})
+        Me.mnuYapi.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuYeniYapiElemani, Me.mnuYapiElemanlariList, Me.mnuPencere, Me.mnuKapi, Me.mnuDogalHavalandirma, Me.mnuMekanikHavalandirma})
         Me.mnuHesap.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuQDegeri, Me.mnuRaporListesi})
         Me.mnuAyarlar.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuUyariList})
         Me.mnuYardim.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuTavsiyeU, Me.mnuTavsiyePencereU, Me.mnuAbout, Me.mnuContact})

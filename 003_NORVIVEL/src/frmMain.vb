@@ -20,6 +20,18 @@ Public Class frmMain
 
     Private Sub frmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.pnlFooter.BackColor = AppMgr.colorFooter
+        ' The TMP tables hold the open project; at the start none is open.
+        TALNORIXUtils.deleteTemp()
+    End Sub
+
+    ''' <summary>
+    ''' The commands that work on the open project are enabled only while one is open (TMP_PROJE holds it).
+    ''' </summary>
+    Private Sub menu_DropDownOpening(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuProje.DropDownOpening, mnuYapi.DropDownOpening, mnuHesap.DropDownOpening
+        Dim acik As Boolean = TALNORIXUtils.Tekdeger("TMP_PROJE", "PROJE_ID", "1", "PROJE_ID") <> "-1"
+        For Each m As ToolStripMenuItem In New ToolStripMenuItem() {mnuKaydet, mnuFarkliKaydet, mnuProjeKapat, mnuYeniYapiElemani, mnuYapiElemanlariList, mnuPencere, mnuKapi, mnuDogalHavalandirma, mnuMekanikHavalandirma, mnuQDegeri, mnuRaporListesi}
+            m.Enabled = acik
+        Next
     End Sub
 
     ''' <summary>
@@ -95,6 +107,10 @@ Public Class frmMain
         TALNORIXUtils.KayitDegisti_reset()
     End Sub
 
+    Private Sub mnuYeniProje_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuYeniProje.Click
+        formAc(AppMgr.frmProje)
+    End Sub
+
     Private Sub mnuProjeAc_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuProjeAc.Click
         formAc(AppMgr.frmProjeList)
     End Sub
@@ -132,6 +148,24 @@ Public Class frmMain
 
     Private Sub mnuYapiElemanlariList_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuYapiElemanlariList.Click
         formAc(AppMgr.frmYapiElemanlariList)
+    End Sub
+
+    Private Sub mnuPencere_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuPencere.Click
+        AppMgr.blnPencereListesindenSec = False
+        formAc(AppMgr.frmPencere)
+    End Sub
+
+    Private Sub mnuKapi_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuKapi.Click
+        AppMgr.blnKapiListesindenSec = False
+        formAc(AppMgr.frmKapi)
+    End Sub
+
+    Private Sub mnuDogalHavalandirma_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuDogalHavalandirma.Click
+        formAc(AppMgr.frmDogalHavalandirma)
+    End Sub
+
+    Private Sub mnuMekanikHavalandirma_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuMekanikHavalandirma.Click
+        formAc(AppMgr.frmMekanikHavalandirma)
     End Sub
 
     Private Sub mnuQDegeri_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuQDegeri.Click

@@ -1,4 +1,181 @@
+''' <summary>
+''' A new project and its data: stored in TMP_PROJE as the open project. Its shared members lay out and check
+''' the boxes of the other entry forms (windows, doors, ventilation) the same way.
+''' </summary>
 Public Class frmProje
     Inherits System.Windows.Forms.Form
+
+    Friend tbProjeAdi, tbBinaAdi, tbSahibi, tbAdaParsel, tbSokakNo, tbSemt, tbIlce, tbBrutHacim, tbIcSicaklik As TextBox
+    Friend tbAdiSoyadi, tbMeslegi, tbSicilNo, tbKurulusu, tbAdres1, tbAdres2, tbTelefon, tbFaks, tbEPosta, tbWebAdresi As TextBox
+    Friend cmbIl, cmbTavan, cmbBinaTipi, cmbYakit, cmbHavalandirma As ComboBox
+    Friend dtpTarih As New DateTimePicker With {.Format = DateTimePickerFormat.Short}
+    Friend ErrorProvider1 As New ErrorProvider
+    Friend pnlFooter As Panel
+    Friend WithEvents btnOK As New Button
+    Friend WithEvents btnCancel As New Button
+
+    Public Sub New()
+        Dim sol() As String = {"Proje Adı", "Bina Adı", "Bina Sahibi", "Ada / Parsel", "Sokak / No", "Semt", "İlçe", "İl", "Brüt Hacim (m³)", "İç Sıcaklık (°C)", "Tavan Yüksekliği", "Bina Tipi", "Yakıt", "Havalandırma", "Proje Tarihi"}
+        Dim sag() As String = {"Hazırlayan", "Mesleği", "Sicil No", "Kuruluşu", "Adres", "", "Telefon", "Faks", "E-Posta", "Web Adresi"}
+        Dim kutular As New List(Of Control)
+        For i As Integer = 0 To 24
+            kutular.Add(New TextBox)
+        Next
+        kutular(7) = New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList}
+        For i As Integer = 10 To 13
+            kutular(i) = New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList}
+        Next
+        kutular(14) = dtpTarih
+        For i As Integer = 0 To 24
+            If i < 15 Then alanEkle(Me, sol(i), kutular(i), 0, i) Else alanEkle(Me, sag(i - 15), kutular(i), 1, i - 15)
+        Next
+        tbProjeAdi = kutular(0) : tbBinaAdi = kutular(1) : tbSahibi = kutular(2) : tbAdaParsel = kutular(3)
+        tbSokakNo = kutular(4) : tbSemt = kutular(5) : tbIlce = kutular(6) : cmbIl = kutular(7)
+        tbBrutHacim = kutular(8) : tbIcSicaklik = kutular(9) : cmbTavan = kutular(10) : cmbBinaTipi = kutular(11)
+        cmbYakit = kutular(12) : cmbHavalandirma = kutular(13)
+        tbAdiSoyadi = kutular(15) : tbMeslegi = kutular(16) : tbSicilNo = kutular(17) : tbKurulusu = kutular(18)
+        tbAdres1 = kutular(19) : tbAdres2 = kutular(20) : tbTelefon = kutular(21) : tbFaks = kutular(22)
+        tbEPosta = kutular(23) : tbWebAdresi = kutular(24)
+        ' The codes stored are the item's position + 1 (TAVAN 1: kWh/m², 2: kWh/m³; YAKIT_KODU; HAVALANDIRMA_TIPI).
+        cmbTavan.Items.AddRange(New String() {"< 2,6 m", "> 2,6 m"})
+        cmbYakit.Items.AddRange(New String() {"Doğalgaz", "Kömür", "Fuel Oil"})
+        cmbHavalandirma.Items.AddRange(New String() {"Doğal", "Mekanik"})
+        tbIcSicaklik.Text = "19"
+        pnlFooter = altBolum(Me, btnOK, btnCancel)
+        Me.Text = "Yeni Proje"
+    End Sub
+
+    Private Sub frmProje_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        pnlFooter.BackColor = AppMgr.colorFooter
+        ' BOLGE_ADI is the province; its BOLGE_KODU picks the climate region.
+        Dim iller As DataTable = TALNORIXUtils.TabloGetirIntMain("BOLGELER", "", "", "")
+        iller.DefaultView.Sort = "BOLGE_ADI"
+        For Each il As DataRowView In iller.DefaultView
+            cmbIl.Items.Add(il("BOLGE_ADI").ToString)
+        Next
+        cmbBinaTipi.DisplayMember = "BINA_TIPI_ADI"
+        cmbBinaTipi.ValueMember = "BINA_TIPI_ID"
+        cmbBinaTipi.DataSource = TALNORIXUtils.TabloGetirIntMain("BINA_TIPLERI", "", "", "")
+        cmbTavan.SelectedIndex = 0 : cmbYakit.SelectedIndex = 0 : cmbHavalandirma.SelectedIndex = 0
+    End Sub
+
+    Private Sub btnOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOK.Click
+        ErrorProvider1.Clear()
+        If Not (doluMu(ErrorProvider1, False, tbProjeAdi, cmbIl) And doluMu(ErrorProvider1, True, tbBrutHacim, tbIcSicaklik)) Then Exit Sub
+
+        Dim ds As New dsProje
+        Dim r As dsProje.PROJERow = ds.PROJE.NewPROJERow
+        r.PROJE_ID = 1 : r.PROJE_ADI = tbProjeAdi.Text : r.BINA_ADI = tbBinaAdi.Text : r.SAHIBI = tbSahibi.Text
+        r.ADA_PARSEL = tbAdaParsel.Text : r.SOKAK_NO = tbSokakNo.Text : r.SEMT = tbSemt.Text : r.ILCE = tbIlce.Text
+        r.IL = cmbIl.Text : r.BOLGE_KODU = cmbIl.Text
+        r.BRUT_HACIM = deger(tbBrutHacim) : r.IC_SICAKLIK = deger(tbIcSicaklik)
+        r.TAVAN = CStr(cmbTavan.SelectedIndex + 1) : r.YAKIT_KODU = CStr(cmbYakit.SelectedIndex + 1)
+        r.HAVALANDIRMA_TIPI = CStr(cmbHavalandirma.SelectedIndex + 1)
+        r.BINA_TIPI = CInt(cmbBinaTipi.SelectedValue)
+        r.IC_BAGIL_NEM = CInt(TALNORIXUtils.TekdegerMain("BINA_TIPLERI", "BINA_TIPI_ID", CStr(r.BINA_TIPI), "BAGIL_NEM"))
+        r.IC_ISI_KAZANCI = CInt(TALNORIXUtils.TekdegerMain("BINA_TIPLERI", "BINA_TIPI_ID", CStr(r.BINA_TIPI), "IC_KAZANC"))
+        r.PROJE_TARIHI = dtpTarih.Value.Date
+        r.KAT_ADEDI = ""
+        r.ADI_SOYADI = tbAdiSoyadi.Text : r.MESLEGI = tbMeslegi.Text : r.SICIL_NO = tbSicilNo.Text
+        r.KURULUSU = tbKurulusu.Text : r.ADRES_SATIR1 = tbAdres1.Text : r.ADRES_SATIR2 = tbAdres2.Text
+        r.TELEFON = tbTelefon.Text : r.FAKS = tbFaks.Text : r.E_POSTA = tbEPosta.Text : r.WEB_ADRESI = tbWebAdresi.Text
+        ds.PROJE.AddPROJERow(r)
+        If TALNORIXUtils.insertProje(ds, "TMP_PROJE") Is Nothing Then Exit Sub
+
+        ' The rest of what copyProje sets for an opened project; a new one has no id of its own until it is saved.
+        AppMgr.projectId = "0"
+        AppMgr.fiIc = r.IC_ISI_KAZANCI
+        AppMgr.yBagilIc = r.IC_BAGIL_NEM
+        AppMgr.bBagilIc = r.IC_BAGIL_NEM
+        AppMgr.camalama_kucukmu = CBool(TALNORIXUtils.Tekdeger("TMP_PROJE", "PROJE_ID", "1", "CAMLAMA_KUCUKMU"))
+        TALNORIXUtils.DissicaklikDoldur()
+        TALNORIXUtils.KayitDegisti()
+        Me.Close()
+    End Sub
+
+    Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+        Me.Close()
+    End Sub
+
+    Private Sub frmProje_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        AppMgr.frmProje = Nothing
+    End Sub
+
+    ''' <summary>
+    ''' Puts a caption and its box on row satir of column sutun of kap.
+    ''' </summary>
+    Friend Shared Sub alanEkle(ByVal kap As Control, ByVal etiket As String, ByVal kutu As Control, ByVal sutun As Integer, ByVal satir As Integer)
+        kap.Controls.Add(New Label With {.Text = etiket, .Location = New Point(12 + sutun * 390, 13 + satir * 28), .Size = New Size(160, 20), .Font = New Font("Arial", 9.0!, FontStyle.Bold)})
+        kutu.Location = New Point(176 + sutun * 390, 10 + satir * 28)
+        kutu.Width = 200
+        kap.Controls.Add(kutu)
+    End Sub
+
+    ''' <summary>
+    ''' Adds the footer with the save and cancel buttons below the boxes and sizes the form to fit.
+    ''' </summary>
+    Friend Shared Function altBolum(ByVal frm As Form, ByVal btnOK As Button, ByVal btnCancel As Button) As Panel
+        Dim alt As Integer = 0
+        Dim sag As Integer = 0
+        For Each c As Control In frm.Controls
+            alt = Math.Max(alt, c.Bottom)
+            sag = Math.Max(sag, c.Right)
+        Next
+        Dim pnl As New Panel With {.Dock = DockStyle.Bottom, .Height = 48}
+        frm.ClientSize = New Size(Math.Max(sag + 24, 400), alt + 14 + pnl.Height)
+        For Each b As Button In New Button() {btnOK, btnCancel}
+            b.Font = New Font("Arial", 12.0!, FontStyle.Bold)
+            b.ForeColor = Color.White
+            b.Size = New Size(112, 32)
+            pnl.Controls.Add(b)
+        Next
+        btnOK.Text = "Kaydet" : btnOK.Location = New Point(frm.ClientSize.Width - 248, 8)
+        btnCancel.Text = "Vazgeç" : btnCancel.Location = New Point(frm.ClientSize.Width - 128, 8)
+        frm.Controls.Add(pnl)
+        frm.CancelButton = btnCancel
+        frm.FormBorderStyle = FormBorderStyle.FixedSingle
+        frm.MaximizeBox = False
+        frm.StartPosition = FormStartPosition.CenterScreen
+        Return pnl
+    End Function
+
+    ''' <summary>
+    ''' The value a box holds, with a decimal comma as the tables store numbers; of a choice like "Tek Katlı Cam (0,85)"
+    ''' the value in its last brackets.
+    ''' </summary>
+    Friend Shared Function deger(ByVal kutu As Control) As String
+        Dim s As String = kutu.Text.Trim
+        If s.EndsWith(")") AndAlso s.LastIndexOf("("c) >= 0 Then s = s.Substring(s.LastIndexOf("("c) + 1).TrimEnd(")"c)
+        Return TALNORIXUtils.noktaToVirgul(s)
+    End Function
+
+    ''' <summary>
+    ''' Selects the item of a choice box whose value is d, or writes d into the box.
+    ''' </summary>
+    Friend Shared Sub degerYaz(ByVal kutu As ComboBox, ByVal d As String)
+        kutu.Text = d.Trim
+        For Each s As String In kutu.Items
+            If s.EndsWith("(" & d.Trim & ")") OrElse s = d.Trim Then kutu.SelectedItem = s
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Marks each empty box "Boş Bırakılamaz" and, where sayi is set, each that holds no number "Sayı Giriniz";
+    ''' True when none was marked.
+    ''' </summary>
+    Friend Shared Function doluMu(ByVal ep As ErrorProvider, ByVal sayi As Boolean, ByVal ParamArray kutular() As Control) As Boolean
+        doluMu = True
+        For Each kutu As Control In kutular
+            If deger(kutu) = "" Then
+                ep.SetError(kutu, "Boş Bırakılamaz")
+            ElseIf sayi AndAlso Not IsNumeric(TALNORIXUtils.virgulToNokta(deger(kutu))) Then
+                ep.SetError(kutu, "Sayı Giriniz")
+            Else
+                Continue For
+            End If
+            ep.SetIconAlignment(kutu, ErrorIconAlignment.MiddleLeft)
+            doluMu = False
+        Next
+    End Function
 
 End Class

@@ -55,7 +55,7 @@ Public Class frmUyariList
     End Sub
 
     Private Sub chklistUyari_ItemCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckEventArgs) Handles chklistUyari.ItemCheck
-        If Me.secili <> chklistUyari.SelectedValue.ToString Then
+        If Me.secili <> CStr(chklistUyari.SelectedValue) Then
             If Tekdeger("MESAJ", "MESAJ_NO", CStr(chklistUyari.SelectedValue), "MESAJ_GERCEK_STATU").ToUpper = "TRUE" Then
                 ' Set before SetItemChecked, which raises ItemCheck again; the nested call sees
                 ' the same value and skips the lookup and message.

@@ -20,7 +20,7 @@ Partial Public Class frmYapiElemanlari
     ''' Other forms request work by setting flags on AppMgr. Each block below runs only while its
     ''' flag is set and clears the flag afterwards, so each request is handled once.
     ''' </summary>
-    Private Sub frmYapiElemanlari_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmYapiElemanlari_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         If AppMgr.blnKullaniciBilesen = True Then
             selectEleman = Me.checkElemanSelect()
             If selectEleman = True Then
@@ -39,6 +39,7 @@ Partial Public Class frmYapiElemanlari
                 item.SubItems.Add(AppMgr.KullaniciBilesen(7))
                 item.SubItems.Add(AppMgr.KullaniciBilesen(8))
                 viewYapiEleman.Items.Add(item)
+                kayitUpdate = True
                 'Çizim Yapma
                 Me.calcU_Degeri()
                 Me.drawImage()
@@ -54,9 +55,12 @@ Partial Public Class frmYapiElemanlari
         'Arşive Ekleme
         If AppMgr.blnArsivAdEkle = True Then
             ' The element row must be written first. It sets the shared elemanID, and the layer
-            ' insert then uses that value as ARSIV_ELEMAN_ID for every layer row.
+            ' insert then uses that value as ARSIV_ELEMAN_ID for every layer row. The element being
+            ' edited keeps its own ID.
+            Dim duzenlenenID As String = elemanID
             arsivYapiElemanInsert()
             arsivYapiBileseniInsert()
+            elemanID = duzenlenenID
             AppMgr.blnArsivAdEkle = False
         End If
         'Arşivden Seçme
@@ -131,6 +135,8 @@ Partial Public Class frmYapiElemanlari
                 tbMu.Text = ""
                 tbYogunluk.Text = ""
             Next
+            kayitUpdate = True
+            Me.calcU_Degeri()
             Me.drawImage()
             AppMgr.blnArsivdenSec = False
         End If
@@ -291,7 +297,7 @@ Partial Public Class frmYapiElemanlari
 
     End Function
 
-    Private Sub btnArsiveEkle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnArsiveEkle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnArsiveEkle.Click
         ' Index 0 of the type combo counts as no type chosen. The archive dialog opens only when a
         ' type is chosen and there is at least one layer.
         If cmbParentEleman.SelectedIndex = 0 Then
@@ -430,7 +436,7 @@ Partial Public Class frmYapiElemanlari
         Next
     End Sub
 
-    Private Sub btnArsivdenSec_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnArsivdenSec_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnArsivdenSec.Click
         ' The type is handed to the archive form before the check, so it is set even when index 0
         ' is selected.
         frmYapiArsivi.yapielemaniAdi = Me.getElemanTipi(cmbParentEleman.SelectedIndex.ToString)
@@ -464,7 +470,7 @@ Partial Public Class frmYapiElemanlari
     End Sub
 
     Private Function findElemanAdi() As String
-        ' The number is looked up with the shared elemanID, which is set by the archive insert.
+        ' The number is looked up with the shared elemanID of the element being edited.
         Dim elemanNo As String = TALNORIXUtils.getElemanNoAsil(getElemanTipi(cmbParentEleman.SelectedIndex.ToString), elemanID)
 
         Dim elemanTipi As String = getElemanTipi(cmbParentEleman.SelectedIndex.ToString)
@@ -498,7 +504,7 @@ Partial Public Class frmYapiElemanlari
 
     End Function
 
-    Private Sub btnYogusma_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnYogusma_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnYogusma.Click
         ' Saving needs at least one layer and a chosen type. With no type chosen it returns
         ' without a message.
         If viewYapiEleman.Items.Count <> 0 Then

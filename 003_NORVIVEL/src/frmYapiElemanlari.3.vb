@@ -62,7 +62,7 @@ Partial Public Class frmYapiElemanlari
         End Try
     End Function
 
-    Private Sub ckbGiydirme_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub ckbGiydirme_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles ckbGiydirme.CheckedChanged
         If ckbGiydirme.Checked = True Then
             ' The values use a comma as decimal separator. calcU_Degeri runs after the text is
             ' set, so it works with the new value.
@@ -73,7 +73,7 @@ Partial Public Class frmYapiElemanlari
         calcU_Degeri()
     End Sub
 
-    Private Sub Button8_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button8_Click(sender As System.Object, e As System.EventArgs) Handles btnIptal.Click
 
         ' Closes without asking when nothing is marked for saving or no layer is listed; otherwise
         ' it closes only if mesajVer returns 1.
@@ -86,32 +86,32 @@ Partial Public Class frmYapiElemanlari
         End If
     End Sub
 
-    Private Sub tbAlan_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub tbAlan_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tbAlan.KeyPress
         e.Handled = TALNORIXUtils.NumbersOnly(e.KeyChar, tbAlan)
 
     End Sub
 
-    Private Sub tbAlphad_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub tbAlphad_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tbAlphad.KeyPress
         e.Handled = TALNORIXUtils.NumbersOnly(e.KeyChar, tbAlphad)
 
     End Sub
 
-    Private Sub tbAlphai_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub tbAlphai_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tbAlphai.KeyPress
         e.Handled = TALNORIXUtils.NumbersOnly(e.KeyChar, tbAlphai)
 
     End Sub
 
-    Private Sub tbKalinlik_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub tbKalinlik_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tbKalinlik.KeyPress
         e.Handled = TALNORIXUtils.NumbersOnly(e.KeyChar, tbKalinlik)
 
     End Sub
 
-    Private Sub tbMu_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub tbMu_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tbMu.KeyPress
         e.Handled = TALNORIXUtils.NumbersOnly(e.KeyChar, tbMu)
 
     End Sub
 
-    Private Sub tbYogunluk_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub tbYogunluk_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tbYogunluk.KeyPress
         e.Handled = TALNORIXUtils.NumbersOnly(e.KeyChar, tbYogunluk)
 
     End Sub
@@ -158,7 +158,7 @@ Partial Public Class frmYapiElemanlari
         End Try
     End Sub
 
-    Private Sub frmYapiElemanlari_Disposed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmYapiElemanlari_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         If Me.Disposing Then
             If AppMgr.frmYapiElemanlari IsNot Nothing Then AppMgr.frmYapiElemanlari.Dispose()
         End If
@@ -319,7 +319,7 @@ Partial Public Class frmYapiElemanlari
         End If
     End Sub
 
-    Private Sub HandlePopup(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub HandlePopup(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctxBilesen.Popup
 
         ContextHandler(sender, e)
 
@@ -446,7 +446,7 @@ Partial Public Class frmYapiElemanlari
         End Try
     End Function
 
-    Private Sub btnYogusmaOz_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnYogusmaOz_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnYogusmaOz.Click
 
         If viewYapiEleman.Items.Count <> 0 Then
             ' The condensation dialog opens only after kaydet returns True. It is added as an
@@ -463,49 +463,49 @@ Partial Public Class frmYapiElemanlari
         End If
     End Sub
 
-    Private Sub frmYapiElemanlari_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmYapiElemanlari_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Click
         ' The area check runs only once an element is chosen, and each failed check moves focus to
         ' the control that needs input.
         If YapiElemaniSecilimi() = True Then YapiElemaniAlanSecilimi()
     End Sub
 
-    Private Sub tbAlan_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tbAlan_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbAlan.Enter
 
         ' Only the element check runs here. Calling the area check would show its prompt every
         ' time this empty box is entered.
         YapiElemaniSecilimi()
     End Sub
 
-    Private Sub tbAlphad_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tbAlphad_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbAlphad.Enter
         If YapiElemaniSecilimi() = True Then YapiElemaniAlanSecilimi()
 
     End Sub
 
-    Private Sub tbAlphai_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tbAlphai_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbAlphai.Enter
         If YapiElemaniSecilimi() = True Then YapiElemaniAlanSecilimi()
     End Sub
 
-    Private Sub tbKalinlik_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tbKalinlik_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbKalinlik.Enter
         If YapiElemaniSecilimi() = True Then YapiElemaniAlanSecilimi()
     End Sub
 
-    Private Sub tbLambda_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tbLambda_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbLambda.Enter
         If YapiElemaniSecilimi() = True Then YapiElemaniAlanSecilimi()
     End Sub
 
-    Private Sub tbMu_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tbMu_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbMu.Enter
         If YapiElemaniSecilimi() = True Then YapiElemaniAlanSecilimi()
     End Sub
 
-    Private Sub tbUDegeri_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tbUDegeri_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbUDegeri.Enter
         If YapiElemaniSecilimi() = True Then YapiElemaniAlanSecilimi()
     End Sub
 
-    Private Sub tbYogunluk_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tbYogunluk_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbYogunluk.Enter
         If YapiElemaniSecilimi() = True Then YapiElemaniAlanSecilimi()
     End Sub
 
-    Private Sub tbLambda_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub tbLambda_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tbLambda.KeyPress
         e.Handled = TALNORIXUtils.NumbersOnly(e.KeyChar, tbLambda)
     End Sub
 
@@ -513,7 +513,7 @@ Partial Public Class frmYapiElemanlari
     Public Shared strRef() As String
 
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         If msj = True Then
             ' The flag is cleared before the message box opens because this timer keeps ticking
             ' while the modal box is shown. Cleared afterwards, the same text would appear again
@@ -523,11 +523,11 @@ Partial Public Class frmYapiElemanlari
         End If
     End Sub
 
-    Private Sub viewYapiBilesenleri_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub viewYapiBilesenleri_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles viewYapiBilesenleri.MouseUp
         HandleMouseUp(viewYapiBilesenleri, e)
     End Sub
 
-    Private Sub viewYapiBilesenleri_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub viewYapiBilesenleri_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles viewYapiBilesenleri.SelectedIndexChanged
 
         If viewYapiBilesenleri.SelectedItems.Count > 0 Then
             ' Only an item whose first column trims to exactly "5" sets the flag; entries such as

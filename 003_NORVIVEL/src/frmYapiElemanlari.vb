@@ -223,7 +223,7 @@ Partial Public Class frmYapiElemanlari
             MessageBox.Show("İşleme Devam Edilemiyor " & ex.Message)
         End Try
     End Function
-    Private Sub cmbParentEleman_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbParentEleman_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbParentEleman.SelectedIndexChanged
 
         ' The child list is refilled before the defaults below are applied.
         childCombo()
@@ -342,7 +342,7 @@ Partial Public Class frmYapiElemanlari
 
 
     End Sub
-    Private Sub cmbChildEleman_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbChildEleman_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbChildEleman.SelectedIndexChanged
 
         If blnAsmolen Then blnAsmolen = False
         AppMgr.yogusma1 = True
@@ -356,6 +356,7 @@ Partial Public Class frmYapiElemanlari
 
         ' Child index 0 starts a new element. Any higher index loads an existing one.
         int = cmbChildEleman.SelectedIndex
+        kayitUpdate = False
 
         Select Case (int)
             Case 0
@@ -378,10 +379,8 @@ Partial Public Class frmYapiElemanlari
                 elemanStr = CStr(cmbChildEleman.SelectedItem)
 
                 elemanStr = elemanStr.Trim
-                Dim elemanStrLen As Integer = elemanStr.Length
-                ' Only the last character of the trimmed item text is kept as ELEMAN_NO. For
-                ' example, text ending in "3" gives "3".
-                elemanStr = elemanStr.Remove(0, elemanStrLen - 1)
+                ' ELEMAN_NO is what follows the hyphen of "TIPI-ELEMAN_NO": "DH-12" gives "12".
+                elemanStr = elemanStr.Substring(elemanStr.LastIndexOf("-") + 1)
 
                 loadYapiElemani(getElemanTipi(cmbParentEleman.SelectedIndex), elemanStr)
                 calcU_Degeri()
@@ -569,7 +568,7 @@ Partial Public Class frmYapiElemanlari
 
     End Function
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim form2 As New frmKullaniciYapiBileseni
         ' As an owned form it is minimized and closed together with this form.
         Me.AddOwnedForm(form2)

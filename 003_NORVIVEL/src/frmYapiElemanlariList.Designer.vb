@@ -31,6 +31,7 @@ Partial Class frmYapiElemanlariList
     Friend WithEvents tip As System.Windows.Forms.ColumnHeader
     Friend WithEvents nereden As System.Windows.Forms.ColumnHeader
     Friend WithEvents btnYapiElemanlarinaGit As System.Windows.Forms.Button
+    Friend WithEvents btnAdDegistir As System.Windows.Forms.Button
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
@@ -49,6 +50,7 @@ Partial Class frmYapiElemanlariList
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.pnlFooter = New System.Windows.Forms.Panel()
         Me.btnYapiElemanlarinaGit = New System.Windows.Forms.Button()
+        Me.btnAdDegistir = New System.Windows.Forms.Button()
         Me.btnDelete = New System.Windows.Forms.Button()
         Me.btnOK = New System.Windows.Forms.Button()
         Me.Panel2.SuspendLayout()
@@ -137,6 +139,7 @@ Partial Class frmYapiElemanlariList
         'pnlFooter
         '
         Me.pnlFooter.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.pnlFooter.Controls.Add(Me.btnAdDegistir)
         Me.pnlFooter.Controls.Add(Me.btnYapiElemanlarinaGit)
         Me.pnlFooter.Controls.Add(Me.btnDelete)
         Me.pnlFooter.Controls.Add(Me.btnOK)
@@ -155,6 +158,16 @@ Partial Class frmYapiElemanlariList
         Me.btnYapiElemanlarinaGit.Size = New System.Drawing.Size(240, 32)
         Me.btnYapiElemanlarinaGit.TabIndex = 26
         Me.btnYapiElemanlarinaGit.Text = "Yapı Elemanlarına Git"
+        '
+        'btnAdDegistir
+        '
+        Me.btnAdDegistir.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(162, Byte))
+        Me.btnAdDegistir.ForeColor = System.Drawing.Color.White
+        Me.btnAdDegistir.Location = New System.Drawing.Point(40, 16)
+        Me.btnAdDegistir.Name = "btnAdDegistir"
+        Me.btnAdDegistir.Size = New System.Drawing.Size(176, 32)
+        Me.btnAdDegistir.TabIndex = 27
+        Me.btnAdDegistir.Text = "Adını Değiştir"
         '
         'btnDelete
         '

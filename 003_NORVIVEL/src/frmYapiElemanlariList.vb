@@ -151,6 +151,20 @@ Public Class frmYapiElemanlariList
 
     End Sub
 
+    ''' <summary>
+    ''' Renames the selected element, window or door; column 8 names its table.
+    ''' </summary>
+    Private Sub btnAdDegistir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdDegistir.Click
+        If viewProjeYapi.SelectedItems.Count = 0 Then
+            MessageBox.Show("Lütfen Bir Yapı Elemanı Seçin !..")
+            Return
+        End If
+        Dim frm As New frmYapiElemaniDuzelt(viewProjeYapi.SelectedItems(0).Text, viewProjeYapi.SelectedItems(0).SubItems(8).Text)
+        frm.ShowDialog(Me)
+        viewProjeYapi.Items.Clear()
+        loadview()
+    End Sub
+
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Me.Close()
     End Sub

@@ -41,142 +41,349 @@ Namespace Global.Aspose.Words
     End Class
 
     Public Class Document
+        Friend ReadOnly SectionList As New List(Of Section)
+        Friend IsReadOnly As Boolean
+
+        ''' <summary>An empty document: one section holding one empty paragraph.</summary>
         Public Sub New()
-            Throw New NotImplementedException()
+            SectionList.Add(New Section(Me))
+            SectionList(0).Blocks.Add(New Nodes.Paragraph)
         End Sub
 
+        ''' <summary>Reads a template or a document this class saved in a Word format.</summary>
         Public Sub New(fileName As String)
-            Throw New NotImplementedException()
+            Using stream = IO.File.OpenRead(fileName)
+                Xhtml.Read(Me, stream)
+            End Using
         End Sub
 
-        Public ReadOnly Property MailMerge As MailMerge
-        Public ReadOnly Property Sections As SectionCollection
-        Public ReadOnly Property Range As Range
+        Public ReadOnly Property MailMerge As New MailMerge(Me)
+        Public ReadOnly Property Sections As New SectionCollection(Me)
+        Public ReadOnly Property Range As New Range(Me)
 
         Public Sub Protect(type As ProtectionType)
-            Throw New NotImplementedException()
+            IsReadOnly = True
         End Sub
 
         ''' <summary>Saves in the format the file name's extension names.</summary>
         Public Sub Save(fileName As String)
-            Throw New NotImplementedException()
+            Save(fileName, If(IO.Path.GetExtension(fileName).ToLowerInvariant() = ".pdf", SaveFormat.Pdf, SaveFormat.Doc))
         End Sub
 
+        ''' <summary>The Word formats are written as XHTML, Pdf through MigraDoc.</summary>
         Public Sub Save(fileName As String, format As SaveFormat)
-            Throw New NotImplementedException()
+            Using stream = IO.File.Create(fileName)
+                If format = SaveFormat.Pdf Then
+                    Pdf.Write(Me, stream)
+                Else
+                    Xhtml.Write(Me, stream, IO.Path.GetFileNameWithoutExtension(fileName))
+                End If
+            End Using
+        End Sub
+
+        ''' <summary>Appends copies of src's sections after this document's own.</summary>
+        Friend Sub AppendSections(src As Document)
+            Dim buffer As New IO.MemoryStream
+            Xhtml.Write(src, buffer, "")
+            buffer.Position = 0
+            Dim copy As New Document
+            copy.SectionList.Clear()
+            Xhtml.Read(copy, buffer)
+            For Each s In copy.SectionList
+                s.Owner = Me
+                SectionList.Add(s)
+            Next
+        End Sub
+
+        ''' <summary>Every paragraph, table cells included, in document order.</summary>
+        Friend Function Paragraphs() As List(Of (Sect As Section, Blocks As List(Of Object), Para As Nodes.Paragraph))
+            Dim list As New List(Of (Sect As Section, Blocks As List(Of Object), Para As Nodes.Paragraph))
+            For Each s In SectionList
+                Collect(s, s.Blocks, list)
+            Next
+            Return list
+        End Function
+
+        Private Shared Sub Collect(s As Section, blocks As List(Of Object), list As List(Of (Sect As Section, Blocks As List(Of Object), Para As Nodes.Paragraph)))
+            For Each b In blocks
+                If TypeOf b Is Nodes.Paragraph Then
+                    list.Add((s, blocks, DirectCast(b, Nodes.Paragraph)))
+                Else
+                    For Each r In DirectCast(b, Nodes.Table).Rows
+                        For Each c In r.Cells
+                            Collect(s, c.Blocks, list)
+                        Next
+                    Next
+                End If
+            Next
         End Sub
     End Class
 
     Public Class MailMerge
+        Private ReadOnly doc As Document
+
+        Friend Sub New(doc As Document)
+            Me.doc = doc
+        End Sub
+
         ''' <summary>Fills the merge fields named in names with the values at the same index.</summary>
         Public Sub Execute(names As String(), values As String())
-            Throw New NotImplementedException()
+            For Each p In doc.Paragraphs()
+                Dim inlines = p.Para.Inlines
+                For j = 0 To inlines.Count - 1
+                    Dim f = TryCast(inlines(j), Nodes.Field)
+                    If f Is Nothing Then Continue For
+                    Dim i = Array.FindIndex(names, Function(n) String.Equals(n, f.Name, StringComparison.OrdinalIgnoreCase))
+                    If i >= 0 Then inlines(j) = New Nodes.Run With {.Text = If(values(i), ""), .Format = f.Format}
+                Next
+            Next
         End Sub
     End Class
 
     Public Class SectionCollection
+        Private ReadOnly doc As Document
+
+        Friend Sub New(doc As Document)
+            Me.doc = doc
+        End Sub
+
         Default Public ReadOnly Property Item(index As Integer) As Section
             Get
-                Throw New NotImplementedException()
+                Return doc.SectionList(index)
             End Get
         End Property
     End Class
 
     Public Class Section
+        Friend Owner As Document
+        Friend Orientation As Orientation
+        ''' <summary>Paragraphs and tables.</summary>
+        Friend ReadOnly Blocks As New List(Of Object)
+
+        Friend Sub New(owner As Document)
+            Me.Owner = owner
+        End Sub
+
         Public Sub Remove()
-            Throw New NotImplementedException()
+            Owner.SectionList.Remove(Me)
         End Sub
     End Class
 
     Public Class Range
+        Friend Sub New(doc As Document)
+            Bookmarks = New BookmarkCollection(doc)
+        End Sub
+
         Public ReadOnly Property Bookmarks As BookmarkCollection
     End Class
 
     Public Class BookmarkCollection
+        Private ReadOnly doc As Document
+
+        Friend Sub New(doc As Document)
+            Me.doc = doc
+        End Sub
+
         ''' <summary>The bookmark of that name, or Nothing when the document has none.</summary>
         Default Public ReadOnly Property Item(name As String) As Bookmark
             Get
-                Throw New NotImplementedException()
+                For Each p In doc.Paragraphs()
+                    For Each b In p.Para.Inlines.OfType(Of Nodes.BookmarkNode)()
+                        If String.Equals(b.Name, name, StringComparison.OrdinalIgnoreCase) Then Return New Bookmark(b)
+                    Next
+                Next
+                Return Nothing
             End Get
         End Property
     End Class
 
     Public Class Bookmark
+        Private ReadOnly node As Nodes.BookmarkNode
+
+        Friend Sub New(node As Nodes.BookmarkNode)
+            Me.node = node
+        End Sub
+
         Public Property Text As String
             Get
-                Throw New NotImplementedException()
+                Return node.Text
             End Get
             Set(value As String)
-                Throw New NotImplementedException()
+                node.Text = If(value, "")
             End Set
         End Property
     End Class
 
+    ''' <summary>Writes at a cursor: a paragraph and the place in its list of runs.</summary>
     Public Class DocumentBuilder
+        Private ReadOnly doc As Document
+        Friend Sect As Section
+        Friend Blocks As List(Of Object)
+        Friend Para As Nodes.Paragraph
+        Private pos As Integer
+        ' The table being built, the list it sits in, the paragraph after it, its open row and cell.
+        Private table As Nodes.Table
+        Private tableBlocks As List(Of Object)
+        Private afterTable As Nodes.Paragraph
+        Private row As Nodes.Row
+        Friend CurrentCell As Nodes.Cell
+
         Public Sub New(doc As Document)
-            Throw New NotImplementedException()
+            Me.doc = doc
+            ParagraphFormat = New ParagraphFormat(Me)
+            CellFormat = New CellFormat(Me)
+            PageSetup = New PageSetup(Me)
+            If doc.SectionList.Count = 0 Then doc.SectionList.Add(New Section(doc))
+            Dim first = doc.Paragraphs().FirstOrDefault(Function(p) p.Sect Is doc.SectionList(0))
+            If first.Para Is Nothing Then
+                first = (doc.SectionList(0), doc.SectionList(0).Blocks, New Nodes.Paragraph)
+                first.Blocks.Insert(0, first.Para)
+            End If
+            Sect = first.Sect
+            Blocks = first.Blocks
+            Para = first.Para
         End Sub
 
         ' Named apart from Font: the code's files import this namespace and use System.Drawing.Font.
         Public ReadOnly Property Font As New FontFormat
-        Public ReadOnly Property ParagraphFormat As New ParagraphFormat
+        Public ReadOnly Property ParagraphFormat As ParagraphFormat
         Public ReadOnly Property RowFormat As New RowFormat
-        Public ReadOnly Property CellFormat As New CellFormat
-        Public ReadOnly Property PageSetup As New PageSetup
+        Public ReadOnly Property CellFormat As CellFormat
+        Public ReadOnly Property PageSetup As PageSetup
 
         ''' <summary>Moves to the merge field and deletes it; False, cursor unmoved, when it is absent.</summary>
         Public Function MoveToMergeField(fieldName As String) As Boolean
-            Throw New NotImplementedException()
+            For Each p In doc.Paragraphs()
+                Dim i = p.Para.Inlines.FindIndex(Function(x) TypeOf x Is Nodes.Field AndAlso
+                    String.Equals(DirectCast(x, Nodes.Field).Name, fieldName, StringComparison.OrdinalIgnoreCase))
+                If i < 0 Then Continue For
+                p.Para.Inlines.RemoveAt(i)
+                Sect = p.Sect
+                Blocks = p.Blocks
+                Para = p.Para
+                pos = i
+                Return True
+            Next
+            Return False
         End Function
 
         Public Sub Write(text As String)
-            Throw New NotImplementedException()
+            Para.Inlines.Insert(pos, New Nodes.Run With {.Text = If(text, ""), .Format = Font.ToRunFormat()})
+            pos += 1
         End Sub
 
+        ''' <summary>Ends the paragraph at the cursor; the cursor goes to the start of the next one.</summary>
         Public Sub InsertParagraph()
-            Throw New NotImplementedException()
+            Dim nextPara = Para.CopyFormat()
+            nextPara.Inlines.AddRange(Para.Inlines.Skip(pos))
+            Para.Inlines.RemoveRange(pos, Para.Inlines.Count - pos)
+            Blocks.Insert(Blocks.IndexOf(Para) + 1, nextPara)
+            Para = nextPara
+            pos = 0
         End Sub
 
+        ''' <summary>The picture at its own size, taken as 96 pixels an inch.</summary>
         Public Sub InsertImage(fileName As String)
-            Throw New NotImplementedException()
+            Dim pic As New Nodes.Picture With {.Data = IO.File.ReadAllBytes(fileName), .Format = Font.ToRunFormat()}
+            Using img = System.Drawing.Image.FromStream(New IO.MemoryStream(pic.Data))
+                pic.Width = img.Width * 0.75
+                pic.Height = img.Height * 0.75
+            End Using
+            Para.Inlines.Insert(pos, pic)
+            pos += 1
         End Sub
 
+        ''' <summary>Starts a table at the cursor; the cursor goes back after it at EndTable.</summary>
         Public Sub StartTable()
-            Throw New NotImplementedException()
+            If table IsNot Nothing Then Return
+            If pos > 0 Then InsertParagraph()
+            table = New Nodes.Table
+            tableBlocks = Blocks
+            afterTable = Para
+            Blocks.Insert(Blocks.IndexOf(Para), table)
         End Sub
 
+        ''' <summary>Adds a cell to the open row (a table and a row are opened when none is); it takes CellFormat.</summary>
         Public Sub InsertCell()
-            Throw New NotImplementedException()
+            StartTable()
+            If row Is Nothing Then
+                row = New Nodes.Row
+                table.Rows.Add(row)
+            End If
+            CurrentCell = CellFormat.State.CopyFormat()
+            row.Cells.Add(CurrentCell)
+            Para = Para.CopyFormat()
+            CurrentCell.Blocks.Add(Para)
+            Blocks = CurrentCell.Blocks
+            pos = 0
         End Sub
 
         Public Sub EndRow()
-            Throw New NotImplementedException()
+            row = Nothing
+            CurrentCell = Nothing
         End Sub
 
         Public Sub EndTable()
-            Throw New NotImplementedException()
+            If table Is Nothing Then Return
+            Blocks = tableBlocks
+            Para = afterTable
+            pos = 0
+            table = Nothing
+            row = Nothing
+            CurrentCell = Nothing
         End Sub
     End Class
 
     Public Class FontFormat
-        Public Property Name As String
-        Public Property Size As Double
+        Public Property Name As String = "Times New Roman"
+        Public Property Size As Double = 12
         Public Property Bold As Boolean
         Public Property Superscript As Boolean
         Public Property Subscript As Boolean
 
         Public Sub ClearFormatting()
-            Throw New NotImplementedException()
+            Name = "Times New Roman"
+            Size = 12
+            Bold = False
+            Superscript = False
+            Subscript = False
         End Sub
+
+        Friend Function ToRunFormat() As Nodes.RunFormat
+            Return New Nodes.RunFormat With {.Name = Name, .Size = Size, .Bold = Bold, .Superscript = Superscript, .Subscript = Subscript}
+        End Function
     End Class
 
+    ''' <summary>The format of the paragraph at the cursor; new paragraphs copy it.</summary>
     Public Class ParagraphFormat
+        Private ReadOnly builder As DocumentBuilder
+
+        Friend Sub New(builder As DocumentBuilder)
+            Me.builder = builder
+        End Sub
+
         Public Property Alignment As ParagraphAlignment
+            Get
+                Return builder.Para.Alignment
+            End Get
+            Set(value As ParagraphAlignment)
+                builder.Para.Alignment = value
+            End Set
+        End Property
+
         ''' <summary>In points.</summary>
         Public Property LineSpacing As Double
+            Get
+                Return builder.Para.LineSpacing
+            End Get
+            Set(value As Double)
+                builder.Para.LineSpacing = value
+            End Set
+        End Property
 
         Public Sub ClearFormatting()
-            Throw New NotImplementedException()
+            Alignment = ParagraphAlignment.Left
+            LineSpacing = 12
         End Sub
     End Class
 
@@ -184,32 +391,120 @@ Namespace Global.Aspose.Words
         Public Property AllowAutoFit As Boolean
     End Class
 
+    ''' <summary>Kept for the next cells, and applied to the cell just inserted.</summary>
     Public Class CellFormat
+        Private ReadOnly builder As DocumentBuilder
+        Friend ReadOnly State As New Nodes.Cell
+
+        Friend Sub New(builder As DocumentBuilder)
+            Me.builder = builder
+            Borders = New BorderCollection(Me)
+        End Sub
+
+        Friend Sub Apply(change As Action(Of Nodes.Cell))
+            change(State)
+            If builder.CurrentCell IsNot Nothing Then change(builder.CurrentCell)
+        End Sub
+
         ''' <summary>In points.</summary>
         Public Property Width As Double
+            Get
+                Return State.Width
+            End Get
+            Set(value As Double)
+                Apply(Sub(c) c.Width = value)
+            End Set
+        End Property
+
         Public Property HorizontalMerge As Tables.CellMerge
+            Get
+                Return State.HMerge
+            End Get
+            Set(value As Tables.CellMerge)
+                Apply(Sub(c) c.HMerge = value)
+            End Set
+        End Property
+
         Public Property VerticalMerge As Tables.CellMerge
+            Get
+                Return State.VMerge
+            End Get
+            Set(value As Tables.CellMerge)
+                Apply(Sub(c) c.VMerge = value)
+            End Set
+        End Property
+
         Public Property VerticalAlignment As Tables.CellVerticalAlignment
-        Public ReadOnly Property Borders As New BorderCollection
+            Get
+                Return State.VAlign
+            End Get
+            Set(value As Tables.CellVerticalAlignment)
+                Apply(Sub(c) c.VAlign = value)
+            End Set
+        End Property
+
+        Public ReadOnly Property Borders As BorderCollection
     End Class
 
     Public Class BorderCollection
+        Private ReadOnly format As CellFormat
+
+        Friend Sub New(format As CellFormat)
+            Me.format = format
+        End Sub
+
         Default Public ReadOnly Property Item(type As BorderType) As Border
             Get
-                Throw New NotImplementedException()
+                Return New Border(format, type)
             End Get
         End Property
 
         ''' <summary>Width of every border, in points.</summary>
         Public Property LineWidth As Double
+            Get
+                Return format.State.BorderWidth
+            End Get
+            Set(value As Double)
+                format.Apply(Sub(c) c.BorderWidth = value)
+            End Set
+        End Property
     End Class
 
     Public Class Border
+        Private ReadOnly format As CellFormat
+        Private ReadOnly side As BorderType
+
+        Friend Sub New(format As CellFormat, side As BorderType)
+            Me.format = format
+            Me.side = side
+        End Sub
+
         Public Property LineStyle As LineStyle
+            Get
+                Return If(format.State.Borders(side), LineStyle.Single, LineStyle.None)
+            End Get
+            Set(value As LineStyle)
+                format.Apply(Sub(c) c.Borders(side) = (value = LineStyle.Single))
+            End Set
+        End Property
     End Class
 
+    ''' <summary>The page of the section the cursor is in.</summary>
     Public Class PageSetup
+        Private ReadOnly builder As DocumentBuilder
+
+        Friend Sub New(builder As DocumentBuilder)
+            Me.builder = builder
+        End Sub
+
         Public Property Orientation As Orientation
+            Get
+                Return builder.Sect.Orientation
+            End Get
+            Set(value As Orientation)
+                builder.Sect.Orientation = value
+            End Set
+        End Property
     End Class
 
 End Namespace

@@ -1,0 +1,112 @@
+''' <summary>
+''' Issue 3's jobs: the databases through the module's own helpers, ids, messages and their preferences,
+''' the project round trip and the heating energy of a project built with the module's insert functions.
+''' </summary>
+Public Class VeriKatmaniTests
+
+    Public Sub New()
+        VeritabaniYenile()
+    End Sub
+
+    <Fact>
+    Public Sub Yardimcilar_okur_yazar_ve_siler()
+        Assert.Equal("True", TALNORIXUtils.Tekdeger("MESAJ", "MESAJ_NO", "7", "MESAJ_STATU"))
+        TALNORIXUtils.Degistir("MESAJ", "MESAJ_NO", "7", "MESAJ_GRUP", "42")
+        Assert.Equal("42", TALNORIXUtils.Tekdeger("MESAJ", "MESAJ_NO", "7", "MESAJ_GRUP"))
+        Assert.Equal(1, TALNORIXUtils.TabloGetirInt("MESAJ", "MESAJ_GRUP", "42", "").Rows.Count)
+        TALNORIXUtils.KayitSil("MESAJ", "MESAJ_NO", "7")
+        ' No row: the helper's own answer.
+        Assert.Equal("-1", TALNORIXUtils.Tekdeger("MESAJ", "MESAJ_NO", "7", "MESAJ_STATU"))
+        Assert.Equal(0, TALNORIXUtils.TabloGetirInt("MESAJ", "MESAJ_GRUP", "42", "").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub Sira_numarasi_her_tabloda_ayri_artar()
+        Dim ilk As Integer = CInt(TALNORIXUtils.getSequence("PROJE"))
+        Assert.Equal(CStr(ilk + 1), TALNORIXUtils.getSequence("PROJE"))
+        Assert.Equal(CStr(ilk), TALNORIXUtils.getSequence("TMP_KAPI"))
+    End Sub
+
+    <Fact>
+    Public Sub Susturulan_mesaj_gosterilmez_tercih_kaydedilir()
+        Dim frm As New frmUyariList
+        frm.Show()
+        Dim i As Integer = frm.chklistUyari.Items.Cast(Of DataRowView).ToList.FindIndex(Function(r) CInt(r("MESAJ_NO")) = 7)
+        frm.chklistUyari.SetItemChecked(i, False)
+        Dim kutular = KutulariYanitla(DialogResult.OK, Sub() frm.btnKyt.PerformClick())
+        Assert.Single(kutular)
+        Assert.Equal("False", TALNORIXUtils.Tekdeger("MESAJ", "MESAJ_NO", "7", "MESAJ_STATU"))
+        ' Muted: not shown, and it goes on as if confirmed.
+        Dim sonuc As Integer
+        Assert.Empty(KutulariYanitla(DialogResult.OK, Sub() sonuc = frmMain.mesajVer("7", False, False, "")))
+        Assert.Equal(1, sonuc)
+        Dim yeniden As New frmUyariList
+        yeniden.Show()
+        Assert.False(yeniden.chklistUyari.GetItemChecked(i))
+        yeniden.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Soru_evet_icin_1_hayir_icin_baska_verir()
+        Dim sonuc As Integer
+        Dim kutular = KutulariYanitla(DialogResult.Yes, Sub() sonuc = frmMain.mesajVer("27", True, False, "Yeni Ad"))
+        Assert.Equal(1, sonuc)
+        Assert.Contains("Yeni Ad", kutular.Single())
+        KutulariYanitla(DialogResult.No, Sub() sonuc = frmMain.mesajVer("27", True, False, "Yeni Ad"))
+        Assert.NotEqual(1, sonuc)
+    End Sub
+
+    ''' <summary>
+    ''' A project in TMP_PROJE as the program stores a new one.
+    ''' </summary>
+    Friend Shared Sub ProjeEkle(ByVal ad As String, ByVal il As String, ByVal hacim As String)
+        Dim ds As New dsProje
+        Dim r As DataRow = ds.Tables(0).NewRow()
+        For Each c As DataColumn In ds.Tables(0).Columns
+            If c.DataType Is GetType(String) OrElse c.DataType Is GetType(Integer) Then r(c) = "1"
+        Next
+        r("PROJE_ID") = 1 : r("PROJE_ADI") = ad : r("BOLGE_KODU") = il : r("BRUT_HACIM") = hacim : r("IC_SICAKLIK") = "19"
+        r("PROJE_TARIHI") = New Date(2026, 1, 15)
+        ds.Tables(0).Rows.Add(r)
+        TALNORIXUtils.insertProje(ds, "TMP_PROJE")
+    End Sub
+
+    <Fact>
+    Public Sub Proje_kaydedilir_ve_yeniden_acilir()
+        ProjeEkle("Deneme Konutu", "Ankara", "1000")
+        AppMgr.projectId = TALNORIXUtils.getSequence("PROJE")
+        KutulariYanitla(DialogResult.OK, Sub() TALNORIXUtils.saveProje())
+        Assert.Equal("Deneme Konutu", TALNORIXUtils.Tekdeger("PROJE", "PROJE_ID", AppMgr.projectId, "PROJE_ADI"))
+        TALNORIXUtils.deleteTemp()
+        Assert.Equal("-1", TALNORIXUtils.Tekdeger("TMP_PROJE", "PROJE_ID", "1", "PROJE_ADI"))
+        Assert.Empty(KutulariYanitla(DialogResult.OK, Sub() TALNORIXUtils.projeRealtoTemp()))
+        Assert.Equal("Deneme Konutu", TALNORIXUtils.Tekdeger("TMP_PROJE", "PROJE_ID", "1", "PROJE_ADI"))
+        Assert.Equal("1000", TALNORIXUtils.Tekdeger("TMP_PROJE", "PROJE_ID", "1", "BRUT_HACIM"))
+        Assert.Equal(3, AppMgr.bolge)
+    End Sub
+
+    <Fact>
+    Public Sub Q_degeri_projenin_elemanlarindan_hesaplanir()
+        ProjeEkle("Q Projesi", "Ankara", "1000")
+        AppMgr.projectId = TALNORIXUtils.getSequence("PROJE")
+        KutulariYanitla(DialogResult.OK, Sub() TALNORIXUtils.saveProje())
+        TALNORIXUtils.projeRealtoTemp()
+        Dim ds As New dsYapiElemanlari
+        Dim r As DataRow = ds.Tables(0).NewRow()
+        For Each c As DataColumn In ds.Tables(0).Columns
+            r(c) = If(c.DataType Is GetType(String), CObj("0"), If(c.DataType Is GetType(Boolean), CObj(False), CObj(0)))
+        Next
+        r("YAPI_ELEMANI_ID") = 500 : r("ELEMAN_NO") = "1" : r("TIPI") = "DH" : r("ALAN") = "400" : r("U_DEGERI") = "0,5"
+        r("TIPI_ADI") = "Dış Duvar"
+        ds.Tables(0).Rows.Add(r)
+        TALNORIXUtils.insertYapiElemanlari(ds.Tables(0).Rows(0), "TMP_YAPI_ELEMANLARI")
+        Dim q() As Double = TALNORIXUtils.calcQDegeri("0")
+        ' A/V: the element's 400 m2 over the gross volume of 1000 m3.
+        Assert.Equal(0.4, q(2))
+        Assert.True(q(3) > 0)
+        ' Twice the U value loses more heat.
+        TALNORIXUtils.Degistir("TMP_YAPI_ELEMANLARI", "YAPI_ELEMANI_ID", "500", "U_DEGERI", "'1'")
+        Assert.True(TALNORIXUtils.calcQDegeri("0")(3) > q(3))
+    End Sub
+
+End Class

@@ -1,0 +1,232 @@
+Imports System.Reflection
+
+''' <summary>
+''' The building element editor, driven through its own controls.
+''' </summary>
+Public Class YapiElemanlariTests
+    Implements IDisposable
+
+    Private Const DUVAR As String = "Kireç-çimento harcı 2 | Düşey delikli tuğla 19 | Ekspande polistiren (EPS) levha 5 | Kireç-çimento harcı 2"
+    Private frm As frmYapiElemanlari
+
+    Public Sub New()
+        VeritabaniYenile()
+        frm = FormAc()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each f As Form In New ArrayList(Application.OpenForms)
+            f.Dispose()
+        Next
+    End Sub
+
+    Private Function FormAc() As frmYapiElemanlari
+        Dim f As New frmYapiElemanlari
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    ''' <summary>
+    ''' Clicks the material with list code kod, as the user does (the form fills lambda, mu and density),
+    ''' types the thickness and adds it.
+    ''' </summary>
+    Private Sub KatmanEkle(ByVal kod As String, ByVal kalinlik As String)
+        For Each item As ListViewItem In frm.viewYapiBilesenleri.Items
+            item.Selected = item.Text = kod
+        Next
+        GetType(Control).GetMethod("OnMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance) _
+            .Invoke(frm.viewYapiBilesenleri, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
+        frm.tbKalinlik.Text = kalinlik
+        frm.btnAdd.PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' An outer wall: plaster 2 cm, brick 19 cm, EPS 5 cm, plaster 2 cm.
+    ''' </summary>
+    Private Sub DisDuvar()
+        frm.cmbParentEleman.SelectedIndex = 1
+        KatmanEkle("1.1", "2")
+        KatmanEkle("3.1", "19")
+        KatmanEkle("4.1", "5")
+        KatmanEkle("1.1", "2")
+    End Sub
+
+    Private Function Katmanlar(ByVal f As frmYapiElemanlari) As String
+        Dim s As New List(Of String)
+        For Each item As ListViewItem In f.viewYapiEleman.Items
+            s.Add(item.SubItems(1).Text & " " & item.SubItems(2).Text)
+        Next
+        Return String.Join(" | ", s)
+    End Function
+
+    ''' <summary>
+    ''' The dialogs hand their result over when they activate the editor again (Owner.Activate); under X
+    ''' without a window manager Mono raises no Activated, so the tests raise it as the window system does.
+    ''' </summary>
+    Private Sub Etkinlestir()
+        GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, New Object() {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>
+    ''' Runs islem while a timer waits for a form of type T and runs cevap on it once.
+    ''' </summary>
+    Private Sub FormaYanit(Of T As Form)(ByVal cevap As Action(Of T), ByVal islem As Action)
+        Dim zamanlayici As New Timer With {.Interval = 50}
+        AddHandler zamanlayici.Tick, Sub()
+                                         Dim bulunan As T = Nothing
+                                         For Each f As Form In Application.OpenForms
+                                             If TypeOf f Is T AndAlso f.Visible Then bulunan = DirectCast(f, T)
+                                         Next
+                                         If bulunan Is Nothing Then Return
+                                         zamanlayici.Stop()
+                                         cevap(bulunan)
+                                     End Sub
+        zamanlayici.Start()
+        Try
+            islem()
+        Finally
+            zamanlayici.Stop()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DuvarinUDegeriVeKesiti()
+        Dim kutular = KutulariYanitla(DialogResult.OK, AddressOf DisDuvar)
+        Assert.Empty(kutular)
+        ' 1 / (0,13 + 0,02/1 + 0,19/0,45 + 0,05/0,04 + 0,02/1 + 0,04)
+        Assert.Equal("0,531", frm.tbUDegeri.Text)
+        ' Vertical bands from the inside, each its share of 28 cm in 272 px: brick from x 19, EPS from x 204.
+        Dim kesit As Bitmap = DirectCast(frm.PictureBox2.Image, Bitmap)
+        Assert.Equal(New Integer() {Color.DarkRed.ToArgb, Color.DarkRed.ToArgb}, New Integer() {kesit.GetPixel(19, 76).ToArgb, kesit.GetPixel(204, 76).ToArgb})
+    End Sub
+
+    <Fact>
+    Public Sub HavaTabakasiListedekiDirenciyle()
+        Dim kutular = KutulariYanitla(DialogResult.OK, Sub()
+                                                           frm.cmbParentEleman.SelectedIndex = 5
+                                                           KatmanEkle("2.1", "12")
+                                                           KatmanEkle("9.2", "2,5")
+                                                           KatmanEkle("8.2", "1,25")
+                                                       End Sub)
+        Assert.Empty(kutular)
+        Assert.Equal("", frm.viewYapiEleman.Items(1).SubItems(4).Text)
+        ' 1 / (0,13 + 0,12/2,5 + 0,16 + 0,0125/0,25 + 0,08)
+        Assert.Equal("2,137", frm.tbUDegeri.Text)
+    End Sub
+
+    <Fact>
+    Public Sub KaydedilenAyniKatmanlarlaYeniden()
+        Dim kutular = KutulariYanitla(DialogResult.No, Sub()
+                                                           DisDuvar()
+                                                           frm.tbAlan.Text = "12,5"
+                                                           ' Unsaved layers: leaving asks, and No keeps the form.
+                                                           frm.btnIptal.PerformClick()
+                                                           frm.btnOK.PerformClick()
+                                                       End Sub)
+        Assert.Single(kutular)
+        Assert.True(frm.Visible)
+        Assert.Equal("DH-1", frm.cmbChildEleman.SelectedItem)
+        ' Saved: leaving asks nothing.
+        Assert.Empty(KutulariYanitla(DialogResult.No, AddressOf frm.btnIptal.PerformClick))
+        Assert.True(frm.IsDisposed)
+
+        frm = FormAc()
+        frm.cmbParentEleman.SelectedIndex = 1
+        frm.cmbChildEleman.SelectedItem = "DH-1"
+        Assert.Equal(DUVAR, Katmanlar(frm))
+        Assert.Equal("12,5", frm.tbAlan.Text)
+        Assert.Equal("0,531", frm.tbUDegeri.Text)
+    End Sub
+
+    <Fact>
+    Public Sub YukariAsagiVeSil()
+        KutulariYanitla(DialogResult.OK, AddressOf DisDuvar)
+        frm.viewYapiEleman.Items(2).Selected = True
+        frm.btnUp.PerformClick()
+        Assert.Equal("Kireç-çimento harcı 2 | Ekspande polistiren (EPS) levha 5 | Düşey delikli tuğla 19 | Kireç-çimento harcı 2", Katmanlar(frm))
+        Assert.Equal("0,531", frm.tbUDegeri.Text)
+        frm.btnDown.PerformClick()
+        frm.btnDown.PerformClick()
+        frm.btnDown.PerformClick()
+        Assert.Equal("Kireç-çimento harcı 2 | Düşey delikli tuğla 19 | Kireç-çimento harcı 2 | Ekspande polistiren (EPS) levha 5", Katmanlar(frm))
+        frm.btnDelete.PerformClick()
+        Assert.Equal("Kireç-çimento harcı 2 | Düşey delikli tuğla 19 | Kireç-çimento harcı 2", Katmanlar(frm))
+        ' 1 / (0,13 + 0,02 + 0,19/0,45 + 0,02 + 0,04)
+        Assert.Equal("1,582", frm.tbUDegeri.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ArsiveVeArsivden()
+        Dim kutular = KutulariYanitla(DialogResult.OK, Sub()
+                                                           DisDuvar()
+                                                           frm.tbAlan.Text = "10"
+                                                           frm.btnOK.PerformClick()
+                                                           FormaYanit(Of frmArsivAd)(Sub(a)
+                                                                                         a.tbArsivAdi.Text = "Yalıtımlı tuğla duvar"
+                                                                                         a.btnOK.PerformClick()
+                                                                                     End Sub, AddressOf frm.btnArsiveEkle.PerformClick)
+                                                           Etkinlestir()
+                                                       End Sub)
+        Assert.Equal(New String() {"Yapı elemanı arşive eklendi."}, kutular.ToArray)
+
+        ' The element edited before keeps its own layers when saved after archiving.
+        frm.viewYapiEleman.Items(3).Selected = True
+        frm.btnDelete.PerformClick()
+        frm.btnOK.PerformClick()
+        Dim ucKatman As String = Katmanlar(frm)
+        frm.cmbChildEleman.SelectedIndex = 0
+        frm.cmbChildEleman.SelectedItem = "DH-1"
+        Assert.Equal(ucKatman, Katmanlar(frm))
+
+        frm.cmbChildEleman.SelectedIndex = 0
+        Assert.Equal(0, frm.viewYapiEleman.Items.Count)
+        FormaYanit(Of frmYapiArsivi)(Sub(a)
+                                         a.viewArsivEleman.Items(0).Selected = True
+                                         a.btnSelect.PerformClick()
+                                     End Sub, AddressOf frm.btnArsivdenSec.PerformClick)
+        Etkinlestir()
+        Assert.Equal(DUVAR, Katmanlar(frm))
+        Assert.Equal("0,531", frm.tbUDegeri.Text)
+    End Sub
+
+    <Fact>
+    Public Sub KullaniciTanimliKatman()
+        frm.cmbParentEleman.SelectedIndex = 1
+        frm.Button1.PerformClick()
+        Dim k As frmKullaniciYapiBileseni = DirectCast(frm.OwnedForms(0), frmKullaniciYapiBileseni)
+        k.tbAdi.Text = "Kerpiç"
+        k.tbKalinlik.Text = "10"
+        k.tbYogunluk.Text = "1500"
+        k.tbLambda.Text = "0,5"
+        k.tbMu.Text = "10"
+        k.cmbYogusma.SelectedIndex = 1
+        Dim kutular = KutulariYanitla(DialogResult.OK, Sub()
+                                                           k.btnOK.PerformClick()
+                                                           Etkinlestir()
+                                                       End Sub)
+        Assert.Equal(New String() {"Kullanıcı tanımlı yapı bileşeni eklendi."}, kutular.ToArray)
+        Assert.Equal("KTB", frm.viewYapiEleman.Items(0).Text)
+        ' 1 / (0,13 + 0,10/0,5 + 0,04)
+        Assert.Equal("2,703", frm.tbUDegeri.Text)
+
+        frm.tbAlan.Text = "3"
+        frm.btnOK.PerformClick()
+        Assert.Equal("KTB", frm.viewYapiEleman.Items(0).Text)
+        Assert.Equal("Kerpiç 10", Katmanlar(frm))
+        Assert.Equal("2,703", frm.tbUDegeri.Text)
+    End Sub
+
+    <Fact>
+    Public Sub IkiBasamakliElemanNo()
+        For Each no As String In New String() {"2", "12"}
+            TALNORIXUtils.Kaydet("TMP_YAPI_ELEMANLARI", _
+                New ArrayList(New String() {"YAPI_ELEMANI_ID", "PROJE_ID", "ELEMAN_NO", "TIPI", "ALAN", "U_DEGERI", "ALPHA_I", "ALPHA_D", "CEPHE_KAPLAMASI"}), _
+                New ArrayList(New String() {"50" & no, "1", "'" & no & "'", "'DH'", "'" & no & "'", "'1'", "'0,13'", "'0,04'", "'0'"}))
+        Next
+        frm.cmbParentEleman.SelectedIndex = 1
+        frm.cmbChildEleman.SelectedItem = "DH-12"
+        Assert.Equal("12", frm.tbAlan.Text)
+    End Sub
+
+End Class
