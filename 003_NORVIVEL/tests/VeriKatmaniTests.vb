@@ -109,4 +109,32 @@ Public Class VeriKatmaniTests
         Assert.True(TALNORIXUtils.calcQDegeri("0")(3) > q(3))
     End Sub
 
+    <Fact>
+    Public Sub Ana_pencere_menusu_formlari_acar_proje_kapatinca_kapanir()
+        ProjeEkle("Menü Projesi", "Ankara", "1000")
+        Dim ana As New frmMain(New String() {})
+        AppMgr.frmMain = ana
+        ana.Show()
+        Dim acilanlar As New Dictionary(Of ToolStripMenuItem, Func(Of Form)) From {
+            {ana.mnuYeniProje, Function() AppMgr.frmProje}, {ana.mnuProjeAc, Function() AppMgr.frmProjeList},
+            {ana.mnuKaydet, Function() AppMgr.frmSaveAs}, {ana.mnuYeniYapiElemani, Function() AppMgr.frmYapiElemanlari},
+            {ana.mnuYapiElemanlariList, Function() AppMgr.frmYapiElemanlariList}, {ana.mnuPencere, Function() AppMgr.frmPencere},
+            {ana.mnuKapi, Function() AppMgr.frmKapi}, {ana.mnuDogalHavalandirma, Function() AppMgr.frmDogalHavalandirma},
+            {ana.mnuMekanikHavalandirma, Function() AppMgr.frmMekanikHavalandirma}, {ana.mnuQDegeri, Function() AppMgr.frmQDegeri},
+            {ana.mnuRaporListesi, Function() AppMgr.frmRaporListesi}, {ana.mnuUyariList, Function() AppMgr.frmUyariList},
+            {ana.mnuTavsiyeU, Function() AppMgr.frmTavsiyeU}, {ana.mnuTavsiyePencereU, Function() AppMgr.frmTavsiyePencereU},
+            {ana.mnuAbout, Function() AppMgr.frmAbout}, {ana.mnuContact, Function() AppMgr.frmContact}}
+        For Each giris In acilanlar
+            KutulariYanitla(DialogResult.OK, Sub() giris.Key.PerformClick())
+            Dim frm As Form = giris.Value.Invoke()
+            Assert.True(frm IsNot Nothing AndAlso frm.Visible, giris.Key.Text)
+            Assert.Same(ana, frm.Owner)
+        Next
+        KutulariYanitla(DialogResult.OK, Sub() ana.mnuProjeKapat.PerformClick())
+        Assert.Null(AppMgr.frmYapiElemanlariList)
+        Assert.Null(AppMgr.frmQDegeri)
+        Assert.Equal("-1", TALNORIXUtils.Tekdeger("TMP_PROJE", "PROJE_ID", "1", "PROJE_ADI"))
+        ana.Close()
+    End Sub
+
 End Class
