@@ -108,12 +108,11 @@ Partial Module TALNORIXUtils
 
     ''' <summary>
     ''' Returns the saturation pressure, rounded up to a whole number. Only -20..30 is covered, and
-    ''' exactly 0 or anything outside that range returns 0. For example, t = 20 gives about 2338
+    ''' anything outside that range returns 0. For example, t = 20 gives about 2338
     ''' before rounding up.
     ''' </summary>
     Public Function calcDoymusBuharBasinci(ByVal t As Double) As Double
         calcDoymusBuharBasinci = 0
-        If Not t = 0.0 Or Not t = 0 Then
             If t >= 0.0 And t <= 30.0 Then
                 calcDoymusBuharBasinci = 288.68 * (1.098 + (t / 100)) ^ 8.02
 
@@ -122,7 +121,6 @@ Partial Module TALNORIXUtils
 
             End If
             calcDoymusBuharBasinci = Math.Ceiling(calcDoymusBuharBasinci)
-        End If
     End Function
 
     Public Function calcKismiBuharBasinci(ByVal ps As Double, ByVal fi As Double) As Double

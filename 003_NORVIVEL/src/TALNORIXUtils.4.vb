@@ -366,6 +366,7 @@ Partial Module TALNORIXUtils
             Dim yogusmaGraFileName As String = App_Path() + "temp\YogusmaGrafikleri.docx"
             Dim yogusmaGraDocument As New Aspose.Words.Document(yogusmaGraFileName)
             AppendDocument(tumggDocument, yogusmaGraDocument)
+            AppMgr.frmYogusmaGrafikYeni.Dispose()
             AppMgr.ValueAlt = 80
 
         End If
@@ -502,7 +503,7 @@ Partial Module TALNORIXUtils
             oGraphicsVert.DrawRectangle(pen, rectBounds)
 
             Dim filename As String = "tmp" & index & ".jpg"
-            Dim fpath As String = path & "temp\" & filename
+            Dim fpath As String = path & "temp/" & filename
             oBitmapVert.Save(fpath)
 
             pb.Image = oBitmapVert : oBitmapVert.Dispose()
@@ -578,7 +579,7 @@ Partial Module TALNORIXUtils
             oGraphicsVert.DrawRectangle(pen, rectBounds)
 
             Dim filename As String = "tmp" & index & ".jpg"
-            Dim fpath As String = path & "temp\" & filename
+            Dim fpath As String = path & "temp/" & filename
             oBitmapVert.Save(fpath, ImageFormat.Jpeg)
 
             pb.Image = oBitmapVert : oBitmapVert.Dispose()

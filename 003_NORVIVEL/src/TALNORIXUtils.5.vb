@@ -66,7 +66,7 @@ Partial Module TALNORIXUtils
 
             'create filename
             Dim aFilename As String = "tmp" & index & ".jpg"
-            Dim anImageFilename As String = appath + "temp\" & aFilename
+            Dim anImageFilename As String = appath + "temp/" & aFilename
             'save image to application sub dir. named temp
             mybmp.Save(anImageFilename)
             'picturebox fiiled with drawn temporary image

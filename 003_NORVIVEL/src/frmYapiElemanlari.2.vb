@@ -83,8 +83,8 @@ Partial Public Class frmYapiElemanlari
             For index = 0 To DSCArsivYapiElemanlari.Tables(0).Rows.Count - 1
                 Dim RowArsivYapiElemanlari As dsArsivYapiElemani.YAPI_ELEMAN_ARSIVRow = DSCArsivYapiElemanlari.Tables(0).Rows(index)
                 cmbParentEleman.SelectedIndex = getIndexEleman(RowArsivYapiElemanlari.ELEMAN_TIPI_ADI.ToString)
-                tbAlphad.Text = RowArsivYapiElemanlari.ALPHA_D
-                tbAlphai.Text = RowArsivYapiElemanlari.ALPHA_I
+                tbAlphad.Text = TALNORIXUtils.noktaToVirgul(RowArsivYapiElemanlari.ALPHA_D)
+                tbAlphai.Text = TALNORIXUtils.noktaToVirgul(RowArsivYapiElemanlari.ALPHA_I)
                 tbUDegeri.Text = RowArsivYapiElemanlari.U_DEGERI
                 ' When the stored flag is not 1, the check box is left as it was, neither hidden
                 ' nor unchecked.
@@ -310,6 +310,8 @@ Partial Public Class frmYapiElemanlari
             ' The insert does not run here. It runs in the activation handler once
             ' AppMgr.blnArsivAdEkle is set.
             AppMgr.frmArsivAd.ShowDialog(Me)
+            ' Mono raises no Activated on this form when the dialog closes, so the handler runs here too.
+            frmYapiElemanlari_Activated(Me, EventArgs.Empty)
         End If
     End Sub
 
@@ -466,6 +468,8 @@ Partial Public Class frmYapiElemanlari
 
                 End If
             End If
+            ' As in btnArsiveEkle_Click: the choice is taken over here as well as on activation.
+            frmYapiElemanlari_Activated(Me, EventArgs.Empty)
         End If
     End Sub
 

@@ -172,7 +172,7 @@ Partial Public Class frmYapiElemanlari
         ' the combo.
         If cmbParentEleman.SelectedIndex <= 0 Then
             MessageBox.Show("Öncelikle Bir Yapı Elemanı seçmelisiniz", "Yapı Elemanı seçmelisiniz", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            cmbParentEleman.Focus()
+            ActiveControl = cmbParentEleman
             Return False
         Else
             Return True
@@ -186,7 +186,7 @@ Partial Public Class frmYapiElemanlari
         ' index is 0 or there is no selection.
         If (cmbChildEleman.SelectedIndex < 1) And (tbAlan.Text = "") Then
             MessageBox.Show("Yeni gireceğiniz Yapı elemanın alanını giriniz", "Alan giriniz", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            tbAlan.Focus()
+            ActiveControl = tbAlan
             Return False
         Else
             Return True

@@ -22,6 +22,9 @@ Partial Public Class frmYapiElemanlari
         ReDim strRef(dsListe.Tables(0).Rows.Count)
         cmbParentEleman.SelectedIndex = 0
         Timer1.Enabled = True
+        ' Opened from the element list: Mono raises Activated only once the window manager activates the
+        ' form, so the chosen element is loaded here already.
+        frmYapiElemanlari_Activated(Me, EventArgs.Empty)
     End Sub
 
     ''' <summary>
@@ -86,14 +89,8 @@ Partial Public Class frmYapiElemanlari
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
-        Dim yeni As Boolean = newEleman
         calcU_Degeri()
-        If kaydet() AndAlso yeni Then
-            ' The new element joins the list of its type and is read back from the database.
-            Dim tipi As String = getElemanTipi(cmbParentEleman.SelectedIndex)
-            cmbChildEleman.Items.Add(tipi & "-" & TALNORIXUtils.getElemanNoAsil(tipi, elemanID))
-            cmbChildEleman.SelectedIndex = cmbChildEleman.Items.Count - 1
-        End If
+        kaydet()
         drawImage()
     End Sub
 
@@ -173,10 +170,17 @@ Partial Public Class frmYapiElemanlari
     ''' Saves the element as btnYogusma does; returns whether it saved.
     ''' </summary>
     Private Function kaydet() As Boolean
+        Dim yeni As Boolean = newEleman
         btnYogusma_Click(btnYogusma, EventArgs.Empty)
         ' btnYogusma saves only when all of these hold; errorValidating2 marks the empty boxes again.
         If viewYapiEleman.Items.Count = 0 OrElse cmbParentEleman.SelectedIndex = 0 OrElse Not errorValidating2() Then Return False
         AppMgr.yapielemaniId = elemanID
+        If yeni Then
+            ' The new element joins the list of its type and is read back from the database.
+            Dim tipi As String = getElemanTipi(cmbParentEleman.SelectedIndex)
+            cmbChildEleman.Items.Add(tipi & "-" & TALNORIXUtils.getElemanNoAsil(tipi, elemanID))
+            cmbChildEleman.SelectedIndex = cmbChildEleman.Items.Count - 1
+        End If
         kayitUpdate = False
         Return True
     End Function

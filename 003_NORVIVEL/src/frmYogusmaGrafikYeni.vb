@@ -189,7 +189,7 @@ Public Class frmYogusmaGrafikYeni
                             stPs = stPs & "*" & TALNORIXUtils.noktaToVirgul(y)
                         End If
                         If y > maxPs Then maxPs = y
-                        .Points.AddXY(toplam_Difizyon, TALNORIXUtils.noktaToVirgul(y))
+                        .Points.AddXY(toplam_Difizyon, y)
                     Next
                 End With
                 '###########################################################################

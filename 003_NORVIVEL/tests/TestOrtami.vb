@@ -18,6 +18,8 @@ Public Module TestOrtami
 
         End If
         Threading.Thread.CurrentThread.CurrentCulture = AppMgr.ci
+        ' mesajVer reads the messages again from the new database.
+        AppMgr.mesajlarYenilendimi = True
         For Each ad As String In New String() {"NORVIVELMain", "NORVIVELData"}
             Dim dosya As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, ad & ".mdb")
             File.Delete(dosya)

@@ -112,6 +112,9 @@ Public Class VeriKatmaniTests
     <Fact>
     Public Sub Ana_pencere_menusu_formlari_acar_proje_kapatinca_kapanir()
         ProjeEkle("Menü Projesi", "Ankara", "1000")
+        ' A new project has no id of its own yet, so Kaydet asks for a name.
+        AppMgr.projectId = "0"
+        Dim onceki As frmMain = AppMgr.frmMain
         Dim ana As New frmMain(New String() {})
         AppMgr.frmMain = ana
         ana.Show()
@@ -135,6 +138,7 @@ Public Class VeriKatmaniTests
         Assert.Null(AppMgr.frmQDegeri)
         Assert.Equal("-1", TALNORIXUtils.Tekdeger("TMP_PROJE", "PROJE_ID", "1", "PROJE_ADI"))
         ana.Close()
+        AppMgr.frmMain = onceki
     End Sub
 
 End Class

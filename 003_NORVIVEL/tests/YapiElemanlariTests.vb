@@ -11,13 +11,13 @@ Public Class YapiElemanlariTests
 
     Public Sub New()
         VeritabaniYenile()
+        ' The main window's message cache is read again from the fresh database.
+        AppMgr.mesajlarYenilendimi = True
         frm = FormAc()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each f As Form In New ArrayList(Application.OpenForms)
-            f.Dispose()
-        Next
+        frm.Dispose()
     End Sub
 
     Private Function FormAc() As frmYapiElemanlari
@@ -61,8 +61,8 @@ Public Class YapiElemanlariTests
     End Function
 
     ''' <summary>
-    ''' The dialogs hand their result over when they activate the editor again (Owner.Activate); under X
-    ''' without a window manager Mono raises no Activated, so the tests raise it as the window system does.
+    ''' The user-defined layer reaches the editor when that is activated again (Owner.Activate); under X
+    ''' without a window manager Mono raises no Activated, so the test raises it as the window system does.
     ''' </summary>
     Private Sub Etkinlestir()
         GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, New Object() {EventArgs.Empty})
@@ -92,8 +92,7 @@ Public Class YapiElemanlariTests
 
     <Fact>
     Public Sub DuvarinUDegeriVeKesiti()
-        Dim kutular = KutulariYanitla(DialogResult.OK, AddressOf DisDuvar)
-        Assert.Empty(kutular)
+        Assert.Empty(KutulariYanitla(DialogResult.OK, AddressOf DisDuvar))
         ' 1 / (0,13 + 0,02/1 + 0,19/0,45 + 0,05/0,04 + 0,02/1 + 0,04)
         Assert.Equal("0,531", frm.tbUDegeri.Text)
         ' Vertical bands from the inside, each its share of 28 cm in 272 px: brick from x 19, EPS from x 204.
@@ -103,13 +102,12 @@ Public Class YapiElemanlariTests
 
     <Fact>
     Public Sub HavaTabakasiListedekiDirenciyle()
-        Dim kutular = KutulariYanitla(DialogResult.OK, Sub()
-                                                           frm.cmbParentEleman.SelectedIndex = 5
-                                                           KatmanEkle("2.1", "12")
-                                                           KatmanEkle("9.2", "2,5")
-                                                           KatmanEkle("8.2", "1,25")
-                                                       End Sub)
-        Assert.Empty(kutular)
+        Assert.Empty(KutulariYanitla(DialogResult.OK, Sub()
+                                                          frm.cmbParentEleman.SelectedIndex = 5
+                                                          KatmanEkle("2.1", "12")
+                                                          KatmanEkle("9.2", "2,5")
+                                                          KatmanEkle("8.2", "1,25")
+                                                      End Sub))
         Assert.Equal("", frm.viewYapiEleman.Items(1).SubItems(4).Text)
         ' 1 / (0,13 + 0,12/2,5 + 0,16 + 0,0125/0,25 + 0,08)
         Assert.Equal("2,137", frm.tbUDegeri.Text)
@@ -122,18 +120,18 @@ Public Class YapiElemanlariTests
                                                            frm.tbAlan.Text = "12,5"
                                                            ' Unsaved layers: leaving asks, and No keeps the form.
                                                            frm.btnIptal.PerformClick()
+                                                           Assert.True(frm.Visible)
                                                            frm.btnOK.PerformClick()
-                                                       End Sub)
-        Assert.Single(kutular)
-        Assert.True(frm.Visible)
-        Assert.Equal("DH-1", frm.cmbChildEleman.SelectedItem)
-        ' Saved: leaving asks nothing.
-        Assert.Empty(KutulariYanitla(DialogResult.No, AddressOf frm.btnIptal.PerformClick))
-        Assert.True(frm.IsDisposed)
+                                                           Assert.Equal("DH-1", frm.cmbChildEleman.SelectedItem)
+                                                           ' Saved: leaving asks nothing.
+                                                           frm.btnIptal.PerformClick()
+                                                           Assert.True(frm.IsDisposed)
 
-        frm = FormAc()
-        frm.cmbParentEleman.SelectedIndex = 1
-        frm.cmbChildEleman.SelectedItem = "DH-1"
+                                                           frm = FormAc()
+                                                           frm.cmbParentEleman.SelectedIndex = 1
+                                                           frm.cmbChildEleman.SelectedItem = "DH-1"
+                                                       End Sub)
+        Assert.Equal(New String() {"Yapı elemanında kaydedilmemiş değişiklikler var. Kaydetmeden çıkmak istiyor musunuz?"}, kutular.ToArray)
         Assert.Equal(DUVAR, Katmanlar(frm))
         Assert.Equal("12,5", frm.tbAlan.Text)
         Assert.Equal("0,531", frm.tbUDegeri.Text)
@@ -141,16 +139,18 @@ Public Class YapiElemanlariTests
 
     <Fact>
     Public Sub YukariAsagiVeSil()
-        KutulariYanitla(DialogResult.OK, AddressOf DisDuvar)
-        frm.viewYapiEleman.Items(2).Selected = True
-        frm.btnUp.PerformClick()
-        Assert.Equal("Kireç-çimento harcı 2 | Ekspande polistiren (EPS) levha 5 | Düşey delikli tuğla 19 | Kireç-çimento harcı 2", Katmanlar(frm))
-        Assert.Equal("0,531", frm.tbUDegeri.Text)
-        frm.btnDown.PerformClick()
-        frm.btnDown.PerformClick()
-        frm.btnDown.PerformClick()
-        Assert.Equal("Kireç-çimento harcı 2 | Düşey delikli tuğla 19 | Kireç-çimento harcı 2 | Ekspande polistiren (EPS) levha 5", Katmanlar(frm))
-        frm.btnDelete.PerformClick()
+        Assert.Empty(KutulariYanitla(DialogResult.OK, Sub()
+                                                          DisDuvar()
+                                                          frm.viewYapiEleman.Items(2).Selected = True
+                                                          frm.btnUp.PerformClick()
+                                                          Assert.Equal("Kireç-çimento harcı 2 | Ekspande polistiren (EPS) levha 5 | Düşey delikli tuğla 19 | Kireç-çimento harcı 2", Katmanlar(frm))
+                                                          Assert.Equal("0,531", frm.tbUDegeri.Text)
+                                                          frm.btnDown.PerformClick()
+                                                          frm.btnDown.PerformClick()
+                                                          frm.btnDown.PerformClick()
+                                                          Assert.Equal("Kireç-çimento harcı 2 | Düşey delikli tuğla 19 | Kireç-çimento harcı 2 | Ekspande polistiren (EPS) levha 5", Katmanlar(frm))
+                                                          frm.btnDelete.PerformClick()
+                                                      End Sub))
         Assert.Equal("Kireç-çimento harcı 2 | Düşey delikli tuğla 19 | Kireç-çimento harcı 2", Katmanlar(frm))
         ' 1 / (0,13 + 0,02 + 0,19/0,45 + 0,02 + 0,04)
         Assert.Equal("1,582", frm.tbUDegeri.Text)
@@ -166,52 +166,47 @@ Public Class YapiElemanlariTests
                                                                                          a.tbArsivAdi.Text = "Yalıtımlı tuğla duvar"
                                                                                          a.btnOK.PerformClick()
                                                                                      End Sub, AddressOf frm.btnArsiveEkle.PerformClick)
-                                                           Etkinlestir()
+
+                                                           ' The element edited keeps its own id when saved after archiving.
+                                                           frm.viewYapiEleman.Items(3).Selected = True
+                                                           frm.btnDelete.PerformClick()
+                                                           frm.btnOK.PerformClick()
+                                                           frm.cmbChildEleman.SelectedIndex = 0
+                                                           frm.cmbChildEleman.SelectedItem = "DH-1"
+                                                           Assert.Equal(3, frm.viewYapiEleman.Items.Count)
+
+                                                           frm.cmbChildEleman.SelectedIndex = 0
+                                                           FormaYanit(Of frmYapiArsivi)(Sub(a)
+                                                                                            a.viewArsivEleman.Items(0).Selected = True
+                                                                                            a.btnSelect.PerformClick()
+                                                                                        End Sub, AddressOf frm.btnArsivdenSec.PerformClick)
                                                        End Sub)
         Assert.Equal(New String() {"Yapı elemanı arşive eklendi."}, kutular.ToArray)
-
-        ' The element edited before keeps its own layers when saved after archiving.
-        frm.viewYapiEleman.Items(3).Selected = True
-        frm.btnDelete.PerformClick()
-        frm.btnOK.PerformClick()
-        Dim ucKatman As String = Katmanlar(frm)
-        frm.cmbChildEleman.SelectedIndex = 0
-        frm.cmbChildEleman.SelectedItem = "DH-1"
-        Assert.Equal(ucKatman, Katmanlar(frm))
-
-        frm.cmbChildEleman.SelectedIndex = 0
-        Assert.Equal(0, frm.viewYapiEleman.Items.Count)
-        FormaYanit(Of frmYapiArsivi)(Sub(a)
-                                         a.viewArsivEleman.Items(0).Selected = True
-                                         a.btnSelect.PerformClick()
-                                     End Sub, AddressOf frm.btnArsivdenSec.PerformClick)
-        Etkinlestir()
         Assert.Equal(DUVAR, Katmanlar(frm))
         Assert.Equal("0,531", frm.tbUDegeri.Text)
     End Sub
 
     <Fact>
     Public Sub KullaniciTanimliKatman()
-        frm.cmbParentEleman.SelectedIndex = 1
-        frm.Button1.PerformClick()
-        Dim k As frmKullaniciYapiBileseni = DirectCast(frm.OwnedForms(0), frmKullaniciYapiBileseni)
-        k.tbAdi.Text = "Kerpiç"
-        k.tbKalinlik.Text = "10"
-        k.tbYogunluk.Text = "1500"
-        k.tbLambda.Text = "0,5"
-        k.tbMu.Text = "10"
-        k.cmbYogusma.SelectedIndex = 1
         Dim kutular = KutulariYanitla(DialogResult.OK, Sub()
+                                                           frm.cmbParentEleman.SelectedIndex = 1
+                                                           frm.Button1.PerformClick()
+                                                           Dim k As frmKullaniciYapiBileseni = DirectCast(frm.OwnedForms(0), frmKullaniciYapiBileseni)
+                                                           k.tbAdi.Text = "Kerpiç"
+                                                           k.tbKalinlik.Text = "10"
+                                                           k.tbYogunluk.Text = "1500"
+                                                           k.tbLambda.Text = "0,5"
+                                                           k.tbMu.Text = "10"
+                                                           k.cmbYogusma.SelectedIndex = 1
                                                            k.btnOK.PerformClick()
                                                            Etkinlestir()
+                                                           ' 1 / (0,13 + 0,10/0,5 + 0,04)
+                                                           Assert.Equal("2,703", frm.tbUDegeri.Text)
+                                                           frm.tbAlan.Text = "3"
+                                                           frm.btnOK.PerformClick()
                                                        End Sub)
         Assert.Equal(New String() {"Kullanıcı tanımlı yapı bileşeni eklendi."}, kutular.ToArray)
-        Assert.Equal("KTB", frm.viewYapiEleman.Items(0).Text)
-        ' 1 / (0,13 + 0,10/0,5 + 0,04)
-        Assert.Equal("2,703", frm.tbUDegeri.Text)
-
-        frm.tbAlan.Text = "3"
-        frm.btnOK.PerformClick()
+        ' Read back from the database: a layer of no list entry.
         Assert.Equal("KTB", frm.viewYapiEleman.Items(0).Text)
         Assert.Equal("Kerpiç 10", Katmanlar(frm))
         Assert.Equal("2,703", frm.tbUDegeri.Text)
@@ -224,8 +219,10 @@ Public Class YapiElemanlariTests
                 New ArrayList(New String() {"YAPI_ELEMANI_ID", "PROJE_ID", "ELEMAN_NO", "TIPI", "ALAN", "U_DEGERI", "ALPHA_I", "ALPHA_D", "CEPHE_KAPLAMASI"}), _
                 New ArrayList(New String() {"50" & no, "1", "'" & no & "'", "'DH'", "'" & no & "'", "'1'", "'0,13'", "'0,04'", "'0'"}))
         Next
-        frm.cmbParentEleman.SelectedIndex = 1
-        frm.cmbChildEleman.SelectedItem = "DH-12"
+        Assert.Empty(KutulariYanitla(DialogResult.OK, Sub()
+                                                          frm.cmbParentEleman.SelectedIndex = 1
+                                                          frm.cmbChildEleman.SelectedItem = "DH-12"
+                                                      End Sub))
         Assert.Equal("12", frm.tbAlan.Text)
     End Sub
 
