@@ -91,7 +91,7 @@ Public Class YapiElemanlariTests
     End Sub
 
     <Fact>
-    Public Sub DuvarinUDegeriVeKesiti()
+    Public Sub Duvarin_U_degeri_ve_kesiti()
         Assert.Empty(KutulariYanitla(DialogResult.OK, AddressOf DisDuvar))
         ' 1 / (0,13 + 0,02/1 + 0,19/0,45 + 0,05/0,04 + 0,02/1 + 0,04)
         Assert.Equal("0,531", frm.tbUDegeri.Text)
@@ -101,7 +101,7 @@ Public Class YapiElemanlariTests
     End Sub
 
     <Fact>
-    Public Sub HavaTabakasiListedekiDirenciyle()
+    Public Sub Hava_tabakasi_listedeki_direnciyle()
         Assert.Empty(KutulariYanitla(DialogResult.OK, Sub()
                                                           frm.cmbParentEleman.SelectedIndex = 5
                                                           KatmanEkle("2.1", "12")
@@ -114,7 +114,7 @@ Public Class YapiElemanlariTests
     End Sub
 
     <Fact>
-    Public Sub KaydedilenAyniKatmanlarlaYeniden()
+    Public Sub Kaydedilen_ayni_katmanlarla_yeniden_acilir()
         Dim kutular = KutulariYanitla(DialogResult.No, Sub()
                                                            DisDuvar()
                                                            frm.tbAlan.Text = "12,5"
@@ -138,7 +138,7 @@ Public Class YapiElemanlariTests
     End Sub
 
     <Fact>
-    Public Sub YukariAsagiVeSil()
+    Public Sub Yukari_asagi_ve_sil()
         Assert.Empty(KutulariYanitla(DialogResult.OK, Sub()
                                                           DisDuvar()
                                                           frm.viewYapiEleman.Items(2).Selected = True
@@ -157,7 +157,7 @@ Public Class YapiElemanlariTests
     End Sub
 
     <Fact>
-    Public Sub ArsiveVeArsivden()
+    Public Sub Arsive_ve_arsivden()
         Dim kutular = KutulariYanitla(DialogResult.OK, Sub()
                                                            DisDuvar()
                                                            frm.tbAlan.Text = "10"
@@ -187,7 +187,7 @@ Public Class YapiElemanlariTests
     End Sub
 
     <Fact>
-    Public Sub KullaniciTanimliKatman()
+    Public Sub Kullanici_tanimli_katman()
         Dim kutular = KutulariYanitla(DialogResult.OK, Sub()
                                                            frm.cmbParentEleman.SelectedIndex = 1
                                                            frm.Button1.PerformClick()
@@ -213,7 +213,7 @@ Public Class YapiElemanlariTests
     End Sub
 
     <Fact>
-    Public Sub IkiBasamakliElemanNo()
+    Public Sub Iki_basamakli_eleman_no()
         For Each no As String In New String() {"2", "12"}
             TALNORIXUtils.Kaydet("TMP_YAPI_ELEMANLARI", _
                 New ArrayList(New String() {"YAPI_ELEMANI_ID", "PROJE_ID", "ELEMAN_NO", "TIPI", "ALAN", "U_DEGERI", "ALPHA_I", "ALPHA_D", "CEPHE_KAPLAMASI"}), _
