@@ -225,7 +225,7 @@ Public Class Hesaplamalar
         Return tablo
     End Function
 
-    Private Shared Sub Komut(ByVal sql As String, ByVal ParamArray degerler() As Object)
+    Friend Shared Sub Komut(ByVal sql As String, ByVal ParamArray degerler() As Object)
         Dim cn As OleDb.OleDbConnection = Baglanti()
         Dim cmd As New OleDb.OleDbCommand(sql, cn)
         For Each deger As Object In degerler

@@ -1,4 +1,3 @@
-Imports System.Configuration
 Imports System.Data.OleDb
 
 Partial Public Class frmYapiElemanlari
@@ -38,8 +37,7 @@ Partial Public Class frmYapiElemanlari
         End If
         Dim secilen As ListViewItem = viewYapiBilesenleri.SelectedItems(0)
         ' An air layer has no lambda: its resistance comes from the list.
-        Dim ozellik As String = TALNORIXUtils.getHavaTabakasiOzellik(secilen.SubItems(1).Text)
-        blnAsmolen = ozellik = "AG" Or ozellik = "AT" Or ozellik = "AB" Or ozellik = "AK"
+        blnAsmolen = havaTabakasimi(secilen.SubItems(1).Text)
         ErrorProvider1.Dispose()
         If Not errorValidating() Then Return
         Dim item As New ListViewItem(secilen.Text)
@@ -120,8 +118,7 @@ Partial Public Class frmYapiElemanlari
         End If
         Dim toplamR As Double = CDbl(TALNORIXUtils.virgulToNokta(tbAlphai.Text)) + CDbl(TALNORIXUtils.virgulToNokta(tbAlphad.Text))
         For Each item As ListViewItem In viewYapiEleman.Items
-            Dim ozellik As String = TALNORIXUtils.getHavaTabakasiOzellik(item.SubItems(6).Text)
-            If ozellik = "AG" Or ozellik = "AT" Or ozellik = "AB" Or ozellik = "AK" Then
+            If havaTabakasimi(item.SubItems(6).Text) Then
                 toplamR += CDbl(TALNORIXUtils.virgulToNokta(TALNORIXUtils.getHavaTabakasıUDegeri(item.SubItems(6).Text)))
             Else
                 toplamR += CDbl(TALNORIXUtils.virgulToNokta(item.SubItems(2).Text)) / 100 / CDbl(TALNORIXUtils.virgulToNokta(item.SubItems(4).Text))
@@ -213,20 +210,19 @@ Partial Public Class frmYapiElemanlari
     ''' Runs sql on userDB with degerler bound to its ? marks in order.
     ''' </summary>
     Private Sub komutCalistir(ByVal sql As String, ByVal ParamArray degerler() As Object)
-        Dim conPath As String = ConfigurationSettings.AppSettings("ConnectionPath").ToString.Trim
-        cn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & conPath & AppMgr.userDB & ";Jet OLEDB:Database Password=DB_PASSWORD;"
-        Dim command As New OleDbCommand(sql, cn)
-        For Each deger As Object In degerler
-            command.Parameters.AddWithValue("?", deger)
-        Next
         Try
-            cn.Open()
-            command.ExecuteNonQuery()
+            Hesaplamalar.Komut(sql, degerler)
         Catch ex As System.Exception
             MessageBox.Show("İşleme Devam Edilemiyor " & ex.Message)
-        Finally
-            cn.Close()
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Whether the material of the list is an air layer, whose resistance the list gives.
+    ''' </summary>
+    Private Function havaTabakasimi(ByVal listId As String) As Boolean
+        Dim ozellik As String = TALNORIXUtils.getHavaTabakasiOzellik(listId)
+        Return ozellik = "AG" Or ozellik = "AT" Or ozellik = "AB" Or ozellik = "AK"
+    End Function
 
 End Class
