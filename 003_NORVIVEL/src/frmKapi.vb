@@ -41,7 +41,7 @@ Public Class frmKapi
     ''' <summary>
     ''' Loads the door chosen in frmYapiElemanlariList, once per choice.
     ''' </summary>
-    Private Sub listedenYukle()
+    Friend Sub listedenYukle()
         If Not AppMgr.blnKapiListesindenSec Then Exit Sub
         AppMgr.blnKapiListesindenSec = False
         Dim dt As DataTable = TALNORIXUtils.TabloGetirInt("TMP_KAPI", "KAPI_ID", AppMgr.yapiElemaniListSecili, "")

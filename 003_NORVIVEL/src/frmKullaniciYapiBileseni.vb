@@ -70,6 +70,8 @@ Public Class frmKullaniciYapiBileseni
             ' The form must be shown with an owner; otherwise Owner is Nothing and this line
             ' throws.
             Me.Owner.Activate()
+            ' Mono raises no Activated on the owner here, so its handler takes the layer over at once.
+            CType(Me.Owner, frmYapiElemanlari).frmYapiElemanlari_Activated(Me.Owner, EventArgs.Empty)
             Me.Owner.Focus()
             Me.Close()
         End If

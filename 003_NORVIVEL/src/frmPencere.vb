@@ -61,7 +61,7 @@ Public Class frmPencere
     ''' <summary>
     ''' Loads the window chosen in frmYapiElemanlariList, once per choice.
     ''' </summary>
-    Private Sub listedenYukle()
+    Friend Sub listedenYukle()
         If Not AppMgr.blnPencereListesindenSec Then Exit Sub
         AppMgr.blnPencereListesindenSec = False
         Dim dt As DataTable = TALNORIXUtils.TabloGetirInt("TMP_PENCERE", "PENCERE_ID", AppMgr.yapiElemaniListSecili, "")

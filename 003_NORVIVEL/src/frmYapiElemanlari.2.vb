@@ -20,7 +20,7 @@ Partial Public Class frmYapiElemanlari
     ''' Other forms request work by setting flags on AppMgr. Each block below runs only while its
     ''' flag is set and clears the flag afterwards, so each request is handled once.
     ''' </summary>
-    Private Sub frmYapiElemanlari_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Friend Sub frmYapiElemanlari_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         If AppMgr.blnKullaniciBilesen = True Then
             selectEleman = Me.checkElemanSelect()
             If selectEleman = True Then
@@ -148,7 +148,7 @@ Partial Public Class frmYapiElemanlari
                 Me.cmbParentEleman.SelectedIndex = getIndexEleman(dt.Rows(0).Item("TIPI"))
                 ' The child entry is matched by its text: the type and the element number joined
                 ' by a hyphen.
-                Me.cmbChildEleman.SelectedItem = dt.Rows(0).Item("TIPI") + "-" + dt.Rows(0).Item("ELEMAN_NO")
+                Me.cmbChildEleman.SelectedItem = dt.Rows(0).Item("TIPI") & "-" & dt.Rows(0).Item("ELEMAN_NO")
             Else
                 MessageBox.Show("Yaoı Elemanı Bilgisi Alınamadı")
             End If

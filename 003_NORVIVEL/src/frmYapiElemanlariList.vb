@@ -297,6 +297,7 @@ Public Class frmYapiElemanlariList
                             AppMgr.frmPencere.Show()
                         Else
                             AppMgr.frmPencere.Activate()
+                            AppMgr.frmPencere.listedenYukle()
                         End If
                     ElseIf viewProjeYapi.SelectedItems.Item(0).SubItems(2).Text.IndexOf("Kap") >= 0 Then
                         AppMgr.blnKapiListesindenSec = True
@@ -307,6 +308,7 @@ Public Class frmYapiElemanlariList
                             AppMgr.frmKapi.Show()
                         Else
                             AppMgr.frmKapi.Activate()
+                            AppMgr.frmKapi.listedenYukle()
                         End If
 
                     Else
@@ -319,6 +321,7 @@ Public Class frmYapiElemanlariList
                             AppMgr.frmYapiElemanlari.Show()
                         Else
                             AppMgr.frmYapiElemanlari.Activate()
+                            AppMgr.frmYapiElemanlari.frmYapiElemanlari_Activated(AppMgr.frmYapiElemanlari, EventArgs.Empty)
                         End If
 
                     End If
@@ -350,6 +353,7 @@ Public Class frmYapiElemanlariList
                         AppMgr.frmPencere.Show()
                     Else
                         AppMgr.frmPencere.Activate()
+                        AppMgr.frmPencere.listedenYukle()
                     End If
                 ElseIf viewProjeYapi.SelectedItems.Item(0).SubItems(2).Text.IndexOf("Kap") >= 0 Then
                     AppMgr.blnKapiListesindenSec = True
@@ -360,6 +364,7 @@ Public Class frmYapiElemanlariList
                         AppMgr.frmKapi.Show()
                     Else
                         AppMgr.frmKapi.Activate()
+                        AppMgr.frmKapi.listedenYukle()
                     End If
 
                 Else
@@ -372,6 +377,7 @@ Public Class frmYapiElemanlariList
                         AppMgr.frmYapiElemanlari.Show()
                     Else
                         AppMgr.frmYapiElemanlari.Activate()
+                        AppMgr.frmYapiElemanlari.frmYapiElemanlari_Activated(AppMgr.frmYapiElemanlari, EventArgs.Empty)
                     End If
 
                 End If

@@ -40,7 +40,7 @@ Public Module TestOrtami
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms
-                                   If f.Modal AndAlso f.GetType.Name = "MessageBoxForm" Then
+                                   If f.Modal AndAlso f.GetType.Name = "MessageBoxForm" AndAlso f.DialogResult = DialogResult.None Then
                                        metinler.Add(MesajMetni(f))
                                        f.DialogResult = cevap
                                        Exit For

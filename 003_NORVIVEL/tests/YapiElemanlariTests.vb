@@ -18,6 +18,9 @@ Public Class YapiElemanlariTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         frm.Dispose()
+        If AppMgr.frmYapiElemanlari IsNot Nothing Then AppMgr.frmYapiElemanlari.Dispose()
+        ' A choice from the list that no editor took over would be loaded by the next test's editor.
+        AppMgr.blnYapiListesindenSec = False
     End Sub
 
     Private Function FormAc() As frmYapiElemanlari
@@ -61,11 +64,15 @@ Public Class YapiElemanlariTests
     End Function
 
     ''' <summary>
-    ''' The user-defined layer reaches the editor when that is activated again (Owner.Activate); under X
-    ''' without a window manager Mono raises no Activated, so the test raises it as the window system does.
+    ''' Chooses the element named ad (as "DH-1") in a new element list and runs its edit command.
     ''' </summary>
-    Private Sub Etkinlestir()
-        GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, New Object() {EventArgs.Empty})
+    Private Sub ListedenDuzenle(ByVal ad As String)
+        Dim liste As New frmYapiElemanlariList
+        liste.Show()
+        For Each item As ListViewItem In liste.viewProjeYapi.Items
+            item.Selected = item.SubItems(2).Text = ad
+        Next
+        liste.btnYapiElemanlarinaGit.PerformClick()
     End Sub
 
     ''' <summary>
@@ -138,6 +145,29 @@ Public Class YapiElemanlariTests
     End Sub
 
     <Fact>
+    Public Sub Listeden_duzenleme_editor_kapaliyken_ve_acikken()
+        Assert.Empty(KutulariYanitla(DialogResult.OK, Sub()
+                                                          DisDuvar()
+                                                          frm.tbAlan.Text = "10"
+                                                          frm.btnOK.PerformClick()
+                                                          frm.cmbParentEleman.SelectedIndex = 6
+                                                          KatmanEkle("1.1", "2")
+                                                          KatmanEkle("4.1", "8")
+                                                          KatmanEkle("1.1", "1")
+                                                          frm.tbAlan.Text = "20"
+                                                          frm.btnOK.PerformClick()
+                                                          frm.Close()
+                                                          ListedenDuzenle("DH-1")
+                                                          Assert.Equal(DUVAR, Katmanlar(AppMgr.frmYapiElemanlari))
+                                                          Assert.Equal("0,531", AppMgr.frmYapiElemanlari.tbUDegeri.Text)
+                                                          ListedenDuzenle("CA-1")
+                                                      End Sub))
+        Assert.Equal("Kireç-çimento harcı 2 | Ekspande polistiren (EPS) levha 8 | Kireç-çimento harcı 1", Katmanlar(AppMgr.frmYapiElemanlari))
+        ' 1 / (0,13 + 0,02 + 0,08/0,04 + 0,01 + 0,04)
+        Assert.Equal("0,455", AppMgr.frmYapiElemanlari.tbUDegeri.Text)
+    End Sub
+
+    <Fact>
     Public Sub Yukari_asagi_ve_sil()
         Assert.Empty(KutulariYanitla(DialogResult.OK, Sub()
                                                           DisDuvar()
@@ -199,7 +229,6 @@ Public Class YapiElemanlariTests
                                                            k.tbMu.Text = "10"
                                                            k.cmbYogusma.SelectedIndex = 1
                                                            k.btnOK.PerformClick()
-                                                           Etkinlestir()
                                                            ' 1 / (0,13 + 0,10/0,5 + 0,04)
                                                            Assert.Equal("2,703", frm.tbUDegeri.Text)
                                                            frm.tbAlan.Text = "3"
