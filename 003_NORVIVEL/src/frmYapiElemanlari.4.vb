@@ -1,5 +1,3 @@
-Imports System.Data.OleDb
-
 Partial Public Class frmYapiElemanlari
 
     Private Sub frmYapiElemanlari_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

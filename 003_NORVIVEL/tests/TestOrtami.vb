@@ -1,5 +1,3 @@
-Imports System.IO
-
 ' The program's module and AppMgr hold shared state and one database: the tests run one at a time.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 

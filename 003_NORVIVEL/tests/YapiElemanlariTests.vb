@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' The building element editor, driven through its own controls.
 ''' </summary>

@@ -1,5 +1,3 @@
-Imports System.IO
-
 ''' <summary>
 ''' Issue 7's jobs: the Glaser check of TopluHesap in a project's climate, the report parts it feeds and the
 ''' full report list.

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' Calls a view's protected paint and mouse handlers the way its window would.
 ''' </summary>
