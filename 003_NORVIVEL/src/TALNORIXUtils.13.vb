@@ -114,10 +114,10 @@ Partial Module TALNORIXUtils
     End Function
 
     ''' <summary>
-    ''' Appends the sections of srcDoc to dstDoc.
+    ''' Appends the sections of srcDoc to dstDoc, keeping their formatting.
     ''' </summary>
     Sub AppendDocument(ByVal dstDoc As Aspose.Words.Document, ByVal srcDoc As Aspose.Words.Document)
-        dstDoc.AppendSections(srcDoc)
+        dstDoc.AppendDocument(srcDoc, Aspose.Words.ImportFormatMode.KeepSourceFormatting)
     End Sub
 
 End Module

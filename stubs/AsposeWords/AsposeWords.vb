@@ -34,6 +34,10 @@ Namespace Global.Aspose.Words
         [Single]
     End Enum
 
+    Public Enum ImportFormatMode
+        KeepSourceFormatting
+    End Enum
+
     Public Class ConvertUtil
         Public Shared Function InchToPoint(inches As Double) As Double
             Return inches * 72
@@ -81,10 +85,10 @@ Namespace Global.Aspose.Words
             End Using
         End Sub
 
-        ''' <summary>Appends copies of src's sections after this document's own.</summary>
-        Friend Sub AppendSections(src As Document)
+        ''' <summary>Appends copies of srcDoc's sections after this document's own; they keep their formatting.</summary>
+        Public Sub AppendDocument(srcDoc As Document, importFormatMode As ImportFormatMode)
             Dim buffer As New IO.MemoryStream
-            Xhtml.Write(src, buffer, "")
+            Xhtml.Write(srcDoc, buffer, "")
             buffer.Position = 0
             Dim copy As New Document
             copy.SectionList.Clear()
