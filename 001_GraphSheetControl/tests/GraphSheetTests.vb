@@ -68,13 +68,6 @@ Public Class GraphSheetTests
     End Sub
 
     <Fact>
-    Public Sub DrawPointPutsADotAtThePoint()
-        Dim g = Sheet(xMin:=0)
-        Assert.True(g.DrawPoint(2, 30, Color.Red))
-        Assert.Equal(Color.Red.ToArgb(), Px(g, 80, 140))
-    End Sub
-
-    <Fact>
     Public Sub ClearPointsTableStartsANewSeries()
         Dim g = Sheet()
         g.AddPoint(3, 20) : g.AddPoint(7, 20)

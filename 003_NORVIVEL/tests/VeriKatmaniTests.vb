@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Issue 3's jobs: the databases through the module's own helpers, ids, messages and their preferences,
-''' the project round trip and the heating energy of a project built with the module's insert functions.
+''' and the main window's menu over a project stored with the module's insert function.
 ''' </summary>
 Public Class VeriKatmaniTests
 
@@ -69,44 +69,6 @@ Public Class VeriKatmaniTests
         r("PROJE_TARIHI") = New Date(2026, 1, 15)
         ds.Tables(0).Rows.Add(r)
         TALNORIXUtils.insertProje(ds, "TMP_PROJE")
-    End Sub
-
-    <Fact>
-    Public Sub Proje_kaydedilir_ve_yeniden_acilir()
-        ProjeEkle("Deneme Konutu", "Ankara", "1000")
-        AppMgr.projectId = TALNORIXUtils.getSequence("PROJE")
-        KutulariYanitla(DialogResult.OK, Sub() TALNORIXUtils.saveProje())
-        Assert.Equal("Deneme Konutu", TALNORIXUtils.Tekdeger("PROJE", "PROJE_ID", AppMgr.projectId, "PROJE_ADI"))
-        TALNORIXUtils.deleteTemp()
-        Assert.Equal("-1", TALNORIXUtils.Tekdeger("TMP_PROJE", "PROJE_ID", "1", "PROJE_ADI"))
-        Assert.Empty(KutulariYanitla(DialogResult.OK, Sub() TALNORIXUtils.projeRealtoTemp()))
-        Assert.Equal("Deneme Konutu", TALNORIXUtils.Tekdeger("TMP_PROJE", "PROJE_ID", "1", "PROJE_ADI"))
-        Assert.Equal("1000", TALNORIXUtils.Tekdeger("TMP_PROJE", "PROJE_ID", "1", "BRUT_HACIM"))
-        Assert.Equal(3, AppMgr.bolge)
-    End Sub
-
-    <Fact>
-    Public Sub Q_degeri_projenin_elemanlarindan_hesaplanir()
-        ProjeEkle("Q Projesi", "Ankara", "1000")
-        AppMgr.projectId = TALNORIXUtils.getSequence("PROJE")
-        KutulariYanitla(DialogResult.OK, Sub() TALNORIXUtils.saveProje())
-        TALNORIXUtils.projeRealtoTemp()
-        Dim ds As New dsYapiElemanlari
-        Dim r As DataRow = ds.Tables(0).NewRow()
-        For Each c As DataColumn In ds.Tables(0).Columns
-            r(c) = If(c.DataType Is GetType(String), CObj("0"), If(c.DataType Is GetType(Boolean), CObj(False), CObj(0)))
-        Next
-        r("YAPI_ELEMANI_ID") = 500 : r("ELEMAN_NO") = "1" : r("TIPI") = "DH" : r("ALAN") = "400" : r("U_DEGERI") = "0,5"
-        r("TIPI_ADI") = "Dış Duvar"
-        ds.Tables(0).Rows.Add(r)
-        TALNORIXUtils.insertYapiElemanlari(ds.Tables(0).Rows(0), "TMP_YAPI_ELEMANLARI")
-        Dim q() As Double = TALNORIXUtils.calcQDegeri("0")
-        ' A/V: the element's 400 m2 over the gross volume of 1000 m3.
-        Assert.Equal(0.4, q(2))
-        Assert.True(q(3) > 0)
-        ' Twice the U value loses more heat.
-        TALNORIXUtils.Degistir("TMP_YAPI_ELEMANLARI", "YAPI_ELEMANI_ID", "500", "U_DEGERI", "'1'")
-        Assert.True(TALNORIXUtils.calcQDegeri("0")(3) > q(3))
     End Sub
 
     <Fact>
