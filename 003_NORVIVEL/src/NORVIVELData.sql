@@ -133,6 +133,7 @@ INSERT INTO MESAJ VALUES
 (19, 1, 'Silinecek kayıt seçilmedi', 'Lütfen önce listeden silinecek kaydı seçiniz.', 1, 0),
 (7, 2, 'Yapı arşivi: eleman arşive eklendi', 'Yapı elemanı arşive eklendi.', 1, 0),
 (27, 3, 'Proje: farklı kaydet onayı', 'Proje "{0}" adıyla yeni bir proje olarak kaydedilecek. Devam etmek istiyor musunuz?', 1, 1),
+(28, 3, 'Proje: kaydedilmemiş değişiklikler', '"{0}" projesinde kaydedilmemiş değişiklikler var. Önce kaydetmek istiyor musunuz?', 1, 1),
 (13, 4, 'Uyarı tercihleri kaydedildi', 'Uyarı tercihleriniz kaydedildi.', 1, 0);
 
 -- Order of the element types in the lists and reports (one row per type code).

@@ -77,6 +77,24 @@ Public Class frmMain
     End Sub
 
     ''' <summary>
+    ''' Save As is a dialog of the open project: no other command runs while it is open.
+    ''' </summary>
+    Private Sub farkliKaydet()
+        AppMgr.frmSaveAs = New frmSaveAs
+        AppMgr.frmSaveAs.ShowDialog(Me)
+        AppMgr.frmSaveAs.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Before the open project is left: asks whether to save its unsaved changes; Yes saves it as Kaydet does.
+    ''' </summary>
+    Private Sub degisiklikleriSor()
+        If TALNORIXUtils.KayitDegistimi() AndAlso mesajVer("28", True, False, AppMgr.projeAdi) = 1 Then
+            mnuKaydet_Click(mnuKaydet, EventArgs.Empty)
+        End If
+    End Sub
+
+    ''' <summary>
     ''' Runs a project command on a worker thread while progresbar shows its progress.
     ''' </summary>
     Private Sub ilerleyerekCalistir(ByVal yazi As String, ByVal islem As Threading.ThreadStart)
@@ -112,13 +130,14 @@ Public Class frmMain
     End Sub
 
     Private Sub mnuProjeAc_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuProjeAc.Click
+        degisiklikleriSor()
         formAc(AppMgr.frmProjeList)
     End Sub
 
     Private Sub mnuKaydet_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuKaydet.Click
         ' A project that was never saved has no id of its own yet: it gets one through Save As.
         If AppMgr.projectId = "0" Then
-            formAc(AppMgr.frmSaveAs)
+            farkliKaydet()
         Else
             ilerleyerekCalistir("Proje kaydediliyor", AddressOf TALNORIXUtils.saveProje)
             TALNORIXUtils.KayitDegisti_reset()
@@ -126,10 +145,11 @@ Public Class frmMain
     End Sub
 
     Private Sub mnuFarkliKaydet_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuFarkliKaydet.Click
-        formAc(AppMgr.frmSaveAs)
+        farkliKaydet()
     End Sub
 
     Private Sub mnuProjeKapat_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuProjeKapat.Click
+        degisiklikleriSor()
         TALNORIXUtils.closeAllForms()
         TALNORIXUtils.deleteTemp()
         AppMgr.projectId = "0"
@@ -139,6 +159,10 @@ Public Class frmMain
 
     Private Sub mnuCikis_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCikis.Click
         Me.Close()
+    End Sub
+
+    Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        degisiklikleriSor()
     End Sub
 
     Private Sub mnuYeniYapiElemani_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuYeniYapiElemani.Click
@@ -169,6 +193,8 @@ Public Class frmMain
     End Sub
 
     Private Sub mnuQDegeri_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuQDegeri.Click
+        ' The window computes in its Load: a new one shows the project as it is now.
+        If AppMgr.frmQDegeri IsNot Nothing Then AppMgr.frmQDegeri.Close()
         formAc(AppMgr.frmQDegeri)
     End Sub
 

@@ -8,7 +8,7 @@ Public Class ProjeTests
         VeritabaniYenile()
     End Sub
 
-    Private Shared Sub ProjeGir()
+    Friend Shared Sub ProjeGir()
         Dim frm As New frmProje
         frm.Show()
         frm.tbProjeAdi.Text = "Konut A" : frm.cmbIl.SelectedItem = "Ankara"
@@ -27,7 +27,7 @@ Public Class ProjeTests
         frm.btnOK.PerformClick()
     End Sub
 
-    Private Shared Sub KapiGir()
+    Friend Shared Sub KapiGir()
         Dim frm As New frmKapi
         frm.Show()
         frm.cmbKapiTipi.SelectedIndex = 1

@@ -54,6 +54,28 @@ Public Module TestOrtami
         Return metinler
     End Function
 
+    ''' <summary>
+    ''' Runs islem while a timer waits for a form of type T and runs cevap on it once.
+    ''' </summary>
+    Public Sub FormaYanit(Of T As Form)(ByVal cevap As Action(Of T), ByVal islem As Action)
+        Dim zamanlayici As New Timer With {.Interval = 50}
+        AddHandler zamanlayici.Tick, Sub()
+                                         Dim bulunan As T = Nothing
+                                         For Each f As Form In Application.OpenForms
+                                             If TypeOf f Is T AndAlso f.Visible Then bulunan = DirectCast(f, T)
+                                         Next
+                                         If bulunan Is Nothing Then Return
+                                         zamanlayici.Stop()
+                                         cevap(bulunan)
+                                     End Sub
+        zamanlayici.Start()
+        Try
+            islem()
+        Finally
+            zamanlayici.Stop()
+        End Try
+    End Sub
+
     Private Function MesajMetni(ByVal f As Form) As String
         Dim alan = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         Return If(alan Is Nothing, f.Text, CStr(alan.GetValue(f)))

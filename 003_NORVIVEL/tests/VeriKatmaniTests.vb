@@ -74,15 +74,13 @@ Public Class VeriKatmaniTests
     <Fact>
     Public Sub Ana_pencere_menusu_formlari_acar_proje_kapatinca_kapanir()
         ProjeEkle("Menü Projesi", "Ankara", "1000")
-        ' A new project has no id of its own yet, so Kaydet asks for a name.
-        AppMgr.projectId = "0"
         Dim onceki As frmMain = AppMgr.frmMain
         Dim ana As New frmMain(New String() {})
         AppMgr.frmMain = ana
         ana.Show()
         Dim acilanlar As New Dictionary(Of ToolStripMenuItem, Func(Of Form)) From {
             {ana.mnuYeniProje, Function() AppMgr.frmProje}, {ana.mnuProjeAc, Function() AppMgr.frmProjeList},
-            {ana.mnuKaydet, Function() AppMgr.frmSaveAs}, {ana.mnuYeniYapiElemani, Function() AppMgr.frmYapiElemanlari},
+            {ana.mnuYeniYapiElemani, Function() AppMgr.frmYapiElemanlari},
             {ana.mnuYapiElemanlariList, Function() AppMgr.frmYapiElemanlariList}, {ana.mnuPencere, Function() AppMgr.frmPencere},
             {ana.mnuKapi, Function() AppMgr.frmKapi}, {ana.mnuDogalHavalandirma, Function() AppMgr.frmDogalHavalandirma},
             {ana.mnuMekanikHavalandirma, Function() AppMgr.frmMekanikHavalandirma}, {ana.mnuQDegeri, Function() AppMgr.frmQDegeri},

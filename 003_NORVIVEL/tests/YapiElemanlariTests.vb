@@ -73,28 +73,6 @@ Public Class YapiElemanlariTests
         liste.btnYapiElemanlarinaGit.PerformClick()
     End Sub
 
-    ''' <summary>
-    ''' Runs islem while a timer waits for a form of type T and runs cevap on it once.
-    ''' </summary>
-    Private Sub FormaYanit(Of T As Form)(ByVal cevap As Action(Of T), ByVal islem As Action)
-        Dim zamanlayici As New Timer With {.Interval = 50}
-        AddHandler zamanlayici.Tick, Sub()
-                                         Dim bulunan As T = Nothing
-                                         For Each f As Form In Application.OpenForms
-                                             If TypeOf f Is T AndAlso f.Visible Then bulunan = DirectCast(f, T)
-                                         Next
-                                         If bulunan Is Nothing Then Return
-                                         zamanlayici.Stop()
-                                         cevap(bulunan)
-                                     End Sub
-        zamanlayici.Start()
-        Try
-            islem()
-        Finally
-            zamanlayici.Stop()
-        End Try
-    End Sub
-
     <Fact>
     Public Sub Duvarin_U_degeri_ve_kesiti()
         Assert.Empty(KutulariYanitla(DialogResult.OK, AddressOf DisDuvar))
