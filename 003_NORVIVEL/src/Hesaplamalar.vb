@@ -168,7 +168,7 @@ Public Class Hesaplamalar
         Dim m As New Miktar
         m.Yogusma = Hesapla(k, Sayi(el("YOGUS_IC_SICAKLIK")), Sayi(el("YOGUS_IC_NEM")), Sayi(el("YOGUS_DIS_SICAKLIK")), Sayi(el("YOGUS_DIS_NEM")))
         m.Buharlasma = Hesapla(k, Sayi(el("BUHAR_IC_SICAKLIK")), Sayi(el("BUHAR_IC_NEM")), Sayi(el("BUHAR_DIS_SICAKLIK")), Sayi(el("BUHAR_DIS_NEM")))
-        m.UcDerece = Sayi(el("ALPHA_I")) * TALNORIXUtils.calcQ(Sayi(el("YOGUS_IC_SICAKLIK")), Sayi(el("YOGUS_DIS_SICAKLIK")), Sayi(el("U_DEGERI"))) <= 3
+        m.UcDerece = m.Yogusma.Sicaklik(0) - m.Yogusma.Sicaklik(1) <= 3
         m.Sinir = 1.0
         Dim y As Profil = m.Yogusma, b As Profil = m.Buharlasma
         If y.Duzlem.Count = 0 Then

@@ -36,6 +36,16 @@ Public Class frmMekanikHavalandirma
         tbHacim.Text = TALNORIXUtils.noktaToVirgul(AppMgr.brutHacim)
         cmbKonum.SelectedIndex = 0
         cmbAcikYuzey.SelectedIndex = 0
+        ' The ventilation stored before comes back; n50 is not among the columns insertHavalandirma writes.
+        Dim dt As DataTable = TALNORIXUtils.TabloGetirInt("TMP_HAVALANDIRMA", "TIPI", "'M'", "")
+        If dt.Rows.Count = 0 Then Exit Sub
+        With dt.Rows(0)
+            tbHacim.Text = .Item("HACIM").ToString : tbGiris.Text = .Item("HAVA_GIRIS").ToString : tbCikis.Text = .Item("HAVA_CIKIS").ToString
+            cmbKonum.Text = .Item("BINA_KONUMU").ToString : cmbAcikYuzey.Text = .Item("ACIK_YUZEY").ToString
+            chkGeriKazanim.Checked = .Item("GERI_KAZANIM").ToString = "1" : tbVerim.Text = .Item("ISI_KAZANIM_VERIMI").ToString
+            chkFanAralikli.Checked = .Item("FAN_ARALIKLI").ToString = "1" : tbZamanOrani.Text = .Item("ZAMAN_ORANI").ToString
+            tbFansizDebi.Text = .Item("FANSIZ_DEBI").ToString : tbIsiKaybi.Text = .Item("ISI_KAYBI").ToString
+        End With
     End Sub
 
     ''' <summary>

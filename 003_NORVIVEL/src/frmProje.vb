@@ -5,7 +5,7 @@
 Public Class frmProje
     Inherits System.Windows.Forms.Form
 
-    Friend tbProjeAdi, tbBinaAdi, tbSahibi, tbAdaParsel, tbSokakNo, tbSemt, tbIlce, tbBrutHacim, tbIcSicaklik As TextBox
+    Friend tbProjeAdi, tbBinaAdi, tbSahibi, tbAdaParsel, tbSokakNo, tbSemt, tbIlce, tbBrutHacim, tbIcSicaklik, tbKatAdedi As TextBox
     Friend tbAdiSoyadi, tbMeslegi, tbSicilNo, tbKurulusu, tbAdres1, tbAdres2, tbTelefon, tbFaks, tbEPosta, tbWebAdresi As TextBox
     Friend cmbIl, cmbTavan, cmbBinaTipi, cmbYakit, cmbHavalandirma As ComboBox
     Friend dtpTarih As New DateTimePicker With {.Format = DateTimePickerFormat.Short}
@@ -16,9 +16,9 @@ Public Class frmProje
 
     Public Sub New()
         Dim sol() As String = {"Proje Adı", "Bina Adı", "Bina Sahibi", "Ada / Parsel", "Sokak / No", "Semt", "İlçe", "İl", "Brüt Hacim (m³)", "İç Sıcaklık (°C)", "Tavan Yüksekliği", "Bina Tipi", "Yakıt", "Havalandırma", "Proje Tarihi"}
-        Dim sag() As String = {"Hazırlayan", "Mesleği", "Sicil No", "Kuruluşu", "Adres", "", "Telefon", "Faks", "E-Posta", "Web Adresi"}
+        Dim sag() As String = {"Hazırlayan", "Mesleği", "Sicil No", "Kuruluşu", "Adres", "", "Telefon", "Faks", "E-Posta", "Web Adresi", "Kat Adedi"}
         Dim kutular As New List(Of Control)
-        For i As Integer = 0 To 24
+        For i As Integer = 0 To 25
             kutular.Add(New TextBox)
         Next
         kutular(7) = New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList}
@@ -26,7 +26,7 @@ Public Class frmProje
             kutular(i) = New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList}
         Next
         kutular(14) = dtpTarih
-        For i As Integer = 0 To 24
+        For i As Integer = 0 To 25
             If i < 15 Then alanEkle(Me, sol(i), kutular(i), 0, i) Else alanEkle(Me, sag(i - 15), kutular(i), 1, i - 15)
         Next
         tbProjeAdi = kutular(0) : tbBinaAdi = kutular(1) : tbSahibi = kutular(2) : tbAdaParsel = kutular(3)
@@ -35,7 +35,7 @@ Public Class frmProje
         cmbYakit = kutular(12) : cmbHavalandirma = kutular(13)
         tbAdiSoyadi = kutular(15) : tbMeslegi = kutular(16) : tbSicilNo = kutular(17) : tbKurulusu = kutular(18)
         tbAdres1 = kutular(19) : tbAdres2 = kutular(20) : tbTelefon = kutular(21) : tbFaks = kutular(22)
-        tbEPosta = kutular(23) : tbWebAdresi = kutular(24)
+        tbEPosta = kutular(23) : tbWebAdresi = kutular(24) : tbKatAdedi = kutular(25)
         ' The codes stored are the item's position + 1 (TAVAN 1: kWh/m², 2: kWh/m³; YAKIT_KODU; HAVALANDIRMA_TIPI).
         cmbTavan.Items.AddRange(New String() {"< 2,6 m", "> 2,6 m"})
         cmbYakit.Items.AddRange(New String() {"Doğalgaz", "Kömür", "Fuel Oil"})
@@ -75,7 +75,7 @@ Public Class frmProje
         r.IC_BAGIL_NEM = CInt(TALNORIXUtils.TekdegerMain("BINA_TIPLERI", "BINA_TIPI_ID", CStr(r.BINA_TIPI), "BAGIL_NEM"))
         r.IC_ISI_KAZANCI = CInt(TALNORIXUtils.TekdegerMain("BINA_TIPLERI", "BINA_TIPI_ID", CStr(r.BINA_TIPI), "IC_KAZANC"))
         r.PROJE_TARIHI = dtpTarih.Value.Date
-        r.KAT_ADEDI = ""
+        r.KAT_ADEDI = tbKatAdedi.Text
         r.ADI_SOYADI = tbAdiSoyadi.Text : r.MESLEGI = tbMeslegi.Text : r.SICIL_NO = tbSicilNo.Text
         r.KURULUSU = tbKurulusu.Text : r.ADRES_SATIR1 = tbAdres1.Text : r.ADRES_SATIR2 = tbAdres2.Text
         r.TELEFON = tbTelefon.Text : r.FAKS = tbFaks.Text : r.E_POSTA = tbEPosta.Text : r.WEB_ADRESI = tbWebAdresi.Text
@@ -89,6 +89,10 @@ Public Class frmProje
         AppMgr.bBagilIc = r.IC_BAGIL_NEM
         AppMgr.camalama_kucukmu = CBool(TALNORIXUtils.Tekdeger("TMP_PROJE", "PROJE_ID", "1", "CAMLAMA_KUCUKMU"))
         TALNORIXUtils.DissicaklikDoldur()
+        ' Natural ventilation is stored with the project, with the Hv insertProje reckons: calcQDegeri reads it there.
+        If r.HAVALANDIRMA_TIPI = "1" Then
+            frmDogalHavalandirma.kaydet("TIPI", "D", "HACIM", r.BRUT_HACIM, "HAVA_DEGISIM_SAYISI", "0,8", "ISI_KAYBI", TALNORIXUtils.noktaToVirgul(CStr(Math.Round(AppMgr.ozgulIsiKaybi, 2))))
+        End If
         TALNORIXUtils.KayitDegisti()
         Me.Close()
     End Sub

@@ -13,6 +13,7 @@ Public Class ProjeTests
         frm.Show()
         frm.tbProjeAdi.Text = "Konut A" : frm.cmbIl.SelectedItem = "Ankara"
         frm.tbBrutHacim.Text = "1000" : frm.tbIcSicaklik.Text = "22" : frm.cmbTavan.SelectedIndex = 1
+        frm.tbKatAdedi.Text = "4"
         frm.btnOK.PerformClick()
     End Sub
 
@@ -55,6 +56,21 @@ Public Class ProjeTests
         ' A/V: the door's 10 m² over 1000 m³; below 0,2 the limit of region 3 (Ankara) in kWh/m³ is flat.
         Assert.Equal(0.01, q(2))
         Assert.Equal(16.6, q(1))
+    End Sub
+
+    <Fact>
+    Public Sub Yeni_projenin_dogal_havalandirmasi_Q_ya_girer()
+        Dim frm As New frmProje
+        frm.Show()
+        frm.tbProjeAdi.Text = "Bursa Evi" : frm.cmbIl.SelectedItem = "Bursa" : frm.tbBrutHacim.Text = "300"
+        frm.btnOK.PerformClick()
+        Dim pencere As New frmPencere
+        pencere.Show()
+        pencere.tbUDegeri.Text = "3" : pencere.cmbGecirme.SelectedIndex = 0 : pencere.tbYonAlan(0).Text = "5"
+        pencere.btnOK.PerformClick()
+        ' Hv = 0,264 · 300 m³, beside the window's 5 · 3 W/K.
+        Assert.Equal("79,2", TALNORIXUtils.Tekdeger("TMP_HAVALANDIRMA", "TIPI", "'D'", "ISI_KAYBI"))
+        Assert.Equal(27.78, TALNORIXUtils.calcQDegeri("0")(0))
     End Sub
 
     <Fact>
@@ -112,6 +128,7 @@ Public Class ProjeTests
         liste.viewProje.Items(0).Selected = True
         liste.btnAc.PerformClick()
         Assert.Equal("Konut A", TALNORIXUtils.Tekdeger("TMP_PROJE", "PROJE_ID", "1", "PROJE_ADI"))
+        Assert.Equal("4", TALNORIXUtils.Tekdeger("TMP_PROJE", "PROJE_ID", "1", "KAT_ADEDI"))
         Assert.Equal(once, tablolar.Select(AddressOf Satirlar).ToList)
         Assert.NotEmpty(once(1))
 
@@ -140,6 +157,11 @@ Public Class ProjeTests
         ' Unshielded, several open facades: e = 0,1, f = 15. V̇x = 2000·0,1 / (1 + 150·(100/2000)²) = 145,45;
         ' V̇ = 500·(1 − 0,6) + 145,45 = 345,45 m³/h; Hv = 0,33 · 345,45 = 114 W/K. It replaces the natural one.
         Assert.Equal({"M|114"}, TALNORIXUtils.TabloGetirInt("TMP_HAVALANDIRMA", "", "", "").Rows.Cast(Of DataRow).Select(Function(r) r("TIPI") & "|" & r("ISI_KAYBI")))
+        ' Opened again, the form shows what was stored (n50 is not stored).
+        mekanik = New frmMekanikHavalandirma
+        mekanik.Show()
+        Assert.Equal({"400", "500", "Korunmasız", "True", "60", "114"}, {mekanik.tbGiris.Text, mekanik.tbCikis.Text, mekanik.cmbKonum.Text, CStr(mekanik.chkGeriKazanim.Checked), mekanik.tbVerim.Text, mekanik.tbIsiKaybi.Text})
+        mekanik.Close()
     End Sub
 
     <Fact>

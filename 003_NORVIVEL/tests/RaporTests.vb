@@ -67,6 +67,13 @@ Public Class RaporTests
     <Fact>
     Public Sub Kimlik_belgesi_Q_degerlerini_alani_ve_sinifi_yazar()
         ProjeKur()
+        ' Mechanical ventilation with heat recovery in a sheltered single-facade building: Hv 1,98 W/K.
+        Dim mekanik As New frmMekanikHavalandirma
+        mekanik.Show()
+        mekanik.tbGiris.Text = "10" : mekanik.tbCikis.Text = "10" : mekanik.tbN50.Text = "0,5"
+        mekanik.cmbKonum.SelectedIndex = 2 : mekanik.cmbAcikYuzey.SelectedIndex = 1
+        mekanik.chkGeriKazanim.Checked = True : mekanik.tbVerim.Text = "90"
+        mekanik.btnOK.PerformClick()
         Dim q() As Double = TALNORIXUtils.calcQDegeri("0")
         Dim belge As XElement = Oku(TALNORIXUtils.rptIsiIhtiyaciKimlikBelgesi())
         Assert.Contains("Proje: Konut A", Paragraflar(belge))
@@ -74,7 +81,7 @@ Public Class RaporTests
         ' High ceilings: the kWh/m³ column holds the values, the other one dashes.
         Assert.Equal({"Hesaplanan, Qyıl", TALNORIXUtils.noktaToVirgul(q(0)), "----"}, Satir(belge, "Hesaplanan, Qyıl"))
         Assert.Equal({"Sınır değer, Q'", TALNORIXUtils.noktaToVirgul(q(1)), "----"}, Satir(belge, "Sınır değer, Q'"))
-        ' Q / Q' = 23,8 / 24,14 = 0,99.
+        ' Q / Q' = 23,95 / 24,14 = 0,99.
         Assert.Equal({"0,90 ≤ Q / Q' < 1,00", "X"}, Satir(belge, "0,90 ≤ Q / Q' < 1,00"))
         Assert.Equal("", Satir(belge, "Q / Q' < 0,80")(1))
     End Sub
@@ -90,8 +97,10 @@ Public Class RaporTests
         Assert.Contains("Proje: Konut A", Paragraflar(belge))
         Assert.Contains("Q = " & frm.lblQDegeri.Text & " kWh / m³", Paragraflar(belge))
         Assert.Contains("Q' = " & frm.lblQPrime.Text & " kWh / m³", Paragraflar(belge))
-        ' January: H = 400·0,5 + 100·2,4 + 10·5,5 = 495 W/K, Ti − Td = 22 − (−0,3), and their product.
-        Assert.Equal({"Ocak", "495", "22,3", "11.038"}, Satir(belge, "Ocak").Take(4))
+        ' January: H = 400·0,5 + 100·2,4 + 10·5,5 + 0,264·1000 = 759 W/K, Ti − Td = 22 − (−0,3), and their product.
+        Assert.Equal({"Ocak", "759", "22,3", "16.926"}, Satir(belge, "Ocak").Take(4))
+        ' A new project takes the program's default: its glazing is small, no special case 2.
+        Assert.DoesNotContain("TS 825 Özel durum 2'ye uygundur.", Paragraflar(belge))
         ' The header's merged cells span their rows and columns.
         Assert.Equal("4", CStr(Hucre(belge, "Aylar").Attribute("rowspan")))
         Assert.Equal("3", CStr(Hucre(belge, "Isı Kaybı").Attribute("colspan")))
@@ -159,7 +168,7 @@ Public Class RaporTests
         Assert.Contains("Konut", sayfalar(0))
         Assert.Contains(TALNORIXUtils.noktaToVirgul(q(0)), sayfalar(0))
         Assert.Contains(TALNORIXUtils.noktaToVirgul(q(1)), sayfalar(0))
-        Assert.Contains("11.038", sayfalar(1))
+        Assert.Contains("16.926", sayfalar(1))
         Assert.Contains("PENCERE", sayfalar(2))
         Assert.Contains("60", sayfalar(2))
     End Sub

@@ -23,9 +23,9 @@ Public Class YogusmaTests
 
     ''' <summary>
     ''' An outer wall stored as the module's import does, with the editor's condensation defaults: plaster
-    ''' 2 cm, brick 19 cm, EPS 5 cm and, with folyo, a polyethylene foil of Sd 20 m outside.
+    ''' 2 cm, brick 19 cm, EPS eps cm and, with folyo, a polyethylene foil of Sd 20 m outside.
     ''' </summary>
-    Private Shared Function Duvar(ByVal no As String, ByVal folyo As Boolean) As String
+    Private Shared Function Duvar(ByVal no As String, ByVal folyo As Boolean, Optional ByVal eps As String = "5") As String
         Dim id As String = TALNORIXUtils.getSequence("TMP_YAPI_ELEMANLARI")
         Dim ds As New dsYapiElemanlari
         Dim r As DataRow = ds.Tables(0).NewRow()
@@ -42,7 +42,7 @@ Public Class YogusmaTests
         ds.Tables(0).Rows.Add(r)
         TALNORIXUtils.insertYapiElemanlari(ds.Tables(0).Rows(0), "TMP_YAPI_ELEMANLARI")
         Dim katmanlar As New List(Of String()) From {New String() {"2", "Kireç-çimento harcı", "2", "1,00", "20"},
-            New String() {"21", "Düşey delikli tuğla", "19", "0,45", "5"}, New String() {"31", "EPS", "5", "0,040", "20"}}
+            New String() {"21", "Düşey delikli tuğla", "19", "0,45", "5"}, New String() {"31", "EPS", eps, "0,040", "20"}}
         If folyo Then katmanlar.Add(New String() {"0", "Polietilen folyo", "0,02", "0,33", "100000"})
         For i As Integer = 0 To katmanlar.Count - 1
             Dim b As New dsYapiBilesenleri
@@ -104,6 +104,16 @@ Public Class YogusmaTests
         Next
         ' 1 / (0,25 + 0,02/1 + 0,19/0,45 + 0,05/0,04 + 0,0002/0,33 + 0,04)
         Assert.Equal("0.504", TALNORIXUtils.Tekdeger("TMP_YAPI_ELEMANLARI", "YAPI_ELEMANI_ID", id, "YOGUS_U_DEGERI"))
+    End Sub
+
+    <Fact>
+    Public Sub Uc_derece_siniri_profilin_ic_yuzey_sicakligiyla()
+        ' 20 °C inside, −10 °C outside, Rsi 0,25: with EPS 7 cm the inner surface is 3,02 K colder than the room,
+        ' with 8 cm 2,75 K.
+        Dim yedi As String = Duvar("1", False, "7"), sekiz As String = Duvar("2", False, "8")
+        Call New Hesaplamalar().TopluHesap("")
+        Assert.Equal("False", TALNORIXUtils.Tekdeger("TMP_YAPI_ELEMANLARI", "YAPI_ELEMANI_ID", yedi, "UC_DERECE"))
+        Assert.Equal("True", TALNORIXUtils.Tekdeger("TMP_YAPI_ELEMANLARI", "YAPI_ELEMANI_ID", sekiz, "UC_DERECE"))
     End Sub
 
     <Fact>
