@@ -3,47 +3,6 @@
 ''' the boxes of the other entry forms (windows, doors, ventilation) the same way.
 ''' </summary>
 Public Class frmProje
-    Inherits System.Windows.Forms.Form
-
-    Friend tbProjeAdi, tbBinaAdi, tbSahibi, tbAdaParsel, tbSokakNo, tbSemt, tbIlce, tbBrutHacim, tbIcSicaklik, tbKatAdedi As TextBox
-    Friend tbAdiSoyadi, tbMeslegi, tbSicilNo, tbKurulusu, tbAdres1, tbAdres2, tbTelefon, tbFaks, tbEPosta, tbWebAdresi As TextBox
-    Friend cmbIl, cmbTavan, cmbBinaTipi, cmbYakit, cmbHavalandirma As ComboBox
-    Friend dtpTarih As New DateTimePicker With {.Format = DateTimePickerFormat.Short}
-    Friend ErrorProvider1 As New ErrorProvider
-    Friend pnlFooter As Panel
-    Friend WithEvents btnOK As New Button
-    Friend WithEvents btnCancel As New Button
-
-    Public Sub New()
-        Dim sol() As String = {"Proje Adı", "Bina Adı", "Bina Sahibi", "Ada / Parsel", "Sokak / No", "Semt", "İlçe", "İl", "Brüt Hacim (m³)", "İç Sıcaklık (°C)", "Tavan Yüksekliği", "Bina Tipi", "Yakıt", "Havalandırma", "Proje Tarihi"}
-        Dim sag() As String = {"Hazırlayan", "Mesleği", "Sicil No", "Kuruluşu", "Adres", "", "Telefon", "Faks", "E-Posta", "Web Adresi", "Kat Adedi"}
-        Dim kutular As New List(Of Control)
-        For i As Integer = 0 To 25
-            kutular.Add(New TextBox)
-        Next
-        kutular(7) = New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList}
-        For i As Integer = 10 To 13
-            kutular(i) = New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList}
-        Next
-        kutular(14) = dtpTarih
-        For i As Integer = 0 To 25
-            If i < 15 Then alanEkle(Me, sol(i), kutular(i), 0, i) Else alanEkle(Me, sag(i - 15), kutular(i), 1, i - 15)
-        Next
-        tbProjeAdi = kutular(0) : tbBinaAdi = kutular(1) : tbSahibi = kutular(2) : tbAdaParsel = kutular(3)
-        tbSokakNo = kutular(4) : tbSemt = kutular(5) : tbIlce = kutular(6) : cmbIl = kutular(7)
-        tbBrutHacim = kutular(8) : tbIcSicaklik = kutular(9) : cmbTavan = kutular(10) : cmbBinaTipi = kutular(11)
-        cmbYakit = kutular(12) : cmbHavalandirma = kutular(13)
-        tbAdiSoyadi = kutular(15) : tbMeslegi = kutular(16) : tbSicilNo = kutular(17) : tbKurulusu = kutular(18)
-        tbAdres1 = kutular(19) : tbAdres2 = kutular(20) : tbTelefon = kutular(21) : tbFaks = kutular(22)
-        tbEPosta = kutular(23) : tbWebAdresi = kutular(24) : tbKatAdedi = kutular(25)
-        ' The codes stored are the item's position + 1 (TAVAN 1: kWh/m², 2: kWh/m³; YAKIT_KODU; HAVALANDIRMA_TIPI).
-        cmbTavan.Items.AddRange(New String() {"< 2,6 m", "> 2,6 m"})
-        cmbYakit.Items.AddRange(New String() {"Doğalgaz", "Kömür", "Fuel Oil"})
-        cmbHavalandirma.Items.AddRange(New String() {"Doğal", "Mekanik"})
-        tbIcSicaklik.Text = "19"
-        pnlFooter = altBolum(Me, btnOK, btnCancel)
-        Me.Text = "Yeni Proje"
-    End Sub
 
     Private Sub frmProje_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         pnlFooter.BackColor = AppMgr.colorFooter
@@ -69,6 +28,7 @@ Public Class frmProje
         r.ADA_PARSEL = tbAdaParsel.Text : r.SOKAK_NO = tbSokakNo.Text : r.SEMT = tbSemt.Text : r.ILCE = tbIlce.Text
         r.IL = cmbIl.Text : r.BOLGE_KODU = cmbIl.Text
         r.BRUT_HACIM = deger(tbBrutHacim) : r.IC_SICAKLIK = deger(tbIcSicaklik)
+        ' The codes stored are the item's position + 1 (TAVAN 1: kWh/m², 2: kWh/m³; YAKIT_KODU; HAVALANDIRMA_TIPI).
         r.TAVAN = CStr(cmbTavan.SelectedIndex + 1) : r.YAKIT_KODU = CStr(cmbYakit.SelectedIndex + 1)
         r.HAVALANDIRMA_TIPI = CStr(cmbHavalandirma.SelectedIndex + 1)
         r.BINA_TIPI = CInt(cmbBinaTipi.SelectedValue)
@@ -170,15 +130,17 @@ Public Class frmProje
     Friend Shared Function doluMu(ByVal ep As ErrorProvider, ByVal sayi As Boolean, ByVal ParamArray kutular() As Control) As Boolean
         doluMu = True
         For Each kutu As Control In kutular
+            Dim hata As String = ""
             If deger(kutu) = "" Then
-                ep.SetError(kutu, "Boş Bırakılamaz")
+                hata = "Boş Bırakılamaz"
             ElseIf sayi AndAlso Not IsNumeric(TALNORIXUtils.virgulToNokta(deger(kutu))) Then
-                ep.SetError(kutu, "Sayı Giriniz")
-            Else
-                Continue For
+                hata = "Sayı Giriniz"
             End If
-            ep.SetIconAlignment(kutu, ErrorIconAlignment.MiddleLeft)
-            doluMu = False
+            If hata <> "" Then
+                ep.SetError(kutu, hata)
+                ep.SetIconAlignment(kutu, ErrorIconAlignment.MiddleLeft)
+                doluMu = False
+            End If
         Next
     End Function
 
