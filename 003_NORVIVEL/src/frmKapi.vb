@@ -2,30 +2,11 @@
 ''' A new door of the open project, or the one frmYapiElemanlariList chose (blnKapiListesindenSec), in TMP_KAPI.
 ''' </summary>
 Public Class frmKapi
-    Inherits System.Windows.Forms.Form
 
-    Friend tbTipi, tbSiraNo, tbUDegeri, tbToplamAlan As New TextBox
-    Friend WithEvents cmbKapiTipi As New ComboBox
-    Friend ErrorProvider1 As New ErrorProvider
-    Friend pnlFooter As Panel
-    Friend WithEvents btnOK As New Button
-    Friend WithEvents btnCancel As New Button
     ''' <summary>
     ''' The KAPI_ID being edited; "" for a new door.
     ''' </summary>
     Private kapiId As String = ""
-
-    Public Sub New()
-        Dim etiketler() As String = {"Tipi", "Sıra No", "Kapı Tipi", "U Değeri (W/m²K)", "Toplam Alan (m²)"}
-        Dim kutular() As Control = {tbTipi, tbSiraNo, cmbKapiTipi, tbUDegeri, tbToplamAlan}
-        For i As Integer = 0 To kutular.Length - 1
-            frmProje.alanEkle(Me, etiketler(i), kutular(i), 0, i)
-        Next
-        cmbKapiTipi.Width = 300
-        cmbKapiTipi.Items.AddRange(New String() {"Ağaç - Plastik, Dış(3,5)", "Metal - Isı Yalıtımsız, Dış(5,5)", "Metal - Isı Yalıtımlı, Dış(4,0)", "Isıtılmayan İç Ortama Açılan Kapı, (2,0)"})
-        pnlFooter = frmProje.altBolum(Me, btnOK, btnCancel)
-        Me.Text = "Kapı"
-    End Sub
 
     Private Sub frmKapi_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         pnlFooter.BackColor = AppMgr.colorFooter
