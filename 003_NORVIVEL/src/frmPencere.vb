@@ -3,48 +3,32 @@
 ''' TMP_PENCERE, the area and shading of each facing in TMP_PENCERE_YON.
 ''' </summary>
 Public Class frmPencere
-    Inherits System.Windows.Forms.Form
 
-    Friend tbTipi, tbSiraNo, tbUDegeri, tbCamTipi, tbUg, tbCerceve As New TextBox
-    Friend tbToplamAlan As New TextBox With {.ReadOnly = True}
-    Friend cmbGecirme As New ComboBox
     ''' <summary>
     ''' The facings by YON_ID - 1: Güney, Kuzey, Doğu, Batı.
     ''' </summary>
     Friend tbYonAlan(3) As TextBox
     Friend cmbGolge(3) As ComboBox
-    Friend WithEvents btnTavsiye As New Button
-    Friend ErrorProvider1 As New ErrorProvider
-    Friend pnlFooter As Panel
-    Friend WithEvents btnOK As New Button
-    Friend WithEvents btnCancel As New Button
     ''' <summary>
     ''' The PENCERE_ID being edited; "" for a new window.
     ''' </summary>
     Private pencereId As String = ""
 
     Public Sub New()
-        Dim etiketler() As String = {"Tipi", "Sıra No", "U Değeri (W/m²K)", "Geçirme Faktörü (g)", "Cam Tipi", "Ug (W/m²K)", "Çerçeve", "Toplam Alan (m²)"}
-        Dim kutular() As Control = {tbTipi, tbSiraNo, tbUDegeri, cmbGecirme, tbCamTipi, tbUg, tbCerceve, tbToplamAlan}
-        For i As Integer = 0 To kutular.Length - 1
-            frmProje.alanEkle(Me, etiketler(i), kutular(i), 0, i)
-        Next
-        tbUDegeri.Width = 168
-        btnTavsiye.Text = "..." : btnTavsiye.Bounds = New Rectangle(tbUDegeri.Right + 4, tbUDegeri.Top - 2, 28, 24)
-        Me.Controls.Add(btnTavsiye)
-        cmbGecirme.Items.AddRange(New String() {"Tek Katlı Cam (0,85)", "Çok Katlı Cam (0,75)", "<2W/m2K Üniteler (0,5)"})
-        Dim yonler() As String = {"Güney", "Kuzey", "Doğu", "Batı"}
+        InitializeComponent()
+
+        ' The facings' boxes in YON_ID order; each shading starts at its first item.
+        tbYonAlan(0) = tbGuneyAlan
+        tbYonAlan(1) = tbKuzeyAlan
+        tbYonAlan(2) = tbDoguAlan
+        tbYonAlan(3) = tbBatiAlan
+        cmbGolge(0) = cmbGuneyGolge
+        cmbGolge(1) = cmbKuzeyGolge
+        cmbGolge(2) = cmbDoguGolge
+        cmbGolge(3) = cmbBatiGolge
         For i As Integer = 0 To 3
-            tbYonAlan(i) = New TextBox
-            cmbGolge(i) = New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList}
-            cmbGolge(i).Items.AddRange(New String() {"Ayrık Binalı Bölgeler (0,8)", "Ağaç Gölgelenmesi (0,6)", "Bitişik Nizam Çok Katlı Binalar (0,5)"})
             cmbGolge(i).SelectedIndex = 0
-            frmProje.alanEkle(Me, yonler(i) & " Alanı (m²)", tbYonAlan(i), 1, 2 * i)
-            frmProje.alanEkle(Me, yonler(i) & " Gölgelenme", cmbGolge(i), 1, 2 * i + 1)
-            AddHandler tbYonAlan(i).TextChanged, AddressOf yonAlan_TextChanged
         Next
-        pnlFooter = frmProje.altBolum(Me, btnOK, btnCancel)
-        Me.Text = "Pencere"
     End Sub
 
     Private Sub frmPencere_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -85,12 +69,13 @@ Public Class frmPencere
     ''' <summary>
     ''' The total area is the sum of the facings' areas; empty while one of them holds no number.
     ''' </summary>
-    Private Sub yonAlan_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub yonAlan_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbGuneyAlan.TextChanged, tbKuzeyAlan.TextChanged, tbDoguAlan.TextChanged, tbBatiAlan.TextChanged
         Dim toplam As Double = 0
         For Each tb As TextBox In tbYonAlan
-            If tb.Text.Trim = "" Then Continue For
-            If Not IsNumeric(TALNORIXUtils.virgulToNokta(tb.Text)) Then toplam = 0 : Exit For
-            toplam += CDbl(TALNORIXUtils.virgulToNokta(tb.Text))
+            If tb.Text.Trim <> "" Then
+                If Not IsNumeric(TALNORIXUtils.virgulToNokta(tb.Text)) Then toplam = 0 : Exit For
+                toplam += CDbl(TALNORIXUtils.virgulToNokta(tb.Text))
+            End If
         Next
         tbToplamAlan.Text = If(toplam > 0, TALNORIXUtils.noktaToVirgul(CStr(toplam)), "")
     End Sub
@@ -126,12 +111,13 @@ Public Class frmPencere
         TALNORIXUtils.insertPencere(r, "TMP_PENCERE")
         Dim dsYon As New dsPencereYon
         For i As Integer = 0 To 3
-            If tbYonAlan(i).Text.Trim = "" Then Continue For
-            Dim yon As dsPencereYon.PENCERE_YONRow = CType(dsYon.Tables(0).NewRow(), dsPencereYon.PENCERE_YONRow)
-            yon.PENCERE_ID = r.PENCERE_ID : yon("PROJE_ID") = 1 : yon.YON_ID = i + 1
-            yon.ALAN = frmProje.deger(tbYonAlan(i)) : yon.GOLGE_FAKTORU = frmProje.deger(cmbGolge(i))
-            dsYon.Tables(0).Rows.Add(yon)
-            TALNORIXUtils.insertPencereYon(yon, "TMP_PENCERE_YON")
+            If tbYonAlan(i).Text.Trim <> "" Then
+                Dim yon As dsPencereYon.PENCERE_YONRow = CType(dsYon.Tables(0).NewRow(), dsPencereYon.PENCERE_YONRow)
+                yon.PENCERE_ID = r.PENCERE_ID : yon("PROJE_ID") = 1 : yon.YON_ID = i + 1
+                yon.ALAN = frmProje.deger(tbYonAlan(i)) : yon.GOLGE_FAKTORU = frmProje.deger(cmbGolge(i))
+                dsYon.Tables(0).Rows.Add(yon)
+                TALNORIXUtils.insertPencereYon(yon, "TMP_PENCERE_YON")
+            End If
         Next
         TALNORIXUtils.KayitDegisti()
         Me.Close()
