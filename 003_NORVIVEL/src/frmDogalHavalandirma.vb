@@ -3,20 +3,6 @@
 ''' 0,264 · Vbrüt as insertProje and copyProje reckon it, stored in TMP_HAVALANDIRMA.
 ''' </summary>
 Public Class frmDogalHavalandirma
-    Inherits System.Windows.Forms.Form
-
-    Friend tbHacim, tbHavaDegisim, tbIsiKaybi As New TextBox With {.ReadOnly = True}
-    Friend pnlFooter As Panel
-    Friend WithEvents btnOK As New Button
-    Friend WithEvents btnCancel As New Button
-
-    Public Sub New()
-        frmProje.alanEkle(Me, "Brüt Hacim (m³)", tbHacim, 0, 0)
-        frmProje.alanEkle(Me, "Hava Değişim Sayısı (1/h)", tbHavaDegisim, 0, 1)
-        frmProje.alanEkle(Me, "Isı Kaybı Hv (W/K)", tbIsiKaybi, 0, 2)
-        pnlFooter = frmProje.altBolum(Me, btnOK, btnCancel)
-        Me.Text = "Doğal Havalandırma"
-    End Sub
 
     Private Sub frmDogalHavalandirma_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         pnlFooter.BackColor = AppMgr.colorFooter

@@ -3,33 +3,6 @@
 ''' the air tightness n50 and the building's exposure, stored in TMP_HAVALANDIRMA.
 ''' </summary>
 Public Class frmMekanikHavalandirma
-    Inherits System.Windows.Forms.Form
-
-    Friend tbHacim, tbGiris, tbCikis, tbN50, tbVerim, tbZamanOrani, tbFansizDebi As New TextBox
-    Friend tbIsiKaybi As New TextBox With {.ReadOnly = True}
-    Friend cmbKonum, cmbAcikYuzey As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList}
-    Friend chkGeriKazanim As New CheckBox With {.Text = "Var"}
-    Friend chkFanAralikli As New CheckBox With {.Text = "Evet"}
-    Friend ErrorProvider1 As New ErrorProvider
-    Friend pnlFooter As Panel
-    Friend WithEvents btnOK As New Button
-    Friend WithEvents btnCancel As New Button
-
-    Public Sub New()
-        Dim etiketler() As String = {"Hacim V (m³)", "Hava Girişi (m³/h)", "Hava Çıkışı (m³/h)", "n50 (1/h)", "Binanın Konumu", "Açık Cephe",
-                                     "Isı Geri Kazanımı", "Geri Kazanım Verimi (%)", "Fanlar Aralıklı", "Fanların Çalışma Oranı", "Fansız Debi (m³/h)", "Isı Kaybı Hv (W/K)"}
-        Dim kutular() As Control = {tbHacim, tbGiris, tbCikis, tbN50, cmbKonum, cmbAcikYuzey, chkGeriKazanim, tbVerim, chkFanAralikli, tbZamanOrani, tbFansizDebi, tbIsiKaybi}
-        For i As Integer = 0 To kutular.Length - 1
-            frmProje.alanEkle(Me, etiketler(i), kutular(i), 0, i)
-            AddHandler kutular(i).TextChanged, AddressOf hesapla
-        Next
-        AddHandler chkGeriKazanim.CheckedChanged, AddressOf hesapla
-        AddHandler chkFanAralikli.CheckedChanged, AddressOf hesapla
-        cmbKonum.Items.AddRange(New String() {"Korunmasız", "Orta Derecede Korunmuş", "Çok Korunmuş"})
-        cmbAcikYuzey.Items.AddRange(New String() {"Birden Fazla Cephe", "Tek Cephe"})
-        pnlFooter = frmProje.altBolum(Me, btnOK, btnCancel)
-        Me.Text = "Mekanik Havalandırma"
-    End Sub
 
     Private Sub frmMekanikHavalandirma_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         pnlFooter.BackColor = AppMgr.colorFooter
@@ -55,22 +28,61 @@ Public Class frmMekanikHavalandirma
     ''' the shielding coefficients e and f of the exposure. Throws where a box holds no number.
     ''' </summary>
     Private Function havaDebisi() As Double
-        Dim s As Func(Of TextBox, Double) = Function(tb) CDbl(TALNORIXUtils.virgulToNokta(tb.Text))
-        Dim e As Double = {New Double() {0.1, 0.07, 0.04}, New Double() {0.03, 0.02, 0.01}}(cmbAcikYuzey.SelectedIndex)(cmbKonum.SelectedIndex)
-        Dim f As Double = If(cmbAcikYuzey.SelectedIndex = 0, 15, 20)
-        Dim vn50 As Double = s(tbHacim) * s(tbN50)
-        Dim vx As Double = vn50 * e / (1 + f / e * ((s(tbGiris) - s(tbCikis)) / vn50) ^ 2)
-        Dim eta As Double = If(chkGeriKazanim.Checked, s(tbVerim) / 100, 0)
-        Dim beta As Double = If(chkFanAralikli.Checked, s(tbZamanOrani), 1)
-        Dim v0 As Double = If(chkFanAralikli.Checked, s(tbFansizDebi), 0)
-        Return beta * Math.Max(s(tbGiris), s(tbCikis)) * (1 - eta) + (1 - beta) * v0 + vx
+        ' e: several open facades, then one; unshielded, moderately and well shielded.
+        Dim e As Double
+        If cmbAcikYuzey.SelectedIndex = 0 Then
+            Select Case cmbKonum.SelectedIndex
+                Case 0
+                    e = 0.1
+                Case 1
+                    e = 0.07
+                Case 2
+                    e = 0.04
+                Case Else
+                    Throw New IndexOutOfRangeException
+            End Select
+        ElseIf cmbAcikYuzey.SelectedIndex = 1 Then
+            Select Case cmbKonum.SelectedIndex
+                Case 0
+                    e = 0.03
+                Case 1
+                    e = 0.02
+                Case 2
+                    e = 0.01
+                Case Else
+                    Throw New IndexOutOfRangeException
+            End Select
+        Else
+            Throw New IndexOutOfRangeException
+        End If
+        Dim f As Double = 20
+        If cmbAcikYuzey.SelectedIndex = 0 Then f = 15
+        Dim vn50 As Double = sayi(tbHacim) * sayi(tbN50)
+        Dim vx As Double = vn50 * e / (1 + f / e * ((sayi(tbGiris) - sayi(tbCikis)) / vn50) ^ 2)
+        Dim eta As Double = 0
+        If chkGeriKazanim.Checked Then eta = sayi(tbVerim) / 100
+        Dim beta As Double = 1
+        Dim v0 As Double = 0
+        If chkFanAralikli.Checked Then
+            beta = sayi(tbZamanOrani)
+            v0 = sayi(tbFansizDebi)
+        End If
+        Return beta * Math.Max(sayi(tbGiris), sayi(tbCikis)) * (1 - eta) + (1 - beta) * v0 + vx
+    End Function
+
+    ''' <summary>
+    ''' The number a box holds; throws where it holds none.
+    ''' </summary>
+    Private Function sayi(ByVal kutu As TextBox) As Double
+        Return CDbl(TALNORIXUtils.virgulToNokta(kutu.Text))
     End Function
 
     ''' <summary>
     ''' Shows Hv = 0,33 · V̇ [W/K] while the boxes hold numbers.
     ''' </summary>
-    Private Sub hesapla(ByVal sender As Object, ByVal e As System.EventArgs)
-        If sender Is tbIsiKaybi Then Exit Sub
+    Private Sub hesapla(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbHacim.TextChanged, tbGiris.TextChanged, tbCikis.TextChanged, tbN50.TextChanged, _
+            cmbKonum.TextChanged, cmbAcikYuzey.TextChanged, chkGeriKazanim.CheckedChanged, tbVerim.TextChanged, chkFanAralikli.CheckedChanged, _
+            tbZamanOrani.TextChanged, tbFansizDebi.TextChanged
         Try
             tbIsiKaybi.Text = TALNORIXUtils.noktaToVirgul(CStr(Math.Round(0.33 * havaDebisi(), 2)))
         Catch
