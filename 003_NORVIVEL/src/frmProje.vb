@@ -1,5 +1,5 @@
 ''' <summary>
-''' A new project and its data: stored in TMP_PROJE as the open project. Its shared members lay out and check
+''' A new project and its data: stored in TMP_PROJE as the open project. Its shared members read and check
 ''' the boxes of the other entry forms (windows, doors, ventilation) the same way.
 ''' </summary>
 Public Class frmProje
@@ -64,44 +64,6 @@ Public Class frmProje
     Private Sub frmProje_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         AppMgr.frmProje = Nothing
     End Sub
-
-    ''' <summary>
-    ''' Puts a caption and its box on row satir of column sutun of kap.
-    ''' </summary>
-    Friend Shared Sub alanEkle(ByVal kap As Control, ByVal etiket As String, ByVal kutu As Control, ByVal sutun As Integer, ByVal satir As Integer)
-        kap.Controls.Add(New Label With {.Text = etiket, .Location = New Point(12 + sutun * 390, 13 + satir * 28), .Size = New Size(160, 20), .Font = New Font("Arial", 9.0!, FontStyle.Bold)})
-        kutu.Location = New Point(176 + sutun * 390, 10 + satir * 28)
-        kutu.Width = 200
-        kap.Controls.Add(kutu)
-    End Sub
-
-    ''' <summary>
-    ''' Adds the footer with the save and cancel buttons below the boxes and sizes the form to fit.
-    ''' </summary>
-    Friend Shared Function altBolum(ByVal frm As Form, ByVal btnOK As Button, ByVal btnCancel As Button) As Panel
-        Dim alt As Integer = 0
-        Dim sag As Integer = 0
-        For Each c As Control In frm.Controls
-            alt = Math.Max(alt, c.Bottom)
-            sag = Math.Max(sag, c.Right)
-        Next
-        Dim pnl As New Panel With {.Dock = DockStyle.Bottom, .Height = 48}
-        frm.ClientSize = New Size(Math.Max(sag + 24, 400), alt + 14 + pnl.Height)
-        For Each b As Button In New Button() {btnOK, btnCancel}
-            b.Font = New Font("Arial", 12.0!, FontStyle.Bold)
-            b.ForeColor = Color.White
-            b.Size = New Size(112, 32)
-            pnl.Controls.Add(b)
-        Next
-        btnOK.Text = "Kaydet" : btnOK.Location = New Point(frm.ClientSize.Width - 248, 8)
-        btnCancel.Text = "Vazgeç" : btnCancel.Location = New Point(frm.ClientSize.Width - 128, 8)
-        frm.Controls.Add(pnl)
-        frm.CancelButton = btnCancel
-        frm.FormBorderStyle = FormBorderStyle.FixedSingle
-        frm.MaximizeBox = False
-        frm.StartPosition = FormStartPosition.CenterScreen
-        Return pnl
-    End Function
 
     ''' <summary>
     ''' The value a box holds, with a decimal comma as the tables store numbers; of a choice like "Tek Katlı Cam (0,85)"
