@@ -55,29 +55,30 @@ Public Class Hesaplamalar
         For Each dr As DataRow In Elemanlar(yapiElemaniId).Rows
             Dim id As Integer = CInt(dr("YAPI_ELEMANI_ID"))
             Dim k As Kesit = Katmanlar(id)
-            If k.d.Count = 0 Then Continue For
-            Dim yogusanAy As Integer = 0
-            Dim ikiDuzlem As Boolean = False
-            Komut("DELETE FROM YOGUSMA_HESAP_TABLOSU WHERE YAPI_ELEMANI_ID = ?", id)
-            ' AY 1 is September; TDisDizi starts in January, yDisBagilNemDizi in September.
-            For ay As Integer = 1 To 12
-                Dim p As Profil = Hesapla(k, Ti, yBagilIc, Sayi(TDisDizi((ay + 7) Mod 12)), Sayi(yDisBagilNemDizi(ay - 1)))
-                If p.Duzlem.Count > 0 Then yogusanAy += 1
-                If p.Duzlem.Count > 1 Then ikiDuzlem = True
-                Dim satirlar As New List(Of String)
-                Dim degerler As New List(Of Object)
-                For j As Integer = 0 To p.Sicaklik.Length - 1
-                    satirlar.Add("(?, ?, ?, ?, ?, ?)")
-                    degerler.AddRange(New Object() {id, ay, p.Doymus(j), p.Kismi(j), p.Sd(j), p.Sart(j)})
+            If k.d.Count > 0 Then
+                Dim yogusanAy As Integer = 0
+                Dim ikiDuzlem As Boolean = False
+                Komut("DELETE FROM YOGUSMA_HESAP_TABLOSU WHERE YAPI_ELEMANI_ID = ?", id)
+                ' AY 1 is September; TDisDizi starts in January, yDisBagilNemDizi in September.
+                For ay As Integer = 1 To 12
+                    Dim p As Profil = Hesapla(k, Ti, yBagilIc, Sayi(TDisDizi((ay + 7) Mod 12)), Sayi(yDisBagilNemDizi(ay - 1)))
+                    If p.Duzlem.Count > 0 Then yogusanAy += 1
+                    If p.Duzlem.Count > 1 Then ikiDuzlem = True
+                    Dim satirlar As New List(Of String)
+                    Dim degerler As New List(Of Object)
+                    For j As Integer = 0 To p.Sicaklik.Length - 1
+                        satirlar.Add("(?, ?, ?, ?, ?, ?)")
+                        degerler.AddRange(New Object() {id, ay, p.Doymus(j), p.Kismi(j), p.Sd(j), p.Sart(j)})
+                    Next
+                    Komut("INSERT INTO YOGUSMA_HESAP_TABLOSU (YAPI_ELEMANI_ID, AY, DOYMUS_BASINC, KISMI_BASINC, YUZEY_DIFIZYON, YOGUSMA_SARTI) VALUES " & _
+                          String.Join(", ", satirlar), degerler.ToArray)
                 Next
-                Komut("INSERT INTO YOGUSMA_HESAP_TABLOSU (YAPI_ELEMANI_ID, AY, DOYMUS_BASINC, KISMI_BASINC, YUZEY_DIFIZYON, YOGUSMA_SARTI) VALUES " & _
-                      String.Join(", ", satirlar), degerler.ToArray)
-            Next
-            Dim m As Miktar = Miktarlar(dr, k)
-            Komut("UPDATE TMP_YAPI_ELEMANLARI SET YOGUS_U_DEGERI = ?, YOGUSMA_KOLON1 = ?, YOGUSMA_KOLON2 = ?, UC_DERECE = ?, " & _
-                  "ANAMESAJ = ?, YOGUSAN_MALZEME = ?, LAST_UPDATE_STATU_R = ? WHERE YAPI_ELEMANI_ID = ?", _
-                  Math.Round(m.Yogusma.U, 3).ToString(Globalization.CultureInfo.InvariantCulture), yogusanAy, If(ikiDuzlem, 1, 0), _
-                  m.UcDerece, m.Mesaj, m.Malzeme, True, id)
+                Dim m As Miktar = Miktarlar(dr, k)
+                Komut("UPDATE TMP_YAPI_ELEMANLARI SET YOGUS_U_DEGERI = ?, YOGUSMA_KOLON1 = ?, YOGUSMA_KOLON2 = ?, UC_DERECE = ?, " & _
+                      "ANAMESAJ = ?, YOGUSAN_MALZEME = ?, LAST_UPDATE_STATU_R = ? WHERE YAPI_ELEMANI_ID = ?", _
+                      Math.Round(m.Yogusma.U, 3).ToString(Globalization.CultureInfo.InvariantCulture), yogusanAy, If(ikiDuzlem, 1, 0), _
+                      m.UcDerece, m.Mesaj, m.Malzeme, True, id)
+            End If
         Next
         dtTopluHesap = Elemanlar(yapiElemaniId)
         Return dtTopluHesap
@@ -136,16 +137,29 @@ Public Class Hesaplamalar
 
         ' The vapour line is the lower convex hull from (0, Pi) to (Sd total, Pe) under the saturation
         ' pressures of the boundaries between layers; a boundary it touches is a condensation plane.
-        Dim Y As Func(Of Integer, Double) = Function(j) If(j = 0, p.Pi, If(j = n + 2, p.Pe, p.Doymus(j)))
-        Dim kose As New List(Of Integer) From {0}
+        ' Y(j): the pressure of row j's point, Pi and Pe at the two ends.
+        Dim Y(n + 2) As Double
+        For j As Integer = 0 To n + 2
+            If j = 0 Then
+                Y(j) = p.Pi
+            ElseIf j = n + 2 Then
+                Y(j) = p.Pe
+            Else
+                Y(j) = p.Doymus(j)
+            End If
+        Next
+        Dim kose As New List(Of Integer)
+        kose.Add(0)
+        ' Rows 1 and n + 1, the surfaces, lie at the Sd of the air beside them and are left out.
         For j As Integer = 2 To n + 2
-            If j = n + 1 Then Continue For
-            Do While kose.Count > 1
-                Dim a As Integer = kose(kose.Count - 2), b As Integer = kose(kose.Count - 1)
-                If (p.X(b) - p.X(a)) * (Y(j) - Y(a)) - (Y(b) - Y(a)) * (p.X(j) - p.X(a)) > 0 Then Exit Do
-                kose.RemoveAt(kose.Count - 1)
-            Loop
-            kose.Add(j)
+            If j <> n + 1 Then
+                Do While kose.Count > 1
+                    Dim a As Integer = kose(kose.Count - 2), b As Integer = kose(kose.Count - 1)
+                    If (p.X(b) - p.X(a)) * (Y(j) - Y(a)) - (Y(b) - Y(a)) * (p.X(j) - p.X(a)) > 0 Then Exit Do
+                    kose.RemoveAt(kose.Count - 1)
+                Loop
+                kose.Add(j)
+            End If
         Next
         p.Duzlem = kose.GetRange(1, kose.Count - 2)
         If p.Duzlem.Count > 0 Then p.Sart(p.Duzlem(0)) = 1

@@ -24,28 +24,25 @@ Partial Module TALNORIXUtils
     ''' </summary>
     Function rptOzgulIsiKaybiHesabi() As String
         Dim doc As Aspose.Words.Document = WordBasimi.Sablon("OzgulIsiKaybi.doc")
-        Dim satirlar As New List(Of String()) From {New String() {"Yapı elemanı", "A (m²)", "U (W/m²K)", "f", "A·U·f (W/K)"}}
+        Dim satirlar As New List(Of String())
+        satirlar.Add(New String() {"Yapı elemanı", "A (m²)", "U (W/m²K)", "f", "A·U·f (W/K)"})
         Dim hi As Double = 0
-        Dim ekle = Sub(ad As String, alan As Object, u As Object, f As Double)
-                       Dim au As Double = Hesaplamalar.Sayi(alan) * Hesaplamalar.Sayi(u) * f
-                       hi += au
-                       satirlar.Add(New String() {ad, WordBasimi.Yaz(Hesaplamalar.Sayi(alan), 2), WordBasimi.Yaz(Hesaplamalar.Sayi(u), 3), WordBasimi.Yaz(f, 1), WordBasimi.Yaz(au, 2)})
-                   End Sub
         ' The losses of calcQDegeri: elements without IT and ID, halved toward unheated spaces and the
         ' ground, 0,8 under the roof; windows and doors in full.
         For Each r As DataRow In RaporElemanlari().Rows
-            If r("TIPI") = "IT" Or r("TIPI") = "ID" Then Continue For
-            Dim f As Double = 1
-            Select Case r("TIPI")
-                Case "DO", "TT", "TO", "DT" : f = 0.5
-                Case "CC" : f = 0.8
-            End Select
-            ekle(r("TIPI_ADI").ToString.Trim & " " & r("TIPI") & " - " & r("ELEMAN_NO"), r("ALAN"), r("U_DEGERI"), f)
+            If r("TIPI") <> "IT" And r("TIPI") <> "ID" Then
+                Dim f As Double = 1
+                Select Case r("TIPI")
+                    Case "DO", "TT", "TO", "DT" : f = 0.5
+                    Case "CC" : f = 0.8
+                End Select
+                hi += OzgulIsiKaybiSatiri(satirlar, r("TIPI_ADI").ToString.Trim & " " & r("TIPI") & " - " & r("ELEMAN_NO"), r("ALAN"), r("U_DEGERI"), f)
+            End If
         Next
         For Each tablo As String In New String() {"TMP_PENCERE", "TMP_KAPI"}
             For Each r As DataRow In TabloGetirInt(tablo, "PROJE_ID", "1", "SIRA_NO").Rows
                 Dim ad As String = r("TIPI").ToString.Trim
-                ekle(If(ad = "", If(tablo = "TMP_KAPI", "Kapı", "Pencere"), ad) & " " & r("SIRA_NO").ToString.Trim, r("TOPLAM_ALAN"), r("U_DEGERI"), 1)
+                hi += OzgulIsiKaybiSatiri(satirlar, If(ad = "", If(tablo = "TMP_KAPI", "Kapı", "Pencere"), ad) & " " & r("SIRA_NO").ToString.Trim, r("TOPLAM_ALAN"), r("U_DEGERI"), 1)
             Next
         Next
         Dim hv As Double = 0
@@ -55,6 +52,15 @@ Partial Module TALNORIXUtils
         WordBasimi.TabloYaz(doc, "tablo", New Double() {200, 60, 65, 40, 80}, satirlar)
         WordBasimi.Alanlar(doc, "Hi", WordBasimi.Yaz(hi, 2), "Hv", WordBasimi.Yaz(hv, 2), "H", WordBasimi.Yaz(hi + hv, 2))
         Return WordBasimi.Kaydet(doc, "OzgulIsiKaybi.doc")
+    End Function
+
+    ''' <summary>
+    ''' Adds the row of one element, window or door to the specific heat loss table and returns its A·U·f.
+    ''' </summary>
+    Private Function OzgulIsiKaybiSatiri(ByVal satirlar As List(Of String()), ByVal ad As String, ByVal alan As Object, ByVal u As Object, ByVal f As Double) As Double
+        Dim au As Double = Hesaplamalar.Sayi(alan) * Hesaplamalar.Sayi(u) * f
+        satirlar.Add(New String() {ad, WordBasimi.Yaz(Hesaplamalar.Sayi(alan), 2), WordBasimi.Yaz(Hesaplamalar.Sayi(u), 3), WordBasimi.Yaz(f, 1), WordBasimi.Yaz(au, 2)})
+        Return au
     End Function
 
     ''' <summary>
@@ -78,7 +84,8 @@ Partial Module TALNORIXUtils
             End Select
             Dim builder As New Aspose.Words.DocumentBuilder(parca)
             If builder.MoveToMergeField("resim") And IO.File.Exists(resim) Then builder.InsertImage(resim)
-            Dim satirlar As New List(Of String()) From {New String() {"No", "Yapı bileşeni", "d (m)", "λ (W/mK)", "R = d/λ (m²K/W)"}}
+            Dim satirlar As New List(Of String())
+            satirlar.Add(New String() {"No", "Yapı bileşeni", "d (m)", "λ (W/mK)", "R = d/λ (m²K/W)"})
             satirlar.Add(New String() {"", "İç yüzey, 1/αi", "", "", noktaToVirgul(r("ALPHA_I").ToString)})
             Dim toplamR As Double = Hesaplamalar.Sayi(r("ALPHA_I")) + Hesaplamalar.Sayi(r("ALPHA_D"))
             For Each b As DataRow In ds.Tables(0).Rows

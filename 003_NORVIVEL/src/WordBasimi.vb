@@ -37,9 +37,9 @@ Public Class WordBasimi
         Dim doc As Aspose.Words.Document = Sablon("TermoFizikselCizelge.doc")
         Dim k As Hesaplamalar.Kesit = Hesap.Katmanlar(CInt(yapiElemaniId))
         Dim rsi As Double = Hesaplamalar.Sayi(alphai_yogusma), rse As Double = Hesaplamalar.Sayi(alphad_yogusma)
-        Dim satirlar As New List(Of String()) From {
-            New String() {"No", "Yapı bileşeni", "d (m)", "λ (W/mK)", "R = d/λ (m²K/W)", "μ", "Sd = μ·d (m)"},
-            New String() {"", "İç yüzey, Rsi", "", "", Yaz(rsi, 3), "", ""}}
+        Dim satirlar As New List(Of String())
+        satirlar.Add(New String() {"No", "Yapı bileşeni", "d (m)", "λ (W/mK)", "R = d/λ (m²K/W)", "μ", "Sd = μ·d (m)"})
+        satirlar.Add(New String() {"", "İç yüzey, Rsi", "", "", Yaz(rsi, 3), "", ""})
         For i As Integer = 0 To k.d.Count - 1
             satirlar.Add(New String() {Kod(k.ListeId(i)), k.Ad(i), Yaz(k.d(i), 3), If(k.Lambda(i) = "", "-", k.Lambda(i)), Yaz(k.R(i), 3), _
                                        Yaz(If(k.d(i) = 0, 0, k.Sd(i) / k.d(i)), 0), Yaz(k.Sd(i), 3)})
@@ -60,7 +60,8 @@ Public Class WordBasimi
         Dim k As Hesaplamalar.Kesit = Hesap.Katmanlar(CInt(yapiElemaniId))
         Dim p As Hesaplamalar.Profil = Hesap.Miktarlar(el, k).Yogusma
         Dim n As Integer = k.d.Count
-        Dim satirlar As New List(Of String()) From {New String() {"Düzlem", "θ (°C)", "Ps (Pa)", "Sd (m)", "p (Pa)", ""}}
+        Dim satirlar As New List(Of String())
+        satirlar.Add(New String() {"Düzlem", "θ (°C)", "Ps (Pa)", "Sd (m)", "p (Pa)", ""})
         For j As Integer = 0 To n + 2
             Dim ad As String
             Select Case j
@@ -90,17 +91,17 @@ Public Class WordBasimi
         Dim y As Hesaplamalar.Profil = m.Yogusma, b As Hesaplamalar.Profil = m.Buharlasma
         Dim yogusur As Boolean = y.Duzlem.Count > 0
         Dim j1 As Integer = If(yogusur, y.Duzlem(0), 0)
-        Dim satirlar As New List(Of String()) From {
-            New String() {"", "Yoğuşma dönemi", "Buharlaşma dönemi"},
-            New String() {"Süre, t (h)", el("YOGUS_SURE").ToString, el("BUHAR_SURE").ToString},
-            New String() {"İç ortam sıcaklığı, θi (°C) / bağıl nemi, φi (%)", el("YOGUS_IC_SICAKLIK") & " / " & el("YOGUS_IC_NEM"), el("BUHAR_IC_SICAKLIK") & " / " & el("BUHAR_IC_NEM")},
-            New String() {"Dış ortam sıcaklığı, θe (°C) / bağıl nemi, φe (%)", el("YOGUS_DIS_SICAKLIK") & " / " & el("YOGUS_DIS_NEM"), el("BUHAR_DIS_SICAKLIK") & " / " & el("BUHAR_DIS_NEM")},
-            New String() {"Kısmi buhar basıncı, pi / pe (Pa)", Yaz(y.Pi, 0) & " / " & Yaz(y.Pe, 0), Yaz(b.Pi, 0) & " / " & Yaz(b.Pe, 0)},
-            New String() {"Yoğuşma düzlemi", If(yogusur, m.Malzeme, "Yok"), ""},
-            New String() {"Düzlemde doyma basıncı, Ps (Pa)", If(yogusur, Yaz(y.Doymus(j1), 0), "-"), If(yogusur, Yaz(b.Doymus(j1), 0), "-")},
-            New String() {"İçe / dışa Sd (m)", If(yogusur, Yaz(y.X(j1), 3) & " / " & Yaz(y.X(y.X.Length - 1) - y.X(y.Duzlem(y.Duzlem.Count - 1)), 3), "-"), ""},
-            New String() {"Yoğuşan / buharlaşan su, W (kg/m²)", Yaz(m.Yogusan, 3), If(yogusur, Yaz(m.Buharlasan, 3), "-")},
-            New String() {"Yoğuşan su sınır değeri (kg/m²)", Yaz(m.Sinir, 1), ""}}
+        Dim satirlar As New List(Of String())
+        satirlar.Add(New String() {"", "Yoğuşma dönemi", "Buharlaşma dönemi"})
+        satirlar.Add(New String() {"Süre, t (h)", el("YOGUS_SURE").ToString, el("BUHAR_SURE").ToString})
+        satirlar.Add(New String() {"İç ortam sıcaklığı, θi (°C) / bağıl nemi, φi (%)", el("YOGUS_IC_SICAKLIK") & " / " & el("YOGUS_IC_NEM"), el("BUHAR_IC_SICAKLIK") & " / " & el("BUHAR_IC_NEM")})
+        satirlar.Add(New String() {"Dış ortam sıcaklığı, θe (°C) / bağıl nemi, φe (%)", el("YOGUS_DIS_SICAKLIK") & " / " & el("YOGUS_DIS_NEM"), el("BUHAR_DIS_SICAKLIK") & " / " & el("BUHAR_DIS_NEM")})
+        satirlar.Add(New String() {"Kısmi buhar basıncı, pi / pe (Pa)", Yaz(y.Pi, 0) & " / " & Yaz(y.Pe, 0), Yaz(b.Pi, 0) & " / " & Yaz(b.Pe, 0)})
+        satirlar.Add(New String() {"Yoğuşma düzlemi", If(yogusur, m.Malzeme, "Yok"), ""})
+        satirlar.Add(New String() {"Düzlemde doyma basıncı, Ps (Pa)", If(yogusur, Yaz(y.Doymus(j1), 0), "-"), If(yogusur, Yaz(b.Doymus(j1), 0), "-")})
+        satirlar.Add(New String() {"İçe / dışa Sd (m)", If(yogusur, Yaz(y.X(j1), 3) & " / " & Yaz(y.X(y.X.Length - 1) - y.X(y.Duzlem(y.Duzlem.Count - 1)), 3), "-"), ""})
+        satirlar.Add(New String() {"Yoğuşan / buharlaşan su, W (kg/m²)", Yaz(m.Yogusan, 3), If(yogusur, Yaz(m.Buharlasan, 3), "-")})
+        satirlar.Add(New String() {"Yoğuşan su sınır değeri (kg/m²)", Yaz(m.Sinir, 1), ""})
         TabloYaz(doc, "tablo", New Double() {210, 130, 130}, satirlar)
         Alanlar(doc, "sonuc", m.Mesaj)
         ' UC_DERECE: the inside surface against the room in the condensation period.
