@@ -72,7 +72,8 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
         Inherits System.Collections.ObjectModel.Collection(Of Series)
 
         Public Overloads Function Add(name As String) As Series
-            Dim s As New Series With {.Name = name}
+            Dim s As New Series
+            s.Name = name
             Add(s)
             Return s
         End Function

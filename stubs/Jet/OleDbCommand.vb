@@ -24,13 +24,15 @@ Namespace Global.System.Data.OleDb
         Friend ReadOnly Items As New List(Of OleDbParameter)
 
         Public Function AddWithValue(ByVal parameterName As String, ByVal value As Object) As OleDbParameter
-            Dim p As New OleDbParameter With {.Value = value}
+            Dim p As New OleDbParameter
+            p.Value = value
             Items.Add(p)
             Return p
         End Function
 
         Public Function Add(ByVal parameterName As String, ByVal dbType As OleDbType) As OleDbParameter
-            Dim p As New OleDbParameter With {.Declared = dbType}
+            Dim p As New OleDbParameter
+            p.Declared = dbType
             Items.Add(p)
             Return p
         End Function
@@ -72,14 +74,14 @@ Namespace Global.System.Data.OleDb
             For Each c As Char In sql
                 If quote <> Nothing Then
                     If c = quote Then quote = Nothing
-                ElseIf c = "'"c OrElse c = """"c Then
-                    quote = c
+                    rewritten.Append(c)
                 ElseIf c = "?"c Then
                     rewritten.Append("@p" & n)
                     n += 1
-                    Continue For
+                Else
+                    If c = "'"c OrElse c = """"c Then quote = c
+                    rewritten.Append(c)
                 End If
-                rewritten.Append(c)
             Next
             Dim command As New Global.Mono.Data.Sqlite.SqliteCommand(rewritten.ToString(), Connection.Sqlite)
             For i As Integer = 0 To Parameters.Items.Count - 1

@@ -37,11 +37,14 @@ Namespace Global.System.Data.OleDb
         ''' </summary>
         Public Sub Open()
             If Sqlite IsNot Nothing Then Throw New InvalidOperationException("The connection is already open.")
-            Dim parts As New Common.DbConnectionStringBuilder With {.ConnectionString = connectionText}
+            Dim parts As New Common.DbConnectionStringBuilder
+            parts.ConnectionString = connectionText
             Dim path As String = CStr(parts("Data Source"))
             Dim roots = Text.RegularExpressions.Regex.Matches(path, "[A-Za-z]:[\\/]|(?<![^\\/])[\\/]")
             If roots.Count > 0 Then path = path.Substring(roots(roots.Count - 1).Index)
-            Dim target As New Global.Mono.Data.Sqlite.SqliteConnectionStringBuilder With {.DataSource = path, .FailIfMissing = True}
+            Dim target As New Global.Mono.Data.Sqlite.SqliteConnectionStringBuilder
+            target.DataSource = path
+            target.FailIfMissing = True
             Dim connection As New Global.Mono.Data.Sqlite.SqliteConnection(target.ToString())
             connection.Open()
             Sqlite = connection
