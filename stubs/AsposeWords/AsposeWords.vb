@@ -136,9 +136,17 @@ Namespace Global.Aspose.Words
                 Dim inlines = p.Para.Inlines
                 For j = 0 To inlines.Count - 1
                     Dim f = TryCast(inlines(j), Nodes.Field)
-                    If f Is Nothing Then Continue For
-                    Dim i = Array.FindIndex(names, Function(n) String.Equals(n, f.Name, StringComparison.OrdinalIgnoreCase))
-                    If i >= 0 Then inlines(j) = New Nodes.Run With {.Text = If(values(i), ""), .Format = f.Format}
+                    If f IsNot Nothing Then
+                        For i As Integer = 0 To names.Length - 1
+                            If String.Equals(names(i), f.Name, StringComparison.OrdinalIgnoreCase) Then
+                                Dim run As New Nodes.Run
+                                run.Text = If(values(i), "")
+                                run.Format = f.Format
+                                inlines(j) = run
+                                Exit For
+                            End If
+                        Next
+                    End If
                 Next
             Next
         End Sub
@@ -238,14 +246,20 @@ Namespace Global.Aspose.Words
             CellFormat = New CellFormat(Me)
             PageSetup = New PageSetup(Me)
             If doc.SectionList.Count = 0 Then doc.SectionList.Add(New Section(doc))
-            Dim first = doc.Paragraphs().FirstOrDefault(Function(p) p.Sect Is doc.SectionList(0))
-            If first.Para Is Nothing Then
-                first = (doc.SectionList(0), doc.SectionList(0).Blocks, New Nodes.Paragraph)
-                first.Blocks.Insert(0, first.Para)
+            ' The cursor starts at the first paragraph of the first section; one is made when it has none.
+            Sect = doc.SectionList(0)
+            Blocks = Sect.Blocks
+            For Each p In doc.Paragraphs()
+                If p.Sect Is Sect Then
+                    Blocks = p.Blocks
+                    Para = p.Para
+                    Exit For
+                End If
+            Next
+            If Para Is Nothing Then
+                Para = New Nodes.Paragraph
+                Blocks.Insert(0, Para)
             End If
-            Sect = first.Sect
-            Blocks = first.Blocks
-            Para = first.Para
         End Sub
 
         ' Named apart from Font: the code's files import this namespace and use System.Drawing.Font.
@@ -258,21 +272,26 @@ Namespace Global.Aspose.Words
         ''' <summary>Moves to the merge field and deletes it; False, cursor unmoved, when it is absent.</summary>
         Public Function MoveToMergeField(fieldName As String) As Boolean
             For Each p In doc.Paragraphs()
-                Dim i = p.Para.Inlines.FindIndex(Function(x) TypeOf x Is Nodes.Field AndAlso
-                    String.Equals(DirectCast(x, Nodes.Field).Name, fieldName, StringComparison.OrdinalIgnoreCase))
-                If i < 0 Then Continue For
-                p.Para.Inlines.RemoveAt(i)
-                Sect = p.Sect
-                Blocks = p.Blocks
-                Para = p.Para
-                pos = i
-                Return True
+                For i As Integer = 0 To p.Para.Inlines.Count - 1
+                    Dim f = TryCast(p.Para.Inlines(i), Nodes.Field)
+                    If f IsNot Nothing AndAlso String.Equals(f.Name, fieldName, StringComparison.OrdinalIgnoreCase) Then
+                        p.Para.Inlines.RemoveAt(i)
+                        Sect = p.Sect
+                        Blocks = p.Blocks
+                        Para = p.Para
+                        pos = i
+                        Return True
+                    End If
+                Next
             Next
             Return False
         End Function
 
         Public Sub Write(text As String)
-            Para.Inlines.Insert(pos, New Nodes.Run With {.Text = If(text, ""), .Format = Font.ToRunFormat()})
+            Dim run As New Nodes.Run
+            run.Text = If(text, "")
+            run.Format = Font.ToRunFormat()
+            Para.Inlines.Insert(pos, run)
             pos += 1
         End Sub
 
@@ -288,7 +307,9 @@ Namespace Global.Aspose.Words
 
         ''' <summary>The picture at its own size, taken as 96 pixels an inch.</summary>
         Public Sub InsertImage(fileName As String)
-            Dim pic As New Nodes.Picture With {.Data = IO.File.ReadAllBytes(fileName), .Format = Font.ToRunFormat()}
+            Dim pic As New Nodes.Picture
+            pic.Data = IO.File.ReadAllBytes(fileName)
+            pic.Format = Font.ToRunFormat()
             Using img = System.Drawing.Image.FromStream(New IO.MemoryStream(pic.Data))
                 pic.Width = img.Width * 0.75
                 pic.Height = img.Height * 0.75
@@ -354,7 +375,13 @@ Namespace Global.Aspose.Words
         End Sub
 
         Friend Function ToRunFormat() As Nodes.RunFormat
-            Return New Nodes.RunFormat With {.Name = Name, .Size = Size, .Bold = Bold, .Superscript = Superscript, .Subscript = Subscript}
+            Dim f As New Nodes.RunFormat
+            f.Name = Name
+            f.Size = Size
+            f.Bold = Bold
+            f.Superscript = Superscript
+            f.Subscript = Subscript
+            Return f
         End Function
     End Class
 
@@ -405,10 +432,13 @@ Namespace Global.Aspose.Words
             Borders = New BorderCollection(Me)
         End Sub
 
-        Friend Sub Apply(change As Action(Of Nodes.Cell))
-            change(State)
-            If builder.CurrentCell IsNot Nothing Then change(builder.CurrentCell)
-        End Sub
+        ''' <summary>The cells a change goes to: the kept state and the cell just inserted, if any.</summary>
+        Friend Function Cells() As List(Of Nodes.Cell)
+            Dim list As New List(Of Nodes.Cell)
+            list.Add(State)
+            If builder.CurrentCell IsNot Nothing Then list.Add(builder.CurrentCell)
+            Return list
+        End Function
 
         ''' <summary>In points.</summary>
         Public Property Width As Double
@@ -416,7 +446,9 @@ Namespace Global.Aspose.Words
                 Return State.Width
             End Get
             Set(value As Double)
-                Apply(Sub(c) c.Width = value)
+                For Each c As Nodes.Cell In Cells()
+                    c.Width = value
+                Next
             End Set
         End Property
 
@@ -425,7 +457,9 @@ Namespace Global.Aspose.Words
                 Return State.HMerge
             End Get
             Set(value As Tables.CellMerge)
-                Apply(Sub(c) c.HMerge = value)
+                For Each c As Nodes.Cell In Cells()
+                    c.HMerge = value
+                Next
             End Set
         End Property
 
@@ -434,7 +468,9 @@ Namespace Global.Aspose.Words
                 Return State.VMerge
             End Get
             Set(value As Tables.CellMerge)
-                Apply(Sub(c) c.VMerge = value)
+                For Each c As Nodes.Cell In Cells()
+                    c.VMerge = value
+                Next
             End Set
         End Property
 
@@ -443,7 +479,9 @@ Namespace Global.Aspose.Words
                 Return State.VAlign
             End Get
             Set(value As Tables.CellVerticalAlignment)
-                Apply(Sub(c) c.VAlign = value)
+                For Each c As Nodes.Cell In Cells()
+                    c.VAlign = value
+                Next
             End Set
         End Property
 
@@ -469,7 +507,9 @@ Namespace Global.Aspose.Words
                 Return format.State.BorderWidth
             End Get
             Set(value As Double)
-                format.Apply(Sub(c) c.BorderWidth = value)
+                For Each c As Nodes.Cell In format.Cells()
+                    c.BorderWidth = value
+                Next
             End Set
         End Property
     End Class
@@ -488,7 +528,9 @@ Namespace Global.Aspose.Words
                 Return If(format.State.Borders(side), LineStyle.Single, LineStyle.None)
             End Get
             Set(value As LineStyle)
-                format.Apply(Sub(c) c.Borders(side) = (value = LineStyle.Single))
+                For Each c As Nodes.Cell In format.Cells()
+                    c.Borders(side) = (value = LineStyle.Single)
+                Next
             End Set
         End Property
     End Class

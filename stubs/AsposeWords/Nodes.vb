@@ -60,7 +60,10 @@ Namespace Global.Aspose.Words.Nodes
         Friend Inlines As New List(Of Inline)
 
         Friend Function CopyFormat() As Paragraph
-            Return New Paragraph With {.Alignment = Alignment, .LineSpacing = LineSpacing}
+            Dim p As New Paragraph
+            p.Alignment = Alignment
+            p.LineSpacing = LineSpacing
+            Return p
         End Function
     End Class
 
@@ -77,7 +80,12 @@ Namespace Global.Aspose.Words.Nodes
         Friend Blocks As New List(Of Object)
 
         Friend Function CopyFormat() As Cell
-            Dim c As New Cell With {.Width = Width, .HMerge = HMerge, .VMerge = VMerge, .VAlign = VAlign, .BorderWidth = BorderWidth}
+            Dim c As New Cell
+            c.Width = Width
+            c.HMerge = HMerge
+            c.VMerge = VMerge
+            c.VAlign = VAlign
+            c.BorderWidth = BorderWidth
             c.Borders = DirectCast(Borders.Clone(), Boolean())
             Return c
         End Function
@@ -111,12 +119,16 @@ Namespace Global.Aspose.Words.Nodes
 
         Friend Sub New(table As Table)
             Dim all As New List(Of List(Of ShownCell))
-            Dim edges As New SortedSet(Of Double) From {0}
+            Dim edges As New SortedSet(Of Double)
+            edges.Add(0)
             For Each row In table.Rows
                 Dim shown As New List(Of ShownCell)
                 Dim x As Double = 0, i As Integer = 0
                 While i < row.Cells.Count
-                    Dim sc As New ShownCell With {.Source = row.Cells(i), .X = x, .Width = row.Cells(i).Width}
+                    Dim sc As New ShownCell
+                    sc.Source = row.Cells(i)
+                    sc.X = x
+                    sc.Width = row.Cells(i).Width
                     i += 1
                     If sc.Source.HMerge = Tables.CellMerge.First Then
                         While i < row.Cells.Count AndAlso row.Cells(i).HMerge = Tables.CellMerge.Previous

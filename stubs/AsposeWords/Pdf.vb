@@ -27,7 +27,8 @@ Namespace Global.Aspose.Words
                 AddBlocks(ms.Elements, s.Blocks, If(landscape, 841.9, 595.3) - 2 * Margin)
             Next
             If md.Sections.Count = 0 Then md.AddSection()
-            Dim renderer As New MigraDoc.Rendering.PdfDocumentRenderer With {.Document = md}
+            Dim renderer As New MigraDoc.Rendering.PdfDocumentRenderer
+            renderer.Document = md
             renderer.RenderDocument()
             renderer.PdfDocument.Save(stream, False)
         End Sub
@@ -63,19 +64,24 @@ Namespace Global.Aspose.Words
                     img.Width = MigraDoc.DocumentObjectModel.Unit.FromPoint(pic.Width * scale)
                     img.Height = MigraDoc.DocumentObjectModel.Unit.FromPoint(pic.Height * scale)
                 End If
-                If String.IsNullOrEmpty(text) Then Continue For
-                Dim f = x.Format
-                If String.Equals(f.Name, "Symbol", StringComparison.OrdinalIgnoreCase) Then
-                    text = New String(text.Select(Function(c) If(Latin.IndexOf(c) >= 0, Greek(Latin.IndexOf(c)), c)).ToArray())
-                End If
-                Dim ft = mp.AddFormattedText(text)
-                ft.Font.Name = f.Name
-                ft.Font.Size = f.Size
-                ft.Font.Bold = f.Bold
-                If f.Superscript Then
-                    ft.Font.Superscript = True
-                ElseIf f.Subscript Then
-                    ft.Font.Subscript = True
+                If Not String.IsNullOrEmpty(text) Then
+                    Dim f = x.Format
+                    If String.Equals(f.Name, "Symbol", StringComparison.OrdinalIgnoreCase) Then
+                        Dim chars() As Char = text.ToCharArray()
+                        For i As Integer = 0 To chars.Length - 1
+                            If Latin.IndexOf(chars(i)) >= 0 Then chars(i) = Greek(Latin.IndexOf(chars(i)))
+                        Next
+                        text = New String(chars)
+                    End If
+                    Dim ft = mp.AddFormattedText(text)
+                    ft.Font.Name = f.Name
+                    ft.Font.Size = f.Size
+                    ft.Font.Bold = f.Bold
+                    If f.Superscript Then
+                        ft.Font.Superscript = True
+                    ElseIf f.Subscript Then
+                        ft.Font.Subscript = True
+                    End If
                 End If
             Next
         End Sub
@@ -83,7 +89,11 @@ Namespace Global.Aspose.Words
         ''' <summary>A table wider than its room is narrowed to fit, every column alike.</summary>
         Private Shared Sub AddTable(elements As MigraDoc.DocumentObjectModel.DocumentElements, t As Nodes.Table, width As Double)
             Dim layout As New Nodes.TableLayout(t)
-            If layout.Columns.Count = 0 OrElse layout.Rows.All(Function(r) r.Count = 0) Then Return
+            Dim empty As Boolean = True
+            For Each shown In layout.Rows
+                If shown.Count > 0 Then empty = False
+            Next
+            If layout.Columns.Count = 0 OrElse empty Then Return
             Dim scale = Math.Min(1, width / layout.Columns.Sum())
             Dim mt = elements.AddTable()
             For Each c In layout.Columns
@@ -111,7 +121,11 @@ Namespace Global.Aspose.Words
                             Next
                         Next
                     Next
-                    AddBlocks(mc.Elements, c.Blocks.Where(Function(b) TypeOf b Is Nodes.Paragraph).ToList(), sc.Width * scale - 7)
+                    Dim paragraphs As New List(Of Object)
+                    For Each b In c.Blocks
+                        If TypeOf b Is Nodes.Paragraph Then paragraphs.Add(b)
+                    Next
+                    AddBlocks(mc.Elements, paragraphs, sc.Width * scale - 7)
                 Next
             Next
         End Sub

@@ -8,7 +8,9 @@ Namespace Global.Aspose.Words
         Private Const Style As String = "p { margin: 0 } table { border-collapse: collapse }"
 
         Friend Shared Sub Write(doc As Document, stream As IO.Stream, title As String)
-            Dim settings As New Xml.XmlWriterSettings With {.OmitXmlDeclaration = True, .Encoding = New Text.UTF8Encoding(False)}
+            Dim settings As New Xml.XmlWriterSettings
+            settings.OmitXmlDeclaration = True
+            settings.Encoding = New Text.UTF8Encoding(False)
             Using w = Xml.XmlWriter.Create(stream, settings)
                 w.WriteStartElement("html", Ns)
                 w.WriteStartElement("head", Ns)
@@ -62,23 +64,23 @@ Namespace Global.Aspose.Words
                     w.WriteAttributeString("alt", "")
                     w.WriteAttributeString("style", "width:" & Pt(pic.Width) & ";height:" & Pt(pic.Height))
                     w.WriteEndElement()
-                    Continue For
-                End If
-                Dim f = x.Format
-                Dim css = "font-family:" & f.Name & ";font-size:" & Pt(f.Size) & If(f.Bold, ";font-weight:bold", "") &
-                    If(f.Superscript, ";vertical-align:super", If(f.Subscript, ";vertical-align:sub", ""))
-                If TypeOf x Is Nodes.BookmarkNode Then
-                    w.WriteStartElement("a", Ns)
-                    w.WriteAttributeString("id", DirectCast(x, Nodes.BookmarkNode).Name)
-                    w.WriteAttributeString("name", DirectCast(x, Nodes.BookmarkNode).Name)
                 Else
-                    w.WriteStartElement("span", Ns)
+                    Dim f = x.Format
+                    Dim css = "font-family:" & f.Name & ";font-size:" & Pt(f.Size) & If(f.Bold, ";font-weight:bold", "") &
+                        If(f.Superscript, ";vertical-align:super", If(f.Subscript, ";vertical-align:sub", ""))
+                    If TypeOf x Is Nodes.BookmarkNode Then
+                        w.WriteStartElement("a", Ns)
+                        w.WriteAttributeString("id", DirectCast(x, Nodes.BookmarkNode).Name)
+                        w.WriteAttributeString("name", DirectCast(x, Nodes.BookmarkNode).Name)
+                    Else
+                        w.WriteStartElement("span", Ns)
+                    End If
+                    w.WriteAttributeString("style", css)
+                    If TypeOf x Is Nodes.Run Then w.WriteString(DirectCast(x, Nodes.Run).Text)
+                    If TypeOf x Is Nodes.Field Then w.WriteString("«" & DirectCast(x, Nodes.Field).Name & "»")
+                    If TypeOf x Is Nodes.BookmarkNode Then w.WriteString(DirectCast(x, Nodes.BookmarkNode).Text)
+                    w.WriteFullEndElement()
                 End If
-                w.WriteAttributeString("style", css)
-                If TypeOf x Is Nodes.Run Then w.WriteString(DirectCast(x, Nodes.Run).Text)
-                If TypeOf x Is Nodes.Field Then w.WriteString("«" & DirectCast(x, Nodes.Field).Name & "»")
-                If TypeOf x Is Nodes.BookmarkNode Then w.WriteString(DirectCast(x, Nodes.BookmarkNode).Text)
-                w.WriteFullEndElement()
             Next
             w.WriteFullEndElement()
         End Sub
@@ -115,14 +117,24 @@ Namespace Global.Aspose.Words
 
         ''' <summary>Reads the sections of an XHTML file into doc.</summary>
         Friend Shared Sub Read(doc As Document, stream As IO.Stream)
-            Dim settings As New Xml.XmlReaderSettings With {.DtdProcessing = Xml.DtdProcessing.Ignore, .XmlResolver = Nothing}
+            Dim settings As New Xml.XmlReaderSettings
+            settings.DtdProcessing = Xml.DtdProcessing.Ignore
+            settings.XmlResolver = Nothing
             Dim root As XElement
             Using r = Xml.XmlReader.Create(stream, settings)
                 root = XElement.Load(r)
             End Using
-            doc.IsReadOnly = root.Descendants().Any(Function(e) e.Name.LocalName = "meta" AndAlso CStr(e.Attribute("name")) = "protection")
-            Dim body = root.Descendants().First(Function(e) e.Name.LocalName = "body")
-            Dim divs = body.Elements().Where(Function(e) e.Name.LocalName = "div" AndAlso If(CStr(e.Attribute("class")), "").Contains("section")).ToList()
+            doc.IsReadOnly = False
+            Dim body As XElement = Nothing
+            For Each e In root.Descendants()
+                If e.Name.LocalName = "meta" AndAlso CStr(e.Attribute("name")) = "protection" Then doc.IsReadOnly = True
+                If body Is Nothing AndAlso e.Name.LocalName = "body" Then body = e
+            Next
+            If body Is Nothing Then Throw New InvalidOperationException("The file has no body element.")
+            Dim divs As New List(Of XElement)
+            For Each e In body.Elements()
+                If e.Name.LocalName = "div" AndAlso If(CStr(e.Attribute("class")), "").Contains("section") Then divs.Add(e)
+            Next
             If divs.Count = 0 AndAlso (body.HasElements OrElse body.Value.Trim() <> "") Then divs.Add(body)
             For Each div In divs
                 Dim s As New Section(doc)
@@ -180,9 +192,15 @@ Namespace Global.Aspose.Words
                 Dim parts = Text.RegularExpressions.Regex.Split(value, "«([^»]*)»")
                 For i = 0 To parts.Length - 1
                     If i Mod 2 = 1 Then
-                        p.Inlines.Add(New Nodes.Field With {.Name = parts(i), .Format = format.Copy()})
+                        Dim field As New Nodes.Field
+                        field.Name = parts(i)
+                        field.Format = format.Copy()
+                        p.Inlines.Add(field)
                     ElseIf parts(i) <> "" Then
-                        p.Inlines.Add(New Nodes.Run With {.Text = parts(i), .Format = format.Copy()})
+                        Dim run As New Nodes.Run
+                        run.Text = parts(i)
+                        run.Format = format.Copy()
+                        p.Inlines.Add(run)
                     End If
                 Next
                 Return
@@ -194,15 +212,22 @@ Namespace Global.Aspose.Words
                 Case "a"
                     Dim name = If(CStr(e.Attribute("name")), CStr(e.Attribute("id")))
                     If name IsNot Nothing Then
-                        p.Inlines.Add(New Nodes.BookmarkNode With {.Name = name, .Text = e.Value, .Format = inner})
+                        Dim bookmark As New Nodes.BookmarkNode
+                        bookmark.Name = name
+                        bookmark.Text = e.Value
+                        bookmark.Format = inner
+                        p.Inlines.Add(bookmark)
                         Return
                     End If
                 Case "img"
                     Dim src = CStr(e.Attribute("src"))
                     If src IsNot Nothing AndAlso src.StartsWith("data:") Then
                         Dim css = Styles(e)
-                        p.Inlines.Add(New Nodes.Picture With {.Data = Convert.FromBase64String(src.Substring(src.IndexOf(",") + 1)),
-                            .Width = Number(Value(css, "width")), .Height = Number(Value(css, "height"))})
+                        Dim pic As New Nodes.Picture
+                        pic.Data = Convert.FromBase64String(src.Substring(src.IndexOf(",") + 1))
+                        pic.Width = Number(Value(css, "width"))
+                        pic.Height = Number(Value(css, "height"))
+                        p.Inlines.Add(pic)
                     End If
                     Return
             End Select
@@ -215,12 +240,25 @@ Namespace Global.Aspose.Words
             Dim t As New Nodes.Table
             ' Cells that a rowspan above still covers: position, the cell to copy, rows left.
             Dim pending As New List(Of (X As Double, Cell As Nodes.Cell, Left As Integer))
-            For Each tr In e.Descendants().Where(Function(x) x.Name.LocalName = "tr")
+            Dim trs As New List(Of XElement)
+            For Each d In e.Descendants()
+                If d.Name.LocalName = "tr" Then trs.Add(d)
+            Next
+            For Each tr In trs
                 Dim row As New Nodes.Row
                 Dim x As Double = 0
-                Dim tds = New Queue(Of XElement)(tr.Elements().Where(Function(c) c.Name.LocalName = "td" OrElse c.Name.LocalName = "th"))
+                Dim tds As New Queue(Of XElement)
+                For Each child In tr.Elements()
+                    If child.Name.LocalName = "td" OrElse child.Name.LocalName = "th" Then tds.Enqueue(child)
+                Next
                 Do
-                    Dim covered = pending.FindIndex(Function(pc) pc.Left > 0 AndAlso Math.Abs(pc.X - x) < 0.5)
+                    Dim covered As Integer = -1
+                    For i As Integer = 0 To pending.Count - 1
+                        If pending(i).Left > 0 AndAlso Math.Abs(pending(i).X - x) < 0.5 Then
+                            covered = i
+                            Exit For
+                        End If
+                    Next
                     If covered >= 0 Then
                         Dim pc = pending(covered)
                         Dim cont = pc.Cell.CopyFormat()
@@ -239,10 +277,18 @@ Namespace Global.Aspose.Words
                         End If
                         row.Cells.Add(c)
                         x += c.Width
-                    ElseIf pending.Any(Function(pc) pc.Left > 0 AndAlso pc.X > x) Then
-                        x = pending.Where(Function(pc) pc.Left > 0 AndAlso pc.X > x).Min(Function(pc) pc.X)
                     Else
-                        Exit Do
+                        ' Past the cells of the row: on to the next place a rowspan above still covers, if any.
+                        Dim found As Boolean = False
+                        Dim nextX As Double = 0
+                        For Each pc In pending
+                            If pc.Left > 0 AndAlso pc.X > x AndAlso (Not found OrElse pc.X < nextX) Then
+                                nextX = pc.X
+                                found = True
+                            End If
+                        Next
+                        If Not found Then Exit Do
+                        x = nextX
                     End If
                 Loop
                 t.Rows.Add(row)
