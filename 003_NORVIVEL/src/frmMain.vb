@@ -64,6 +64,18 @@ Public Class frmMain
     End Sub
 
     ''' <summary>
+    ''' Shows frm owned by the main window, or brings it forward when it is shown already.
+    ''' </summary>
+    Private Sub formGoster(ByVal frm As Form)
+        If frm.Visible Then
+            frm.Activate()
+        Else
+            AppMgr.frmMain.AddOwnedForm(frm)
+            frm.Show()
+        End If
+    End Sub
+
+    ''' <summary>
     ''' Save As is a dialog of the open project: no other command runs while it is open.
     ''' </summary>
     Private Sub farkliKaydet()
@@ -113,24 +125,14 @@ Public Class frmMain
     End Sub
 
     Private Sub mnuYeniProje_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuYeniProje.Click
-        If AppMgr.frmProje Is Nothing OrElse AppMgr.frmProje.IsDisposed Then
-            AppMgr.frmProje = New frmProje
-            AppMgr.frmMain.AddOwnedForm(AppMgr.frmProje)
-            AppMgr.frmProje.Show()
-        Else
-            AppMgr.frmProje.Activate()
-        End If
+        If AppMgr.frmProje Is Nothing OrElse AppMgr.frmProje.IsDisposed Then AppMgr.frmProje = New frmProje
+        formGoster(AppMgr.frmProje)
     End Sub
 
     Private Sub mnuProjeAc_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuProjeAc.Click
         degisiklikleriSor()
-        If AppMgr.frmProjeList Is Nothing OrElse AppMgr.frmProjeList.IsDisposed Then
-            AppMgr.frmProjeList = New frmProjeList
-            AppMgr.frmMain.AddOwnedForm(AppMgr.frmProjeList)
-            AppMgr.frmProjeList.Show()
-        Else
-            AppMgr.frmProjeList.Activate()
-        End If
+        If AppMgr.frmProjeList Is Nothing OrElse AppMgr.frmProjeList.IsDisposed Then AppMgr.frmProjeList = New frmProjeList
+        formGoster(AppMgr.frmProjeList)
     End Sub
 
     Private Sub mnuKaydet_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuKaydet.Click
@@ -166,137 +168,72 @@ Public Class frmMain
 
     Private Sub mnuYeniYapiElemani_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuYeniYapiElemani.Click
         AppMgr.blnYapiListesindenSec = False
-        If AppMgr.frmYapiElemanlari Is Nothing OrElse AppMgr.frmYapiElemanlari.IsDisposed Then
-            AppMgr.frmYapiElemanlari = New frmYapiElemanlari
-            AppMgr.frmMain.AddOwnedForm(AppMgr.frmYapiElemanlari)
-            AppMgr.frmYapiElemanlari.Show()
-        Else
-            AppMgr.frmYapiElemanlari.Activate()
-        End If
+        If AppMgr.frmYapiElemanlari Is Nothing OrElse AppMgr.frmYapiElemanlari.IsDisposed Then AppMgr.frmYapiElemanlari = New frmYapiElemanlari
+        formGoster(AppMgr.frmYapiElemanlari)
     End Sub
 
     Private Sub mnuYapiElemanlariList_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuYapiElemanlariList.Click
-        If AppMgr.frmYapiElemanlariList Is Nothing OrElse AppMgr.frmYapiElemanlariList.IsDisposed Then
-            AppMgr.frmYapiElemanlariList = New frmYapiElemanlariList
-            AppMgr.frmMain.AddOwnedForm(AppMgr.frmYapiElemanlariList)
-            AppMgr.frmYapiElemanlariList.Show()
-        Else
-            AppMgr.frmYapiElemanlariList.Activate()
-        End If
+        If AppMgr.frmYapiElemanlariList Is Nothing OrElse AppMgr.frmYapiElemanlariList.IsDisposed Then AppMgr.frmYapiElemanlariList = New frmYapiElemanlariList
+        formGoster(AppMgr.frmYapiElemanlariList)
     End Sub
 
     Private Sub mnuPencere_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuPencere.Click
         AppMgr.blnPencereListesindenSec = False
-        If AppMgr.frmPencere Is Nothing OrElse AppMgr.frmPencere.IsDisposed Then
-            AppMgr.frmPencere = New frmPencere
-            AppMgr.frmMain.AddOwnedForm(AppMgr.frmPencere)
-            AppMgr.frmPencere.Show()
-        Else
-            AppMgr.frmPencere.Activate()
-        End If
+        If AppMgr.frmPencere Is Nothing OrElse AppMgr.frmPencere.IsDisposed Then AppMgr.frmPencere = New frmPencere
+        formGoster(AppMgr.frmPencere)
     End Sub
 
     Private Sub mnuKapi_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuKapi.Click
         AppMgr.blnKapiListesindenSec = False
-        If AppMgr.frmKapi Is Nothing OrElse AppMgr.frmKapi.IsDisposed Then
-            AppMgr.frmKapi = New frmKapi
-            AppMgr.frmMain.AddOwnedForm(AppMgr.frmKapi)
-            AppMgr.frmKapi.Show()
-        Else
-            AppMgr.frmKapi.Activate()
-        End If
+        If AppMgr.frmKapi Is Nothing OrElse AppMgr.frmKapi.IsDisposed Then AppMgr.frmKapi = New frmKapi
+        formGoster(AppMgr.frmKapi)
     End Sub
 
     Private Sub mnuDogalHavalandirma_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuDogalHavalandirma.Click
-        If AppMgr.frmDogalHavalandirma Is Nothing OrElse AppMgr.frmDogalHavalandirma.IsDisposed Then
-            AppMgr.frmDogalHavalandirma = New frmDogalHavalandirma
-            AppMgr.frmMain.AddOwnedForm(AppMgr.frmDogalHavalandirma)
-            AppMgr.frmDogalHavalandirma.Show()
-        Else
-            AppMgr.frmDogalHavalandirma.Activate()
-        End If
+        If AppMgr.frmDogalHavalandirma Is Nothing OrElse AppMgr.frmDogalHavalandirma.IsDisposed Then AppMgr.frmDogalHavalandirma = New frmDogalHavalandirma
+        formGoster(AppMgr.frmDogalHavalandirma)
     End Sub
 
     Private Sub mnuMekanikHavalandirma_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuMekanikHavalandirma.Click
-        If AppMgr.frmMekanikHavalandirma Is Nothing OrElse AppMgr.frmMekanikHavalandirma.IsDisposed Then
-            AppMgr.frmMekanikHavalandirma = New frmMekanikHavalandirma
-            AppMgr.frmMain.AddOwnedForm(AppMgr.frmMekanikHavalandirma)
-            AppMgr.frmMekanikHavalandirma.Show()
-        Else
-            AppMgr.frmMekanikHavalandirma.Activate()
-        End If
+        If AppMgr.frmMekanikHavalandirma Is Nothing OrElse AppMgr.frmMekanikHavalandirma.IsDisposed Then AppMgr.frmMekanikHavalandirma = New frmMekanikHavalandirma
+        formGoster(AppMgr.frmMekanikHavalandirma)
     End Sub
 
     Private Sub mnuQDegeri_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuQDegeri.Click
         ' The window computes in its Load: a new one shows the project as it is now.
         If AppMgr.frmQDegeri IsNot Nothing Then AppMgr.frmQDegeri.Close()
-        If AppMgr.frmQDegeri Is Nothing OrElse AppMgr.frmQDegeri.IsDisposed Then
-            AppMgr.frmQDegeri = New frmQDegeri
-            AppMgr.frmMain.AddOwnedForm(AppMgr.frmQDegeri)
-            AppMgr.frmQDegeri.Show()
-        Else
-            AppMgr.frmQDegeri.Activate()
-        End If
+        AppMgr.frmQDegeri = New frmQDegeri
+        formGoster(AppMgr.frmQDegeri)
     End Sub
 
     Private Sub mnuRaporListesi_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuRaporListesi.Click
-        If AppMgr.frmRaporListesi Is Nothing OrElse AppMgr.frmRaporListesi.IsDisposed Then
-            AppMgr.frmRaporListesi = New frmRaporListesi
-            AppMgr.frmMain.AddOwnedForm(AppMgr.frmRaporListesi)
-            AppMgr.frmRaporListesi.Show()
-        Else
-            AppMgr.frmRaporListesi.Activate()
-        End If
+        If AppMgr.frmRaporListesi Is Nothing OrElse AppMgr.frmRaporListesi.IsDisposed Then AppMgr.frmRaporListesi = New frmRaporListesi
+        formGoster(AppMgr.frmRaporListesi)
     End Sub
 
     Private Sub mnuUyariList_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuUyariList.Click
-        If AppMgr.frmUyariList Is Nothing OrElse AppMgr.frmUyariList.IsDisposed Then
-            AppMgr.frmUyariList = New frmUyariList
-            AppMgr.frmMain.AddOwnedForm(AppMgr.frmUyariList)
-            AppMgr.frmUyariList.Show()
-        Else
-            AppMgr.frmUyariList.Activate()
-        End If
+        If AppMgr.frmUyariList Is Nothing OrElse AppMgr.frmUyariList.IsDisposed Then AppMgr.frmUyariList = New frmUyariList
+        formGoster(AppMgr.frmUyariList)
     End Sub
 
     Private Sub mnuTavsiyeU_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuTavsiyeU.Click
-        If AppMgr.frmTavsiyeU Is Nothing OrElse AppMgr.frmTavsiyeU.IsDisposed Then
-            AppMgr.frmTavsiyeU = New frmTavsiyeU
-            AppMgr.frmMain.AddOwnedForm(AppMgr.frmTavsiyeU)
-            AppMgr.frmTavsiyeU.Show()
-        Else
-            AppMgr.frmTavsiyeU.Activate()
-        End If
+        If AppMgr.frmTavsiyeU Is Nothing OrElse AppMgr.frmTavsiyeU.IsDisposed Then AppMgr.frmTavsiyeU = New frmTavsiyeU
+        formGoster(AppMgr.frmTavsiyeU)
     End Sub
 
     Private Sub mnuTavsiyePencereU_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuTavsiyePencereU.Click
-        If AppMgr.frmTavsiyePencereU Is Nothing OrElse AppMgr.frmTavsiyePencereU.IsDisposed Then
-            AppMgr.frmTavsiyePencereU = New frmTavsiyePencereU
-            AppMgr.frmMain.AddOwnedForm(AppMgr.frmTavsiyePencereU)
-            AppMgr.frmTavsiyePencereU.Show()
-        Else
-            AppMgr.frmTavsiyePencereU.Activate()
-        End If
+        If AppMgr.frmTavsiyePencereU Is Nothing OrElse AppMgr.frmTavsiyePencereU.IsDisposed Then AppMgr.frmTavsiyePencereU = New frmTavsiyePencereU
+        formGoster(AppMgr.frmTavsiyePencereU)
     End Sub
 
     Private Sub mnuAbout_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuAbout.Click
-        If AppMgr.frmAbout Is Nothing OrElse AppMgr.frmAbout.IsDisposed Then
-            AppMgr.frmAbout = New frmAbout
-            AppMgr.frmMain.AddOwnedForm(AppMgr.frmAbout)
-            AppMgr.frmAbout.Show()
-        Else
-            AppMgr.frmAbout.Activate()
-        End If
+        If AppMgr.frmAbout Is Nothing OrElse AppMgr.frmAbout.IsDisposed Then AppMgr.frmAbout = New frmAbout
+        formGoster(AppMgr.frmAbout)
     End Sub
 
     Private Sub mnuContact_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuContact.Click
-        If AppMgr.frmContact Is Nothing OrElse AppMgr.frmContact.IsDisposed Then
-            AppMgr.frmContact = New frmContact
-            AppMgr.frmMain.AddOwnedForm(AppMgr.frmContact)
-            AppMgr.frmContact.Show()
-        Else
-            AppMgr.frmContact.Activate()
-        End If
+        If AppMgr.frmContact Is Nothing OrElse AppMgr.frmContact.IsDisposed Then AppMgr.frmContact = New frmContact
+        formGoster(AppMgr.frmContact)
     End Sub
 
 End Class
