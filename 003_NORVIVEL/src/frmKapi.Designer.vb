@@ -66,6 +66,7 @@ Partial Class frmKapi
         '
         Me.tbTipi.Location = New System.Drawing.Point(176, 10)
         Me.tbTipi.Name = "tbTipi"
+        Me.tbTipi.ReadOnly = True
         Me.tbTipi.Size = New System.Drawing.Size(200, 20)
         Me.tbTipi.TabIndex = 1
         '

@@ -86,12 +86,15 @@ Public Class frmMain
 
     ''' <summary>
     ''' Before the open project is left: asks whether to save its unsaved changes; Yes saves it as Kaydet does.
+    ''' False when the project is still unsaved after a Yes (Save As cancelled): then the command stops.
     ''' </summary>
-    Private Sub degisiklikleriSor()
+    Private Function degisiklikleriSor() As Boolean
         If TALNORIXUtils.KayitDegistimi() AndAlso mesajVer("28", True, False, AppMgr.projeAdi) = 1 Then
             mnuKaydet_Click(mnuKaydet, EventArgs.Empty)
+            Return Not TALNORIXUtils.KayitDegistimi()
         End If
-    End Sub
+        Return True
+    End Function
 
     ''' <summary>
     ''' Runs a project command on a worker thread while progresbar shows its progress.
@@ -117,6 +120,7 @@ Public Class frmMain
     ''' Opens the saved project id: its rows are copied into the TMP tables.
     ''' </summary>
     Public Sub projeAc(ByVal id As String)
+        If Not degisiklikleriSor() Then Exit Sub
         TALNORIXUtils.closeAllForms()
         AppMgr.projectId = id
         AppMgr.projeAdi = TALNORIXUtils.Tekdeger("PROJE", "PROJE_ID", id, "PROJE_ADI")
@@ -125,12 +129,12 @@ Public Class frmMain
     End Sub
 
     Private Sub mnuYeniProje_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuYeniProje.Click
+        If Not degisiklikleriSor() Then Exit Sub
         If AppMgr.frmProje Is Nothing OrElse AppMgr.frmProje.IsDisposed Then AppMgr.frmProje = New frmProje
         formGoster(AppMgr.frmProje)
     End Sub
 
     Private Sub mnuProjeAc_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuProjeAc.Click
-        degisiklikleriSor()
         If AppMgr.frmProjeList Is Nothing OrElse AppMgr.frmProjeList.IsDisposed Then AppMgr.frmProjeList = New frmProjeList
         formGoster(AppMgr.frmProjeList)
     End Sub
@@ -150,7 +154,7 @@ Public Class frmMain
     End Sub
 
     Private Sub mnuProjeKapat_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuProjeKapat.Click
-        degisiklikleriSor()
+        If Not degisiklikleriSor() Then Exit Sub
         TALNORIXUtils.closeAllForms()
         TALNORIXUtils.deleteTemp()
         AppMgr.projectId = "0"
@@ -163,7 +167,7 @@ Public Class frmMain
     End Sub
 
     Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        degisiklikleriSor()
+        e.Cancel = Not degisiklikleriSor()
     End Sub
 
     Private Sub mnuYeniYapiElemani_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuYeniYapiElemani.Click

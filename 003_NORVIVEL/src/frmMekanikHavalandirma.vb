@@ -28,33 +28,9 @@ Public Class frmMekanikHavalandirma
     ''' the shielding coefficients e and f of the exposure. Throws where a box holds no number.
     ''' </summary>
     Private Function havaDebisi() As Double
-        ' e: several open facades, then one; unshielded, moderately and well shielded.
-        Dim e As Double
-        If cmbAcikYuzey.SelectedIndex = 0 Then
-            Select Case cmbKonum.SelectedIndex
-                Case 0
-                    e = 0.1
-                Case 1
-                    e = 0.07
-                Case 2
-                    e = 0.04
-                Case Else
-                    Throw New IndexOutOfRangeException
-            End Select
-        ElseIf cmbAcikYuzey.SelectedIndex = 1 Then
-            Select Case cmbKonum.SelectedIndex
-                Case 0
-                    e = 0.03
-                Case 1
-                    e = 0.02
-                Case 2
-                    e = 0.01
-                Case Else
-                    Throw New IndexOutOfRangeException
-            End Select
-        Else
-            Throw New IndexOutOfRangeException
-        End If
+        ' e: several open facades, then one; unshielded, moderately and well shielded. No choice: no index, no Hv.
+        Dim katsayilar(,) As Double = {{0.1, 0.07, 0.04}, {0.03, 0.02, 0.01}}
+        Dim e As Double = katsayilar(cmbAcikYuzey.SelectedIndex, cmbKonum.SelectedIndex)
         Dim f As Double = 20
         If cmbAcikYuzey.SelectedIndex = 0 Then f = 15
         Dim vn50 As Double = sayi(tbHacim) * sayi(tbN50)
@@ -81,7 +57,7 @@ Public Class frmMekanikHavalandirma
     ''' Shows Hv = 0,33 · V̇ [W/K] while the boxes hold numbers.
     ''' </summary>
     Private Sub hesapla(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbHacim.TextChanged, tbGiris.TextChanged, tbCikis.TextChanged, tbN50.TextChanged, _
-            cmbKonum.TextChanged, cmbAcikYuzey.TextChanged, chkGeriKazanim.CheckedChanged, tbVerim.TextChanged, chkFanAralikli.CheckedChanged, _
+            cmbKonum.SelectedIndexChanged, cmbAcikYuzey.SelectedIndexChanged, chkGeriKazanim.CheckedChanged, tbVerim.TextChanged, chkFanAralikli.CheckedChanged, _
             tbZamanOrani.TextChanged, tbFansizDebi.TextChanged
         Try
             tbIsiKaybi.Text = TALNORIXUtils.noktaToVirgul(CStr(Math.Round(0.33 * havaDebisi(), 2)))

@@ -54,6 +54,22 @@ Public Class AnaPencereTests
     End Sub
 
     <Fact>
+    Public Sub Yeni_proje_sorar_evetten_sonra_vazgecilen_kayit_projeyi_acik_tutar()
+        ProjeTests.ProjeGir()
+        Assert.Single(KutulariYanitla(DialogResult.No, AddressOf ana.mnuYeniProje.PerformClick))
+        Assert.True(AppMgr.frmProje.Visible)
+        AppMgr.frmProje.Close()
+
+        ' Yes, then Vazgeç in Save As: neither Projeyi Kapat nor closing the main window leaves the project.
+        For Each komut As Action In New Action() {AddressOf ana.mnuProjeKapat.PerformClick, AddressOf ana.Close}
+            KutulariYanitla(DialogResult.Yes, Sub() FormaYanit(Of frmSaveAs)(Sub(s) s.btnCancel.PerformClick(), komut))
+            Assert.Equal("Konut A", TALNORIXUtils.Tekdeger("TMP_PROJE", "PROJE_ID", "1", "PROJE_ADI"))
+            Assert.True(ana.Visible)
+        Next
+        Assert.Equal(0, TALNORIXUtils.TabloGetirInt("PROJE", "", "", "").Rows.Count)
+    End Sub
+
+    <Fact>
     Public Sub Q_degeri_yeniden_secilince_projeyi_yeniden_hesaplar()
         ProjeTests.ProjeGir()
         ana.mnuQDegeri.PerformClick()

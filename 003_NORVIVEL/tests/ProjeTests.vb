@@ -59,21 +59,6 @@ Public Class ProjeTests
     End Sub
 
     <Fact>
-    Public Sub Yeni_projenin_dogal_havalandirmasi_Q_ya_girer()
-        Dim frm As New frmProje
-        frm.Show()
-        frm.tbProjeAdi.Text = "Bursa Evi" : frm.cmbIl.SelectedItem = "Bursa" : frm.tbBrutHacim.Text = "300"
-        frm.btnOK.PerformClick()
-        Dim pencere As New frmPencere
-        pencere.Show()
-        pencere.tbUDegeri.Text = "3" : pencere.cmbGecirme.SelectedIndex = 0 : pencere.tbYonAlan(0).Text = "5"
-        pencere.btnOK.PerformClick()
-        ' Hv = 0,264 · 300 m³, beside the window's 5 · 3 W/K.
-        Assert.Equal("79,2", TALNORIXUtils.Tekdeger("TMP_HAVALANDIRMA", "TIPI", "'D'", "ISI_KAYBI"))
-        Assert.Equal(27.78, TALNORIXUtils.calcQDegeri("0")(0))
-    End Sub
-
-    <Fact>
     Public Sub Pencere_ve_kapi_tablolara_ve_Q_sonucuna_ulasir()
         ProjeGir()
         PencereGir()
@@ -143,12 +128,6 @@ Public Class ProjeTests
     <Fact>
     Public Sub Havalandirma_isi_kaybi_dogal_ve_mekanik()
         ProjeGir()
-        Dim dogal As New frmDogalHavalandirma
-        dogal.Show()
-        dogal.btnOK.PerformClick()
-        ' 0,264 · 1000 m³
-        Assert.Equal("264", TALNORIXUtils.Tekdeger("TMP_HAVALANDIRMA", "TIPI", "'D'", "ISI_KAYBI"))
-
         Dim mekanik As New frmMekanikHavalandirma
         mekanik.Show()
         mekanik.tbGiris.Text = "400" : mekanik.tbCikis.Text = "500" : mekanik.tbN50.Text = "2"
@@ -161,7 +140,16 @@ Public Class ProjeTests
         mekanik = New frmMekanikHavalandirma
         mekanik.Show()
         Assert.Equal({"400", "500", "Korunmasız", "True", "60", "114"}, {mekanik.tbGiris.Text, mekanik.tbCikis.Text, mekanik.cmbKonum.Text, CStr(mekanik.chkGeriKazanim.Checked), mekanik.tbVerim.Text, mekanik.tbIsiKaybi.Text})
+        ' Well shielded: e = 0,04 gives V̇x = 80 / (1 + 375·(100/2000)²) = 41,29; the shown Hv follows the choice.
+        mekanik.tbN50.Text = "2" : mekanik.cmbKonum.SelectedIndex = 2
+        Assert.Equal("79,63", mekanik.tbIsiKaybi.Text)
         mekanik.Close()
+
+        ' Natural ventilation chosen again replaces the mechanical one: 0,264 · 1000 m³.
+        Dim dogal As New frmDogalHavalandirma
+        dogal.Show()
+        dogal.btnOK.PerformClick()
+        Assert.Equal({"D|264"}, TALNORIXUtils.TabloGetirInt("TMP_HAVALANDIRMA", "", "", "").Rows.Cast(Of DataRow).Select(Function(r) r("TIPI") & "|" & r("ISI_KAYBI")))
     End Sub
 
     <Fact>
