@@ -92,10 +92,11 @@ Public Class ListViewEx
                         End Try
                         g.DrawString(ClipText(sub1.Text, g, r1.Width), Me.Font, SystemBrushes.WindowText, r1.Left + 3, rect.Top + 2)
                     Next
-                Else : Exit Sub
+                Else : Exit For
                 End If
             End If
         Next
+        bg.Dispose()
     End Sub
 
     Protected Overrides Sub OnMouseDown(ByVal e As System.Windows.Forms.MouseEventArgs)

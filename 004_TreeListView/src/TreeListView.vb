@@ -134,6 +134,7 @@ Public Class TreeListView
             ' Example: 10 visible rows at RowHeight 16 give 162.
             TotalHeight = (ViewableRows * RowHeight) + 2
         End If
+        sbr.Dispose()
     End Sub
 
     Private Sub DrawPlus(ByVal n As Node, ByVal g As Graphics)

@@ -162,7 +162,9 @@ Public MustInherit Class View
 	End Sub
 
 	Private Sub DrawBackground(ByVal g As System.Drawing.Graphics, ByVal r As System.Drawing.Rectangle)
-		g.FillRectangle(New System.Drawing.SolidBrush(mBackColor), r)
+		Using b As New System.Drawing.SolidBrush(mBackColor)
+			g.FillRectangle(b, r)
+		End Using
 	End Sub
 	Private Sub DrawColumns(ByVal g As System.Drawing.Graphics, ByVal r As System.Drawing.Rectangle)
 		' Draw headers
