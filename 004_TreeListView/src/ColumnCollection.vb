@@ -42,10 +42,12 @@ Public Class ColumnCollection
 	End Function
 	Sub Insert(ByVal index As Integer, ByVal value As Column)
 		List.Insert(index, value)
+		AddHandler value.Changed, AddressOf OnChanged
 		OnChanged(Me, New System.EventArgs)
 	End Sub
 	Sub Remove(ByVal value As Column)
 		List.Remove(value)
+		RemoveHandler value.Changed, AddressOf OnChanged
 		OnChanged(Me, New System.EventArgs)
 	End Sub
 	Function Contains(ByVal value As Column) As Boolean

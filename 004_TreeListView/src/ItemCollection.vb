@@ -39,8 +39,8 @@ Imports System.Collections
 
     Public Function Add(ByVal value As Item) As Integer
         Dim rtv As Integer = List.Add(value)
-        ' Only MouseDown is wired per item. Changed fires on add, insert, remove and clear, and
-        ' the owning node re-raises it up the tree.
+        ' Only MouseDown is wired per item, here and in Insert. Changed fires on add, insert,
+        ' remove and clear, and the owning node re-raises it up the tree.
         AddHandler value.MouseDown, AddressOf OnMouseDown
         OnChanged(Me, New EventArgs())
         Return rtv
@@ -63,12 +63,17 @@ Imports System.Collections
 
     Public Sub Insert(ByVal index As Integer, ByVal value As Item)
         List.Insert(index, value)
+        AddHandler value.MouseDown, AddressOf OnMouseDown
         OnChanged(Me, New EventArgs())
     End Sub
 
 
     Public Shadows Sub Remove(ByVal value As Item)
+        ' A removed cell leaves SelectedItems too. SelectedItems itself has no view, so this is
+        ' skipped there.
+        If mView IsNot Nothing Then value.Selected = False
         List.Remove(value)
+        RemoveHandler value.MouseDown, AddressOf OnMouseDown
         OnChanged(Me, New EventArgs())
     End Sub
 
@@ -78,6 +83,11 @@ Imports System.Collections
     End Function
 
     Public Shadows Sub Clear()
+        Dim i As Integer
+        For i = 0 To Count - 1
+            If mView IsNot Nothing Then Item(i).Selected = False
+            RemoveHandler Item(i).MouseDown, AddressOf OnMouseDown
+        Next
         MyBase.Clear()
         OnChanged(Me, New EventArgs())
     End Sub

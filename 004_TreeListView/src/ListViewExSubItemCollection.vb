@@ -62,11 +62,13 @@ Public Class ListViewExSubItemCollection
 
     Sub Insert(ByVal index As Integer, ByVal value As ListViewExSubItem)
         List.Insert(index, value)
+        AddHandler value.Changed, AddressOf OnChanged
         OnChanged(Me, New EventArgs)
     End Sub
 
     Sub Remove(ByVal value As ListViewExSubItem)
         List.Remove(value)
+        RemoveHandler value.Changed, AddressOf OnChanged
         OnChanged(Me, New EventArgs)
     End Sub
 

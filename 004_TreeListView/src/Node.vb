@@ -12,8 +12,10 @@ Public Class Node
     Public Sub New(ByVal v As TreeListView, ByVal c As NodeCollection)
         mView = v
         mOwnerCollection = c
-        ' The owning collection's size at creation, used as the key for the ID and NoSort orders.
-        mID = mOwnerCollection.Count
+        ' The owning collection's count of nodes created for it, used as the key for the ID and
+        ' NoSort orders.
+        mID = mOwnerCollection.mNextID
+        mOwnerCollection.mNextID += 1
         ' The top-level collection has no owner node, which gives depth 0 and no parent.
         If c.OwnerNode Is Nothing Then
             mDepth = 0

@@ -29,6 +29,10 @@ Imports System.Collections
         End Get
     End Property
 
+    ' The next node created for this collection takes this as its ID, so IDs stay unique here
+    ' after removals.
+    Friend mNextID As Integer = 0
+
     Default Public Property Item(ByVal index As Integer) As Node
         Get
             Return CType(List(index), Node)
@@ -57,8 +61,7 @@ Imports System.Collections
 
     Public Function Add(ByVal value As Node) As Integer
         Dim rtv As Integer = List.Add(value)
-        ' Subscribing here is what lets a node's changes bubble up to this collection. Nodes added
-        ' through Insert are not subscribed.
+        ' Subscribing here and in Insert is what lets a node's changes bubble up to this collection.
         AddHandler value.Changed, AddressOf OnChanged
         AddHandler value.MouseDown, AddressOf OnMouseDown
         OnChanged(Me, New EventArgs())
@@ -66,7 +69,8 @@ Imports System.Collections
     End Function
 
     Public Function Add(ByVal text As String) As Node
-        ' The new node's ID is Count before it is added, so the third node created here gets ID 2.
+        ' The new node's ID counts the nodes created for this collection before it, so the third
+        ' node created here gets ID 2.
         Dim r As New Node(mView, Me)
         r.Text = text
         Add(r)
@@ -79,6 +83,8 @@ Imports System.Collections
 
     Public Sub Insert(ByVal index As Integer, ByVal value As Node)
         List.Insert(index, value)
+        AddHandler value.Changed, AddressOf OnChanged
+        AddHandler value.MouseDown, AddressOf OnMouseDown
         OnChanged(Me, New EventArgs())
     End Sub
 
@@ -87,18 +93,41 @@ Imports System.Collections
     End Function
 
     Public Overloads Sub Remove(ByVal value As Node)
-        ' Deselecting first takes the node out of SelectedNodes. The Selected setter goes through
-        ' the view, so this is skipped for a collection without one.
+        ' Deselecting first takes the node, its descendants and their cells out of the selection
+        ' lists. The Selected setter goes through the view, so this is skipped for a collection
+        ' without one.
         If mView IsNot Nothing Then
             value.Selected = False
+            Deselect(value)
         End If
         List.Remove(value)
+        RemoveHandler value.Changed, AddressOf OnChanged
+        RemoveHandler value.MouseDown, AddressOf OnMouseDown
         OnChanged(Me, New EventArgs())
     End Sub
 
     Public Overloads Sub Clear()
+        Dim i As Integer
+        For i = 0 To Count - 1
+            If mView IsNot Nothing Then Deselect(Item(i))
+            RemoveHandler Item(i).Changed, AddressOf OnChanged
+            RemoveHandler Item(i).MouseDown, AddressOf OnMouseDown
+        Next
         MyBase.Clear()
         OnChanged(Me, New EventArgs())
+    End Sub
+
+    Private Sub Deselect(ByVal n As Node)
+        ' Takes the node, its cells and its descendants out of the view's selection lists. Those
+        ' that TreeListView.Clear took out of the lists directly are skipped.
+        Dim i As Integer
+        If mView.SelectedNodes.Contains(n) Then n.Selected = False
+        For i = 0 To n.Items.Count - 1
+            If mView.SelectedItems.Contains(n.Items(i)) Then n.Items(i).Selected = False
+        Next
+        For i = 0 To n.Nodes.Count - 1
+            Deselect(n.Nodes(i))
+        Next
     End Sub
 
     Protected Friend Sub HitTest(ByVal e As System.Windows.Forms.MouseEventArgs)
@@ -148,9 +177,9 @@ Imports System.Collections
                     Case SortType.IDDescending
                         Return node2.ID.CompareTo(node1.ID)
                     Case SortType.TextAscending
-                        Return node1.Text.CompareTo(node2.Text)
+                        Return String.Compare(node1.Text, node2.Text)
                     Case SortType.TextDescending
-                        Return node2.Text.CompareTo(node1.Text)
+                        Return String.Compare(node2.Text, node1.Text)
                 End Select
             End If
         End Function

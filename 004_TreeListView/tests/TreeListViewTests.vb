@@ -198,6 +198,103 @@ Public Class TreeListViewTests
         Assert.Equal(3, changes)
     End Sub
 
+    <Fact>
+    Public Sub InsertedColumnsNodesAndCellsRaiseTheViewsEvents()
+        Dim t As TreeListView.TreeListView = NewTree()
+        Dim columnChanges As Integer, nodeChanges As Integer
+        Dim clicked As New List(Of Object)
+        AddHandler t.ColumnsChanged, Sub(s, e) columnChanges += 1
+        AddHandler t.NodesChanged, Sub(s, e) nodeChanges += 1
+        AddHandler t.Nodes.MouseDown, Sub(s, e) clicked.Add(s)
+        Dim col As New Column
+        t.Columns.Insert(1, col)
+        col.Width = 60
+        col.Text = "d"
+        Assert.Equal(3, columnChanges)
+        Dim a As Node = t.Nodes.Add("Alpha")
+        Dim b As New Node(t, t.Nodes)
+        b.Text = "Bravo"
+        t.Nodes.Insert(0, b)
+        nodeChanges = 0
+        b.Nodes.Add("Bravo-1")
+        Assert.Equal(1, nodeChanges)
+        Dim cell As New Item(t, a)
+        cell.Text = "1 kB"
+        a.Items.Insert(0, cell)
+        Paint(t)
+        Click(t, b.Bounds)
+        Click(t, cell.Bounds)
+        Assert.Equal(New Object() {b, cell}, clicked.ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub TextSortingTakesANodeWithoutText()
+        Dim t As TreeListView.TreeListView = NewTree()
+        t.Nodes.Add("Bravo")
+        t.Nodes.Add(New Node(t, t.Nodes))
+        t.Nodes.Add("Alpha")
+        t.SortType = SortType.TextDescending
+        Assert.Equal("Bravo Alpha ", Names(t.Nodes))
+        t.SortType = SortType.NoSort
+        t.SortType = SortType.TextAscending
+        Assert.Equal(" Alpha Bravo", Names(t.Nodes))
+        Paint(t)
+    End Sub
+
+    <Fact>
+    Public Sub RemovedAndClearedNodesAndCellsLeaveTheSelection()
+        Dim t As TreeListView.TreeListView = NewTree()
+        Dim a As Node = t.Nodes.Add("Alpha")
+        Dim a1 As Node = a.Nodes.Add("Alpha-1")
+        Dim a1x As Node = a1.Nodes.Add("Alpha-1-x")
+        Dim hidden As Item = a1x.Items.Add("1 kB")
+        Dim b As Node = t.Nodes.Add("Bravo")
+        Dim b1 As Node = b.Nodes.Add("Bravo-1")
+        Dim cells As Item() = {b1.Items.Add("2 kB"), b1.Items.Add("3 kB")}
+        a1x.Selected = True
+        hidden.Selected = True
+        b1.Selected = True
+        a1.Remove()
+        Assert.Equal("Bravo-1", Names(t.SelectedNodes))
+        Assert.Empty(t.SelectedItems)
+        cells(0).Selected = True
+        cells(1).Selected = True
+        b1.Items.Remove(cells(0))
+        Assert.Same(cells(1), Assert.Single(t.SelectedItems))
+        b1.Items.Clear()
+        Assert.Empty(t.SelectedItems)
+        Dim changes As Integer
+        AddHandler t.NodesChanged, Sub(s, e) changes += 1
+        b.Nodes.Clear()
+        Assert.Empty(t.SelectedNodes)
+        b1.Nodes.Add("Bravo-1-x")
+        Assert.Equal(1, changes)
+    End Sub
+
+    <Fact>
+    Public Sub ANodeAddedAfterARemovalTakesAnIDOfItsOwn()
+        Dim t As TreeListView.TreeListView = NewTree()
+        Dim a As Node = t.Nodes.Add("Alpha")
+        t.Nodes.Add("Bravo")
+        t.Nodes.Add("Charlie")
+        a.Remove()
+        t.Nodes.Add("Delta")
+        t.SortType = SortType.IDDescending
+        Assert.Equal("Delta Charlie Bravo", Names(t.Nodes))
+    End Sub
+
+    <Fact>
+    Public Sub ASubItemInsertedIntoARowRaisesTheRowsChanged()
+        Dim lv As New ListViewEx
+        Dim row As ListViewExItem = lv.Items.Add("Brick")
+        Dim cell As New ListViewExSubItem
+        row.SubItems.Insert(0, cell)
+        Dim changes As New List(Of Object)
+        AddHandler row.Changed, Sub(s, e) changes.Add(s)
+        cell.Text = "1400"
+        Assert.Same(cell, Assert.Single(changes))
+    End Sub
+
     Private Function Ink(ByVal b As Bitmap, ByVal r As Rectangle) As Boolean
         For x As Integer = r.Left To r.Right - 1
             For y As Integer = r.Top To r.Bottom - 1
