@@ -162,9 +162,9 @@ Public MustInherit Class View
 	End Sub
 
 	Private Sub DrawBackground(ByVal g As System.Drawing.Graphics, ByVal r As System.Drawing.Rectangle)
-		Using b As New System.Drawing.SolidBrush(mBackColor)
-			g.FillRectangle(b, r)
-		End Using
+		Dim b As New System.Drawing.SolidBrush(mBackColor)
+		g.FillRectangle(b, r)
+		b.Dispose()
 	End Sub
 	Private Sub DrawColumns(ByVal g As System.Drawing.Graphics, ByVal r As System.Drawing.Rectangle)
 		' Draw headers
