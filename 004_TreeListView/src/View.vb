@@ -162,7 +162,9 @@ Public MustInherit Class View
 	End Sub
 
 	Private Sub DrawBackground(ByVal g As System.Drawing.Graphics, ByVal r As System.Drawing.Rectangle)
-		g.FillRectangle(New System.Drawing.SolidBrush(mBackColor), r)
+		Dim b As New System.Drawing.SolidBrush(mBackColor)
+		g.FillRectangle(b, r)
+		b.Dispose()
 	End Sub
 	Private Sub DrawColumns(ByVal g As System.Drawing.Graphics, ByVal r As System.Drawing.Rectangle)
 		' Draw headers
