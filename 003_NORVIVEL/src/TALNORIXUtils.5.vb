@@ -81,9 +81,15 @@ Partial Module TALNORIXUtils
     End Sub
 
     ''' <summary>
+    ''' Set by a load step whose insert fails, so saveProje does not report the save as done.
+    ''' </summary>
+    Dim kayitHatasi As Boolean = False
+
+    ''' <summary>
     ''' tmp tablolardaki kayıtları asıl modüle aktarma kısmı.
     ''' </summary>
     Public Sub saveProje()
+        kayitHatasi = False
         deleteProje(0)
         loadProje()
         loadYapiElemanlari()
@@ -91,7 +97,9 @@ Partial Module TALNORIXUtils
         loadPencere()
         loadKapi()
         loadHavalandirma()
-        MsgBox(projeAdi & " Projesi Başarı ile Kaydedildi.")
+        If Not kayitHatasi Then
+            MsgBox(projeAdi & " Projesi Başarı ile Kaydedildi.")
+        End If
     End Sub
 
     Sub loadProje()
@@ -378,6 +386,7 @@ Partial Module TALNORIXUtils
             cn.Close()
 
         Catch ex As Exception
+            kayitHatasi = True
             MessageBox.Show("İşleme Devam Edilemiyor " & ex.Message)
         End Try
 
@@ -487,8 +496,8 @@ Partial Module TALNORIXUtils
                     sqlText.Append("'" & sqlEscape(.U_DEGERI) & "',")
                     sqlText.Append("'" & sqlEscape(.ALPHA_I) & "',")
                     sqlText.Append("'" & sqlEscape(.ALPHA_D) & "',")
-                    sqlText.Append(.LAST_UPDATE_STATU_B & ",")
                     sqlText.Append(.LAST_UPDATE_STATU_F & ",")
+                    sqlText.Append(.LAST_UPDATE_STATU_B & ",")
                     sqlText.Append(.LAST_UPDATE_STATU_Y & ",")
                     sqlText.Append(.LAST_UPDATE_STATU_Z & ",")
                     sqlText.Append(.LAST_UPDATE_STATU_R & ",")
@@ -508,7 +517,7 @@ Partial Module TALNORIXUtils
                     Try
                         sqlText.Append(.UC_DERECE & ",")
                     Catch ex As Exception
-                        sqlText.Append(" ,")
+                        sqlText.Append("false,")
                     End Try
 
                     Try
@@ -610,6 +619,7 @@ Partial Module TALNORIXUtils
             cn.Close()
 
         Catch ex As Exception
+            kayitHatasi = True
             MessageBox.Show("İşleme Devam Edilemiyor " & ex.Message)
         End Try
 
@@ -697,6 +707,7 @@ Partial Module TALNORIXUtils
             cn.Close()
 
         Catch ex As Exception
+            kayitHatasi = True
             MessageBox.Show("İşleme Devam Edilemiyor " & ex.Message)
         End Try
 
@@ -767,6 +778,7 @@ Partial Module TALNORIXUtils
                 cn.Close()
             End If
         Catch ex As Exception
+            kayitHatasi = True
             MessageBox.Show("İşleme Devam Edilemiyor " & ex.Message)
         End Try
 
@@ -825,7 +837,7 @@ Partial Module TALNORIXUtils
             cn.Close()
 
         Catch ex As Exception
-
+            kayitHatasi = True
             MessageBox.Show("İşleme Devam Edilemiyor " & ex.Message)
         End Try
     End Sub

@@ -83,6 +83,7 @@ Partial Module TALNORIXUtils
             ' before setting its ConnectionString again.
             cn.Close()
         Catch ex As Exception
+            kayitHatasi = True
             MessageBox.Show("İşleme Devam Edilemiyor " & ex.Message)
         End Try
     End Sub
@@ -167,6 +168,7 @@ Partial Module TALNORIXUtils
             Next
             cn.Close()
         Catch ex As Exception
+            kayitHatasi = True
             MessageBox.Show("İşleme Devam Edilemiyor " & ex.Message)
         End Try
     End Sub
@@ -353,8 +355,8 @@ Partial Module TALNORIXUtils
                     sbSQL.Append(AddSqlValue(sqlValues, .U_DEGERI) & ",")
                     sbSQL.Append(AddSqlValue(sqlValues, .ALPHA_I) & ",")
                     sbSQL.Append(AddSqlValue(sqlValues, .ALPHA_D) & ",")
-                    sbSQL.Append(.LAST_UPDATE_STATU_B & ",")
                     sbSQL.Append(.LAST_UPDATE_STATU_F & ",")
+                    sbSQL.Append(.LAST_UPDATE_STATU_B & ",")
                     sbSQL.Append(.LAST_UPDATE_STATU_Y & ",")
                     sbSQL.Append(.LAST_UPDATE_STATU_Z & ",")
                     sbSQL.Append(.LAST_UPDATE_STATU_R & ",")

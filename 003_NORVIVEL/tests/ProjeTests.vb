@@ -126,6 +126,19 @@ Public Class ProjeTests
     End Sub
 
     <Fact>
+    Public Sub Yarim_kalan_kayit_basarili_sayilmaz()
+        ProjeGir()
+        KapiGir()
+        Dim kaydet As New frmSaveAs
+        kaydet.Show()
+        KutulariYanitla(DialogResult.Yes, Sub() kaydet.btnOK.PerformClick())
+        ' Saved again with a door the save cannot read: the error is shown, and no success after it.
+        TALNORIXUtils.Degistir("TMP_KAPI", "PROJE_ID", "1", "KAPI_TIPI", "NULL")
+        Dim kutular = KutulariYanitla(DialogResult.OK, AddressOf TALNORIXUtils.saveProje)
+        Assert.Contains("KAPI_TIPI", kutular.Single())
+    End Sub
+
+    <Fact>
     Public Sub Havalandirma_isi_kaybi_dogal_ve_mekanik()
         ProjeGir()
         Dim mekanik As New frmMekanikHavalandirma

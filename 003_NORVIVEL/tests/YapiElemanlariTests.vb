@@ -218,6 +218,25 @@ Public Class YapiElemanlariTests
     End Sub
 
     <Fact>
+    Public Sub Durum_bayraklari_kayitta_ve_acilista_kendi_kolonunda()
+        ProjeTests.ProjeGir()
+        Assert.Empty(KutulariYanitla(DialogResult.OK, Sub()
+                                                          DisDuvar()
+                                                          frm.tbAlan.Text = "10"
+                                                          frm.btnOK.PerformClick()
+                                                      End Sub))
+        Dim id As String = TALNORIXUtils.TabloGetirInt("TMP_YAPI_ELEMANLARI", "", "", "").Rows(0)("YAPI_ELEMANI_ID").ToString
+        TALNORIXUtils.Degistir("TMP_YAPI_ELEMANLARI", "YAPI_ELEMANI_ID", id, "LAST_UPDATE_STATU_F", "True")
+        Dim bayraklar = Function(tablo As String) New String() {TALNORIXUtils.Tekdeger(tablo, "YAPI_ELEMANI_ID", id, "LAST_UPDATE_STATU_F"), TALNORIXUtils.Tekdeger(tablo, "YAPI_ELEMANI_ID", id, "LAST_UPDATE_STATU_B")}
+        Dim kaydet As New frmSaveAs
+        kaydet.Show()
+        KutulariYanitla(DialogResult.Yes, Sub() kaydet.btnOK.PerformClick())
+        Assert.Equal({"True", "False"}, bayraklar("YAPI_ELEMANLARI"))
+        Assert.Empty(KutulariYanitla(DialogResult.OK, AddressOf TALNORIXUtils.projeRealtoTemp))
+        Assert.Equal({"True", "False"}, bayraklar("TMP_YAPI_ELEMANLARI"))
+    End Sub
+
+    <Fact>
     Public Sub Iki_basamakli_eleman_no()
         For Each no As String In New String() {"2", "12"}
             TALNORIXUtils.Kaydet("TMP_YAPI_ELEMANLARI", _
