@@ -650,18 +650,21 @@ Partial Module TALNORIXUtils
                 End If
 
                 ' These values are read from the row after the null branches above. The insert
-                ' itself runs only after all of them are assigned.
-                AppMgr.camalama_kucukmu = dsRow.CAMLAMA_KUCUKMU
+                ' itself runs only after all of them are assigned. A field the row lacks leaves
+                ' its AppMgr value unchanged.
+                If Not .IsCAMLAMA_KUCUKMUNull Then AppMgr.camalama_kucukmu = dsRow.CAMLAMA_KUCUKMU
 
-                AppMgr.yBagilIc = .IC_BAGIL_NEM
-                AppMgr.bBagilIc = .IC_BAGIL_NEM
-                AppMgr.tarih = .PROJE_TARIHI
-                AppMgr.brutHacim = virgulToNokta(.BRUT_HACIM)
+                If Not .IsIC_BAGIL_NEMNull Then
+                    AppMgr.yBagilIc = .IC_BAGIL_NEM
+                    AppMgr.bBagilIc = .IC_BAGIL_NEM
+                End If
+                If Not .IsPROJE_TARIHINull Then AppMgr.tarih = .PROJE_TARIHI
+                If Not .IsBRUT_HACIMNull Then AppMgr.brutHacim = virgulToNokta(.BRUT_HACIM)
 
-                AppMgr.Ti = virgulToNokta(.IC_SICAKLIK)
+                If Not .IsIC_SICAKLIKNull Then AppMgr.Ti = virgulToNokta(.IC_SICAKLIK)
 
                 ' Any value other than "1" or "2" leaves AppMgr.havalandirma unchanged.
-                If .HAVALANDIRMA_TIPI = "1" Then
+                If Not .IsHAVALANDIRMA_TIPINull AndAlso .HAVALANDIRMA_TIPI = "1" Then
 
                     AppMgr.havalandirma = "D"
 
@@ -669,22 +672,22 @@ Partial Module TALNORIXUtils
                     ' 264. For type "2" or any other value, ozgulIsiKaybi keeps its previous
                     ' value.
                     AppMgr.ozgulIsiKaybi = 0.264 * AppMgr.brutHacim
-                ElseIf .HAVALANDIRMA_TIPI = "2" Then
+                ElseIf Not .IsHAVALANDIRMA_TIPINull AndAlso .HAVALANDIRMA_TIPI = "2" Then
                     AppMgr.havalandirma = "M"
                 End If
                 ' CType to Double throws on a result that is not numeric. The copy would then end
                 ' here, before the insert runs.
-                AppMgr.fiIc = CType((TekdegerMain("BINA_TIPLERI", "BINA_TIPI_ID", CStr(.BINA_TIPI), "IC_KAZANC")), Double)
+                If Not .IsBINA_TIPINull Then AppMgr.fiIc = CType((TekdegerMain("BINA_TIPLERI", "BINA_TIPI_ID", CStr(.BINA_TIPI), "IC_KAZANC")), Double)
                 ' Only "1" and "2" are mapped. Any other ceiling value leaves AppMgr.tavan
                 ' unchanged.
-                If dsRow.TAVAN = "1" Then
+                If Not .IsTAVANNull AndAlso dsRow.TAVAN = "1" Then
                     AppMgr.tavan = "K"
-                ElseIf dsRow.TAVAN = "2" Then
+                ElseIf Not .IsTAVANNull AndAlso dsRow.TAVAN = "2" Then
                     AppMgr.tavan = "B"
                 End If
                 AppMgr.kurulusAd = .KURULUSU
-                AppMgr.kurulusAdres1 = .ADRES_SATIR1
-                AppMgr.kurulusAdres2 = .ADRES_SATIR2
+                If Not .IsADRES_SATIR1Null Then AppMgr.kurulusAdres1 = .ADRES_SATIR1
+                If Not .IsADRES_SATIR2Null Then AppMgr.kurulusAdres2 = .ADRES_SATIR2
                 AppMgr.kurulusEPosta = .E_POSTA
                 AppMgr.kurulusFaks = .FAKS
                 AppMgr.kurulusTel = .TELEFON
@@ -702,12 +705,12 @@ Partial Module TALNORIXUtils
 
             cn.Close()
             ' This runs only after the insert succeeds. AppMgr.il, first set to IL above, now
-            ' holds BOLGE_KODU.
-            AppMgr.il = dsRow.BOLGE_KODU
+            ' holds BOLGE_KODU when the row has one.
+            If Not dsRow.IsBOLGE_KODUNull Then AppMgr.il = dsRow.BOLGE_KODU
 
             ' The region is derived only after a successful insert. On failure, AppMgr.bolge keeps
             ' its earlier value.
-            AppMgr.bolge = findBolge(dsRow.BOLGE_KODU)
+            AppMgr.bolge = findBolge(AppMgr.il)
 
         Catch ex As Exception
             MessageBox.Show("İşleme Devam Edilemiyorxxxx " & ex.Message)

@@ -158,6 +158,9 @@ Partial Module TALNORIXUtils
                 sqlbuilder.Append("'" + sqlQuote(.KAT_ADEDI) + "',")
                 If Not .IsIC_BAGIL_NEMNull Then
                     sqlbuilder.Append(CStr(.IC_BAGIL_NEM) + ",")
+                ElseIf .IsBINA_TIPINull Then
+                    ' With no building type either, the humidity default of the other copies.
+                    sqlbuilder.Append("65,")
                 Else
                     ' A missing relative humidity is filled through TekdegerMain, keyed by the
                     ' row's BINA_TIPI.
@@ -178,6 +181,8 @@ Partial Module TALNORIXUtils
 
                 If Not .IsIC_ISI_KAZANCINull Then
                     sqlbuilder.Append(CStr(.IC_ISI_KAZANCI) + ",")
+                ElseIf .IsBINA_TIPINull Then
+                    sqlbuilder.Append("0,")
                 Else
                     sqlbuilder.Append(TekdegerMain("BINA_TIPLERI", "BINA_TIPI_ID", .BINA_TIPI, "IC_KAZANC") + ",")
                 End If
@@ -188,39 +193,40 @@ Partial Module TALNORIXUtils
                     sqlbuilder.Append("' ')")
                 End If
 
-                tarih = .PROJE_TARIHI
-                brutHacim = virgulToNokta(.BRUT_HACIM)
+                ' A field the row lacks leaves its module value unchanged.
+                If Not .IsPROJE_TARIHINull Then tarih = .PROJE_TARIHI
+                If Not .IsBRUT_HACIMNull Then brutHacim = virgulToNokta(.BRUT_HACIM)
                 ' CInt rounds halves to the nearest even number, so "20.5" gives 20 and "21.5"
                 ' gives 22.
-                Ti = CInt(virgulToNokta(.IC_SICAKLIK))
+                If Not .IsIC_SICAKLIKNull Then Ti = CInt(virgulToNokta(.IC_SICAKLIK))
 
-                If .HAVALANDIRMA_TIPI = "1" Then
+                If Not .IsHAVALANDIRMA_TIPINull AndAlso .HAVALANDIRMA_TIPI = "1" Then
                     havalandirma = "D"
                     ' For HAVALANDIRMA_TIPI "1" the loss is derived from gross volume. For
                     ' example, a brutHacim of "1000" gives 0.264 * 1000 = 264. Type "2" leaves
                     ' ozgulIsiKaybi untouched.
                     ozgulIsiKaybi = 0.264 * CDbl(brutHacim)
-                ElseIf .HAVALANDIRMA_TIPI = "2" Then
+                ElseIf Not .IsHAVALANDIRMA_TIPINull AndAlso .HAVALANDIRMA_TIPI = "2" Then
                     havalandirma = "M"
                 End If
 
                 ' fiIc, and tavan below, are only assigned for codes "1" and "2". Any other code
                 ' leaves the value from a previous project in place.
-                If .BINA_TIPI = "1" Then
+                If Not .IsBINA_TIPINull AndAlso .BINA_TIPI = "1" Then
                     fiIc = "5"
-                ElseIf .BINA_TIPI = "2" Then
+                ElseIf Not .IsBINA_TIPINull AndAlso .BINA_TIPI = "2" Then
                     fiIc = "10"
                 End If
 
-                If .TAVAN = "1" Then
+                If Not .IsTAVANNull AndAlso .TAVAN = "1" Then
                     tavan = "K"
-                ElseIf .TAVAN = "2" Then
+                ElseIf Not .IsTAVANNull AndAlso .TAVAN = "2" Then
                     tavan = "B"
                 End If
 
                 kurulusAd = .KURULUSU
-                kurulusAdres1 = .ADRES_SATIR1
-                kurulusAdres2 = .ADRES_SATIR2
+                If Not .IsADRES_SATIR1Null Then kurulusAdres1 = .ADRES_SATIR1
+                If Not .IsADRES_SATIR2Null Then kurulusAdres2 = .ADRES_SATIR2
                 kurulusEPosta = .E_POSTA
                 kurulusFaks = .FAKS
                 kurulusTel = .TELEFON
@@ -237,7 +243,8 @@ Partial Module TALNORIXUtils
             If cn.State = ConnectionState.Closed Then cn.Open()
             Command.ExecuteNonQuery()
             cn.Close()
-            bolge = findBolge(dr.BOLGE_KODU)
+            ' il holds BOLGE_KODU, or IL when the row has no region.
+            bolge = findBolge(il)
             Return projeId
         Catch ex As Exception
             MessageBox.Show("İşleme Devam Edilemiyor " + ex.Message)

@@ -71,6 +71,40 @@ Public Class VeriKatmaniTests
         TALNORIXUtils.insertProje(ds, "TMP_PROJE")
     End Sub
 
+    ''' <summary>
+    ''' A project row without the fields the insert gives defaults for: date, volume, inside temperature,
+    ''' ventilation type, ceiling and address lines; il is its region (BOLGE_KODU).
+    ''' </summary>
+    Private Shared Function EksikProje(ByVal il As Object) As dsProje
+        Dim ds As New dsProje
+        Dim r As DataRow = ds.Tables(0).NewRow()
+        For Each c As DataColumn In ds.Tables(0).Columns
+            If c.DataType Is GetType(String) Then r(c) = ""
+        Next
+        r("PROJE_ID") = 1 : r("PROJE_ADI") = "Eksik" : r("IL") = "Ankara" : r("BOLGE_KODU") = il : r("BINA_TIPI") = 1
+        For Each ad As String In New String() {"BRUT_HACIM", "IC_SICAKLIK", "HAVALANDIRMA_TIPI", "TAVAN", "ADRES_SATIR1", "ADRES_SATIR2"}
+            r(ad) = DBNull.Value
+        Next
+        ds.Tables(0).Rows.Add(r)
+        Return ds
+    End Function
+
+    <Fact>
+    Public Sub Eksik_alanli_proje_kaydedilir_ve_acilir()
+        ' No region either: insertProje warns once, stores the row and gives its id.
+        Dim id As String = Nothing
+        Dim kutular = KutulariYanitla(DialogResult.OK, Sub() id = TALNORIXUtils.insertProje(EksikProje(DBNull.Value), "TMP_PROJE"))
+        Assert.Contains("İl Bilgisi", kutular.Single())
+        Assert.Equal("1", id)
+        Assert.Empty(KutulariYanitla(DialogResult.OK, Sub() id = TALNORIXUtils.insertProje(EksikProje("Ankara"), "PROJE")))
+        Assert.NotNull(id)
+        ' Opened again: the row without a date reaches the working table.
+        AppMgr.projectId = id
+        Assert.Empty(KutulariYanitla(DialogResult.OK, AddressOf TALNORIXUtils.projeRealtoTemp))
+        Assert.Equal("Eksik", TALNORIXUtils.Tekdeger("TMP_PROJE", "PROJE_ID", "1", "PROJE_ADI"))
+        Assert.Equal(3, AppMgr.bolge)
+    End Sub
+
     <Fact>
     Public Sub Ana_pencere_menusu_formlari_acar_proje_kapatinca_kapanir()
         ProjeEkle("Menü Projesi", "Ankara", "1000")
