@@ -259,9 +259,9 @@ Partial Module TALNORIXUtils
                 ' FAKS
                 sqlText.Append("'" & sqlEscape(.FAKS) & "',")
                 ' E_POSTA
-                sqlText.Append("'" & sqlEscape(.E_POSTA) & " ',")
+                sqlText.Append("'" & sqlEscape(.E_POSTA) & "',")
                 ' WEB_ADRESI
-                sqlText.Append("'" & sqlEscape(.WEB_ADRESI) & " ',")
+                sqlText.Append("'" & sqlEscape(.WEB_ADRESI) & "',")
                 ' BRUT_HACIM
                 If Not .IsBRUT_HACIMNull Then
                     sqlText.Append("'" & sqlEscape(.BRUT_HACIM) & "',")
@@ -605,7 +605,7 @@ Partial Module TALNORIXUtils
                     If .IsTIPI_ADINull Then
                         sqlText.Append("' ')")
                     Else
-                        sqlText.Append("'" & sqlEscape(.TIPI_ADI) & " ')")
+                        sqlText.Append("'" & sqlEscape(.TIPI_ADI) & "')")
                     End If
 
                 End With
@@ -694,7 +694,7 @@ Partial Module TALNORIXUtils
                     sqlText.Append(.BILESEN_LIST_ID & ",")
                     sqlText.Append("'" & sqlEscape(.DOSYA_YOLU) & "',")
                     sqlText.Append("'" & sqlEscape(.YOGUSMA) & "',")
-                    sqlText.Append("'" & sqlEscape(.BILESEN_ADI) & " ')")
+                    sqlText.Append("'" & sqlEscape(.BILESEN_ADI) & "')")
 
                 End With
 

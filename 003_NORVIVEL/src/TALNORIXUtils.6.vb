@@ -60,10 +60,8 @@ Partial Module TALNORIXUtils
                     ' in sqlValues.
                     sbSQL.Append(.KAPI_ID & ",")
                     sbSQL.Append(AppMgr.projectId & ",")
-                    ' Joining with " " turns the value into a string that is never Nothing. The
-                    ' stored text ends with a space.
-                    sbSQL.Append(AddSqlValue(sqlValues, .TIPI & " ") & ",")
-                    sbSQL.Append(AddSqlValue(sqlValues, .SIRA_NO & " ") & ",")
+                    sbSQL.Append(AddSqlValue(sqlValues, .TIPI) & ",")
+                    sbSQL.Append(AddSqlValue(sqlValues, .SIRA_NO) & ",")
                     sbSQL.Append(AddSqlValue(sqlValues, .U_DEGERI) & ",")
                     sbSQL.Append(AddSqlValue(sqlValues, .TOPLAM_ALAN) & ",")
                     sbSQL.Append(AddSqlValue(sqlValues, .KAPI_TIPI) & ")")
@@ -256,7 +254,7 @@ Partial Module TALNORIXUtils
                     sbSQL.Append(.BILESEN_LIST_ID & ",")
                     sbSQL.Append(AddSqlValue(sqlValues, .DOSYA_YOLU) & ",")
                     sbSQL.Append(AddSqlValue(sqlValues, .YOGUSMA) & ",")
-                    sbSQL.Append(AddSqlValue(sqlValues, .BILESEN_ADI & " ") & ")")
+                    sbSQL.Append(AddSqlValue(sqlValues, .BILESEN_ADI) & ")")
                 End With
                 Dim sCommandYBile As String = sbSQL.ToString
                 Dim cmdYbilesenleri As New OleDbCommand(sCommandYBile, cn)
@@ -394,7 +392,7 @@ Partial Module TALNORIXUtils
                     sbSQL.Append(AddSqlValue(sqlValues, .BUHAR_DIS_NEM) & ",")
                     sbSQL.Append(AddSqlValue(sqlValues, .BUHAR_SURE) & ",")
                     sbSQL.Append(AddSqlValue(sqlValues, .CEPHE_KAPLAMASI) & ",")
-                    sbSQL.Append(AddSqlValue(sqlValues, .TIPI_ADI & " ") & ")")
+                    sbSQL.Append(AddSqlValue(sqlValues, .TIPI_ADI) & ")")
 
                 End With
                 Dim sCommandYBile As String = sbSQL.ToString
@@ -540,8 +538,8 @@ Partial Module TALNORIXUtils
                 End If
                 sbSQL.Append(AddSqlValue(sqlValues, .TELEFON) & ",")
                 sbSQL.Append(AddSqlValue(sqlValues, .FAKS) & ",")
-                sbSQL.Append(AddSqlValue(sqlValues, .E_POSTA & " ") & ",")
-                sbSQL.Append(AddSqlValue(sqlValues, .WEB_ADRESI & " ") & ",")
+                sbSQL.Append(AddSqlValue(sqlValues, .E_POSTA) & ",")
+                sbSQL.Append(AddSqlValue(sqlValues, .WEB_ADRESI) & ",")
 
                 If Not (.IsBRUT_HACIMNull) Then
                     sbSQL.Append(AddSqlValue(sqlValues, .BRUT_HACIM) & ",")

@@ -316,7 +316,7 @@ Partial Module TALNORIXUtils
                 qry.Append("'" & Replace(.BUHAR_SURE, "'", "''") & "',")
                 qry.Append("'" & Replace(.CEPHE_KAPLAMASI, "'", "''") & "',")
                 qry.Append("'" & Replace(.ANAMESAJ, "'", "''") & "',")
-                qry.Append("'" & Replace(.TIPI_ADI, "'", "''") & " ')")
+                qry.Append("'" & Replace(.TIPI_ADI, "'", "''") & "')")
 
 
             End With
@@ -393,7 +393,7 @@ Partial Module TALNORIXUtils
                 qry.Append("'" & Replace(.DOSYA_YOLU, "'", "''") & "',")
 
                 qry.Append("'" & Replace(.YOGUSMA, "'", "''") & "',")
-                qry.Append("'" & Replace(.BILESEN_ADI, "'", "''") & " ')")
+                qry.Append("'" & Replace(.BILESEN_ADI, "'", "''") & "')")
 
             End With
 
@@ -452,8 +452,8 @@ Partial Module TALNORIXUtils
                     qry.Append(AppMgr.projectId_gecici & ",")
                 End If
 
-                qry.Append("'" & Replace(.TIPI, "'", "''") & " ',")
-                qry.Append("'" & Replace(.SIRA_NO, "'", "''") & " ',")
+                qry.Append("'" & Replace(.TIPI, "'", "''") & "',")
+                qry.Append("'" & Replace(.SIRA_NO, "'", "''") & "',")
                 qry.Append("'" & Replace(.U_DEGERI, "'", "''") & "',")
 
                 qry.Append("'" & Replace(.TOPLAM_ALAN, "'", "''") & "',")

@@ -117,8 +117,8 @@ Partial Module TALNORIXUtils
                 End If
                 sqlbuilder.Append("'" + sqlQuote(.TELEFON) + "',")
                 sqlbuilder.Append("'" + sqlQuote(.FAKS) + "',")
-                sqlbuilder.Append("'" + sqlQuote(.E_POSTA) + " ',")
-                sqlbuilder.Append("'" + sqlQuote(.WEB_ADRESI) + " ',")
+                sqlbuilder.Append("'" + sqlQuote(.E_POSTA) + "',")
+                sqlbuilder.Append("'" + sqlQuote(.WEB_ADRESI) + "',")
                 If Not .IsBRUT_HACIMNull Then
                     sqlbuilder.Append("'" + sqlQuote(.BRUT_HACIM) + "',")
                 Else
@@ -290,8 +290,8 @@ Partial Module TALNORIXUtils
                     ' PROJE_ID is forced to 1 to match the temporary project row, while KAPI_ID
                     ' keeps the source value.
                     sqlbuilder.Append("1,")
-                    sqlbuilder.Append("'" + sqlQuote(.TIPI) + " ',")
-                    sqlbuilder.Append("'" + sqlQuote(.SIRA_NO) + " ',")
+                    sqlbuilder.Append("'" + sqlQuote(.TIPI) + "',")
+                    sqlbuilder.Append("'" + sqlQuote(.SIRA_NO) + "',")
                     sqlbuilder.Append("'" + sqlQuote(.U_DEGERI) + "',")
                     sqlbuilder.Append("'" + sqlQuote(.TOPLAM_ALAN) + "',")
                     sqlbuilder.Append("'" + sqlQuote(.KAPI_TIPI) + "')")

@@ -37,8 +37,7 @@ Public Class ProjeTests
     End Sub
 
     ''' <summary>
-    ''' The rows of a table as text, sorted; the fields trimmed, as a door's TIPI and SIRA_NO gain a space at each
-    ''' copy (insertKapi, loadKapi, copyKapi).
+    ''' The rows of a table as text, sorted; the fields trimmed.
     ''' </summary>
     Private Shared Function Satirlar(ByVal tablo As String) As List(Of String)
         Return TALNORIXUtils.TabloGetirInt(tablo, "", "", "").Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray.Select(Function(o) o.ToString.Trim))).OrderBy(Function(s) s).ToList
