@@ -103,6 +103,8 @@ Partial Module TALNORIXUtils
             getPencereYon = ds
         Catch ex As Exception
             MessageBox.Show("İşleme Devam Edilemiyor " & ex.Message)
+        Finally
+            cn.Close()
         End Try
     End Function
 
@@ -326,9 +328,10 @@ End Function
                                     Else
                                         codeOfBilesenList = ds.Tables(0).Rows(0)(0)
                                     End If
-                                    cn1.Close()
                                 Catch ex As Exception
                                     MessageBox.Show("İşleme Devam Edilemiyor " & ex.Message)
+                                Finally
+                                    cn1.Close()
                                 End Try
                                 newRow.Item("0") = codeOfBilesenList
                                 newRow.Item("1") = drWD.BILESEN_ADI
@@ -336,7 +339,7 @@ End Function
                                 newRow.Item("3") = virgulToNokta(drWD.MU)
                                 newRow.Item("4") = virgulToNokta(drWD.MU) * (virgulToNokta(drWD.KALINLIK) / 100)
                                 newRow.Item("5") = drWD.LAMBDA
-                                newRow.Item("6") = Math.Round((drWD.KALINLIK / 100) / virgulToNokta(drWD.LAMBDA), 3)
+                                newRow.Item("6") = Math.Round((virgulToNokta(drWD.KALINLIK) / 100) / virgulToNokta(drWD.LAMBDA), 3)
                                 newRow.Item("7") = temp1(i - 3)
                                 newRow.Item("8") = temp2(i - 3)
                                 Resultset1.Rows.Add(newRow)
@@ -422,16 +425,12 @@ End Function
         App_Path = System.AppDomain.CurrentDomain.BaseDirectory
     End Function
     ''' <summary>
-    ''' Only digits, '.' and backspace pass. bln keeps its value between calls and is reset only
-    ''' while the text holds no '.', which lets the key through. Once a '.' exists, a second '.' is
-    ''' blocked.
+    ''' Only digits, '.' and backspace pass. Once a '.' exists, a second '.' is blocked.
     ''' </summary>
     Public Sub posnumeric(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        bln = False
         If (Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 57) And Asc(e.KeyChar) <> 46 And Asc(e.KeyChar) <> 8 Then
             bln = True
-        End If
-        If sender.Text.IndexOf(".") = -1 Then
-            bln = False
         ElseIf Asc(e.KeyChar) = Asc(".") And sender.Text.IndexOf(".") <> -1 Then
             bln = True
         End If

@@ -142,8 +142,11 @@ Partial Module TALNORIXUtils
             Dim cmd As OleDbCommand = New OleDbCommand(sorgu, cn)
 
             cn.Open()
-
-            Return cmd.ExecuteScalar.ToString()
+            Try
+                Return cmd.ExecuteScalar.ToString()
+            Finally
+                cn.Close()
+            End Try
 
         Catch
 
@@ -386,10 +389,11 @@ Partial Module TALNORIXUtils
 
             Dim cmduser As OleDbCommand
             Dim DataBaseName As String = System.Configuration.ConfigurationSettings.AppSettings("ConnectionPath").ToString.Trim
-            For i As Integer = 0 To Kolonlist.Count - 1
+            ' From the last pair back, so a value removed does not shift the ones still to be read.
+            For i As Integer = Kolonlist.Count - 1 To 0 Step -1
                 If Verilist.Count > i Then
                     If Not IsDBNull(Kolonlist.Item(i)) And Not IsDBNull(Verilist.Item(i)) Then
-                        kolon = kolon + Kolonlist.Item(i).ToString + ","
+                        kolon = Kolonlist.Item(i).ToString + "," + kolon
                     Else
                         Verilist.RemoveAt(i)
                     End If
@@ -461,7 +465,7 @@ Partial Module TALNORIXUtils
     Public Function Buyukkontrol(gelen As String, ustlimit As Decimal) As Decimal
 
         If IsNumeric(gelen) Then
-            If Decimal.Parse(gelen.Replace(",", ".")) > ustlimit Then
+            If Decimal.Parse(gelen.Replace(",", "."), Globalization.CultureInfo.InvariantCulture) > ustlimit Then
                 MessageBox.Show("Bu alana " & ustlimit & "'den büyük değer giremezsiniz!..")
                 Return -1
             Else

@@ -256,14 +256,14 @@ Partial Module TALNORIXUtils
         Dim connectPath As String = ConfigurationSettings.AppSettings.Item("ConnectionPath").ToString.Trim
         cn1.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & connectPath & AppMgr.mainDB & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
         Dim ds As New DataSet
-        Dim str As String = "select  from YAPI_BILESENLERI_LIST WHERE YAPI_BILESENI_LIST_ID = " & id
+        Dim str As String = "select DOSYA_YOLU_R from YAPI_BILESENLERI_LIST WHERE YAPI_BILESENI_LIST_ID = " & id
         Dim oleCmdBas As OleDbCommand = New OleDbCommand(str, cn1)
         Dim retValue As String
         Try
             Dim daBas As OleDbDataAdapter = New OleDbDataAdapter(oleCmdBas)
             daBas.Fill(ds)
             If ds.Tables(0).Rows.Count <> 0 Then
-                If ds.Tables(0).Rows(0).Item(0) = "" Then
+                If ds.Tables(0).Rows(0).Item(0).ToString = "" Then
                     retValue = "0"
                 Else
                     retValue = ds.Tables(0).Rows(0).Item(0)
@@ -291,7 +291,7 @@ Partial Module TALNORIXUtils
             Dim daBas As OleDbDataAdapter = New OleDbDataAdapter(oleCmdBas)
             daBas.Fill(ds)
             If ds.Tables(0).Rows.Count <> 0 Then
-                If ds.Tables(0).Rows(0).Item(0) = "" Then
+                If ds.Tables(0).Rows(0).Item(0).ToString = "" Then
                     retValue = "/pix/KTB_R.jpg"
                 Else
                     retValue = ds.Tables(0).Rows(0).Item(0)

@@ -71,6 +71,38 @@ Public Class VeriKatmaniTests
         TALNORIXUtils.insertProje(ds, "TMP_PROJE")
     End Sub
 
+    <Fact>
+    Public Sub Kaydet_bos_degeri_atlar_sonrakiler_kendi_kolonuna()
+        ' A DBNull in the middle: its column is left out, and the values after it keep their own columns.
+        TALNORIXUtils.Kaydet("MESAJ", New ArrayList(New String() {"MESAJ_NO", "FORM_ADI", "MESAJ_GRUP", "MESAJ_METNI"}), _
+                             New ArrayList(New Object() {"50", DBNull.Value, "5", "'Yeni mesaj'"}))
+        Assert.Equal("5", TALNORIXUtils.Tekdeger("MESAJ", "MESAJ_NO", "50", "MESAJ_GRUP"))
+        Assert.Equal("Yeni mesaj", TALNORIXUtils.Tekdeger("MESAJ", "MESAJ_NO", "50", "MESAJ_METNI"))
+    End Sub
+
+    <Fact>
+    Public Sub Rapor_resmi_listeden_okunur()
+        Dim yol As String = Nothing
+        Assert.Empty(KutulariYanitla(DialogResult.OK, Sub() yol = TALNORIXUtils.getRaporPix("2")))
+        Assert.Equal("/pix/SIVA_R.jpg", yol)
+    End Sub
+
+    <Fact>
+    Public Sub Sayi_kutusu_harfi_her_zaman_durdurur()
+        Dim kutu As New TextBox
+        Dim durdurur = Function(metin As String, tus As Char) As Boolean
+                           kutu.Text = metin
+                           Dim e As New KeyPressEventArgs(tus)
+                           TALNORIXUtils.posnumeric(kutu, e)
+                           Return e.Handled
+                       End Function
+        Assert.True(durdurur("12", "a"c))
+        Assert.True(durdurur("1.5", "a"c))
+        ' A digit after a refused letter passes; a second point does not.
+        Assert.False(durdurur("1.5", "7"c))
+        Assert.True(durdurur("1.5", "."c))
+    End Sub
+
     ''' <summary>
     ''' A project row without the fields the insert gives defaults for: date, volume, inside temperature,
     ''' ventilation type, ceiling and address lines; il is its region (BOLGE_KODU).
