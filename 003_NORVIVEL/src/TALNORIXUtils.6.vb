@@ -60,10 +60,8 @@ Partial Module TALNORIXUtils
                     ' in sqlValues.
                     sbSQL.Append(.KAPI_ID & ",")
                     sbSQL.Append(AppMgr.projectId & ",")
-                    ' Joining with " " turns the value into a string that is never Nothing. The
-                    ' stored text ends with a space.
-                    sbSQL.Append(AddSqlValue(sqlValues, .TIPI & " ") & ",")
-                    sbSQL.Append(AddSqlValue(sqlValues, .SIRA_NO & " ") & ",")
+                    sbSQL.Append(AddSqlValue(sqlValues, .TIPI) & ",")
+                    sbSQL.Append(AddSqlValue(sqlValues, .SIRA_NO) & ",")
                     sbSQL.Append(AddSqlValue(sqlValues, .U_DEGERI) & ",")
                     sbSQL.Append(AddSqlValue(sqlValues, .TOPLAM_ALAN) & ",")
                     sbSQL.Append(AddSqlValue(sqlValues, .KAPI_TIPI) & ")")
@@ -83,6 +81,7 @@ Partial Module TALNORIXUtils
             ' before setting its ConnectionString again.
             cn.Close()
         Catch ex As Exception
+            kayitHatasi = True
             MessageBox.Show("İşleme Devam Edilemiyor " & ex.Message)
         End Try
     End Sub
@@ -167,6 +166,7 @@ Partial Module TALNORIXUtils
             Next
             cn.Close()
         Catch ex As Exception
+            kayitHatasi = True
             MessageBox.Show("İşleme Devam Edilemiyor " & ex.Message)
         End Try
     End Sub
@@ -254,7 +254,7 @@ Partial Module TALNORIXUtils
                     sbSQL.Append(.BILESEN_LIST_ID & ",")
                     sbSQL.Append(AddSqlValue(sqlValues, .DOSYA_YOLU) & ",")
                     sbSQL.Append(AddSqlValue(sqlValues, .YOGUSMA) & ",")
-                    sbSQL.Append(AddSqlValue(sqlValues, .BILESEN_ADI & " ") & ")")
+                    sbSQL.Append(AddSqlValue(sqlValues, .BILESEN_ADI) & ")")
                 End With
                 Dim sCommandYBile As String = sbSQL.ToString
                 Dim cmdYbilesenleri As New OleDbCommand(sCommandYBile, cn)
@@ -353,8 +353,8 @@ Partial Module TALNORIXUtils
                     sbSQL.Append(AddSqlValue(sqlValues, .U_DEGERI) & ",")
                     sbSQL.Append(AddSqlValue(sqlValues, .ALPHA_I) & ",")
                     sbSQL.Append(AddSqlValue(sqlValues, .ALPHA_D) & ",")
-                    sbSQL.Append(.LAST_UPDATE_STATU_B & ",")
                     sbSQL.Append(.LAST_UPDATE_STATU_F & ",")
+                    sbSQL.Append(.LAST_UPDATE_STATU_B & ",")
                     sbSQL.Append(.LAST_UPDATE_STATU_Y & ",")
                     sbSQL.Append(.LAST_UPDATE_STATU_Z & ",")
                     sbSQL.Append(.LAST_UPDATE_STATU_R & ",")
@@ -392,7 +392,7 @@ Partial Module TALNORIXUtils
                     sbSQL.Append(AddSqlValue(sqlValues, .BUHAR_DIS_NEM) & ",")
                     sbSQL.Append(AddSqlValue(sqlValues, .BUHAR_SURE) & ",")
                     sbSQL.Append(AddSqlValue(sqlValues, .CEPHE_KAPLAMASI) & ",")
-                    sbSQL.Append(AddSqlValue(sqlValues, .TIPI_ADI & " ") & ")")
+                    sbSQL.Append(AddSqlValue(sqlValues, .TIPI_ADI) & ")")
 
                 End With
                 Dim sCommandYBile As String = sbSQL.ToString
@@ -538,8 +538,8 @@ Partial Module TALNORIXUtils
                 End If
                 sbSQL.Append(AddSqlValue(sqlValues, .TELEFON) & ",")
                 sbSQL.Append(AddSqlValue(sqlValues, .FAKS) & ",")
-                sbSQL.Append(AddSqlValue(sqlValues, .E_POSTA & " ") & ",")
-                sbSQL.Append(AddSqlValue(sqlValues, .WEB_ADRESI & " ") & ",")
+                sbSQL.Append(AddSqlValue(sqlValues, .E_POSTA) & ",")
+                sbSQL.Append(AddSqlValue(sqlValues, .WEB_ADRESI) & ",")
 
                 If Not (.IsBRUT_HACIMNull) Then
                     sbSQL.Append(AddSqlValue(sqlValues, .BRUT_HACIM) & ",")
@@ -648,18 +648,21 @@ Partial Module TALNORIXUtils
                 End If
 
                 ' These values are read from the row after the null branches above. The insert
-                ' itself runs only after all of them are assigned.
-                AppMgr.camalama_kucukmu = dsRow.CAMLAMA_KUCUKMU
+                ' itself runs only after all of them are assigned. A field the row lacks leaves
+                ' its AppMgr value unchanged.
+                If Not .IsCAMLAMA_KUCUKMUNull Then AppMgr.camalama_kucukmu = dsRow.CAMLAMA_KUCUKMU
 
-                AppMgr.yBagilIc = .IC_BAGIL_NEM
-                AppMgr.bBagilIc = .IC_BAGIL_NEM
-                AppMgr.tarih = .PROJE_TARIHI
-                AppMgr.brutHacim = virgulToNokta(.BRUT_HACIM)
+                If Not .IsIC_BAGIL_NEMNull Then
+                    AppMgr.yBagilIc = .IC_BAGIL_NEM
+                    AppMgr.bBagilIc = .IC_BAGIL_NEM
+                End If
+                If Not .IsPROJE_TARIHINull Then AppMgr.tarih = .PROJE_TARIHI
+                If Not .IsBRUT_HACIMNull Then AppMgr.brutHacim = virgulToNokta(.BRUT_HACIM)
 
-                AppMgr.Ti = virgulToNokta(.IC_SICAKLIK)
+                If Not .IsIC_SICAKLIKNull Then AppMgr.Ti = virgulToNokta(.IC_SICAKLIK)
 
                 ' Any value other than "1" or "2" leaves AppMgr.havalandirma unchanged.
-                If .HAVALANDIRMA_TIPI = "1" Then
+                If Not .IsHAVALANDIRMA_TIPINull AndAlso .HAVALANDIRMA_TIPI = "1" Then
 
                     AppMgr.havalandirma = "D"
 
@@ -667,22 +670,22 @@ Partial Module TALNORIXUtils
                     ' 264. For type "2" or any other value, ozgulIsiKaybi keeps its previous
                     ' value.
                     AppMgr.ozgulIsiKaybi = 0.264 * AppMgr.brutHacim
-                ElseIf .HAVALANDIRMA_TIPI = "2" Then
+                ElseIf Not .IsHAVALANDIRMA_TIPINull AndAlso .HAVALANDIRMA_TIPI = "2" Then
                     AppMgr.havalandirma = "M"
                 End If
                 ' CType to Double throws on a result that is not numeric. The copy would then end
                 ' here, before the insert runs.
-                AppMgr.fiIc = CType((TekdegerMain("BINA_TIPLERI", "BINA_TIPI_ID", CStr(.BINA_TIPI), "IC_KAZANC")), Double)
+                If Not .IsBINA_TIPINull Then AppMgr.fiIc = CType((TekdegerMain("BINA_TIPLERI", "BINA_TIPI_ID", CStr(.BINA_TIPI), "IC_KAZANC")), Double)
                 ' Only "1" and "2" are mapped. Any other ceiling value leaves AppMgr.tavan
                 ' unchanged.
-                If dsRow.TAVAN = "1" Then
+                If Not .IsTAVANNull AndAlso dsRow.TAVAN = "1" Then
                     AppMgr.tavan = "K"
-                ElseIf dsRow.TAVAN = "2" Then
+                ElseIf Not .IsTAVANNull AndAlso dsRow.TAVAN = "2" Then
                     AppMgr.tavan = "B"
                 End If
                 AppMgr.kurulusAd = .KURULUSU
-                AppMgr.kurulusAdres1 = .ADRES_SATIR1
-                AppMgr.kurulusAdres2 = .ADRES_SATIR2
+                If Not .IsADRES_SATIR1Null Then AppMgr.kurulusAdres1 = .ADRES_SATIR1
+                If Not .IsADRES_SATIR2Null Then AppMgr.kurulusAdres2 = .ADRES_SATIR2
                 AppMgr.kurulusEPosta = .E_POSTA
                 AppMgr.kurulusFaks = .FAKS
                 AppMgr.kurulusTel = .TELEFON
@@ -700,12 +703,12 @@ Partial Module TALNORIXUtils
 
             cn.Close()
             ' This runs only after the insert succeeds. AppMgr.il, first set to IL above, now
-            ' holds BOLGE_KODU.
-            AppMgr.il = dsRow.BOLGE_KODU
+            ' holds BOLGE_KODU when the row has one.
+            If Not dsRow.IsBOLGE_KODUNull Then AppMgr.il = dsRow.BOLGE_KODU
 
             ' The region is derived only after a successful insert. On failure, AppMgr.bolge keeps
             ' its earlier value.
-            AppMgr.bolge = findBolge(dsRow.BOLGE_KODU)
+            AppMgr.bolge = findBolge(AppMgr.il)
 
         Catch ex As Exception
             MessageBox.Show("İşleme Devam Edilemiyorxxxx " & ex.Message)

@@ -37,8 +37,7 @@ Public Class ProjeTests
     End Sub
 
     ''' <summary>
-    ''' The rows of a table as text, sorted; the fields trimmed, as a door's TIPI and SIRA_NO gain a space at each
-    ''' copy (insertKapi, loadKapi, copyKapi).
+    ''' The rows of a table as text, sorted; the fields trimmed.
     ''' </summary>
     Private Shared Function Satirlar(ByVal tablo As String) As List(Of String)
         Return TALNORIXUtils.TabloGetirInt(tablo, "", "", "").Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray.Select(Function(o) o.ToString.Trim))).OrderBy(Function(s) s).ToList
@@ -123,6 +122,19 @@ Public Class ProjeTests
         liste.btnSil.PerformClick()
         Assert.Equal(0, liste.viewProje.Items.Count)
         Assert.Empty(Satirlar("PENCERE"))
+    End Sub
+
+    <Fact>
+    Public Sub Yarim_kalan_kayit_basarili_sayilmaz()
+        ProjeGir()
+        KapiGir()
+        Dim kaydet As New frmSaveAs
+        kaydet.Show()
+        KutulariYanitla(DialogResult.Yes, Sub() kaydet.btnOK.PerformClick())
+        ' Saved again with a door the save cannot read: the error is shown, and no success after it.
+        TALNORIXUtils.Degistir("TMP_KAPI", "PROJE_ID", "1", "KAPI_TIPI", "NULL")
+        Dim kutular = KutulariYanitla(DialogResult.OK, AddressOf TALNORIXUtils.saveProje)
+        Assert.Contains("KAPI_TIPI", kutular.Single())
     End Sub
 
     <Fact>

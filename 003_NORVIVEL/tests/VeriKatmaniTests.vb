@@ -72,6 +72,72 @@ Public Class VeriKatmaniTests
     End Sub
 
     <Fact>
+    Public Sub Kaydet_bos_degeri_atlar_sonrakiler_kendi_kolonuna()
+        ' A DBNull in the middle: its column is left out, and the values after it keep their own columns.
+        TALNORIXUtils.Kaydet("MESAJ", New ArrayList(New String() {"MESAJ_NO", "FORM_ADI", "MESAJ_GRUP", "MESAJ_METNI"}), _
+                             New ArrayList(New Object() {"50", DBNull.Value, "5", "'Yeni mesaj'"}))
+        Assert.Equal("5", TALNORIXUtils.Tekdeger("MESAJ", "MESAJ_NO", "50", "MESAJ_GRUP"))
+        Assert.Equal("Yeni mesaj", TALNORIXUtils.Tekdeger("MESAJ", "MESAJ_NO", "50", "MESAJ_METNI"))
+    End Sub
+
+    <Fact>
+    Public Sub Rapor_resmi_listeden_okunur()
+        Dim yol As String = Nothing
+        Assert.Empty(KutulariYanitla(DialogResult.OK, Sub() yol = TALNORIXUtils.getRaporPix("2")))
+        Assert.Equal("/pix/SIVA_R.jpg", yol)
+    End Sub
+
+    <Fact>
+    Public Sub Sayi_kutusu_harfi_her_zaman_durdurur()
+        Dim kutu As New TextBox
+        Dim durdurur = Function(metin As String, tus As Char) As Boolean
+                           kutu.Text = metin
+                           Dim e As New KeyPressEventArgs(tus)
+                           TALNORIXUtils.posnumeric(kutu, e)
+                           Return e.Handled
+                       End Function
+        Assert.True(durdurur("12", "a"c))
+        Assert.True(durdurur("1.5", "a"c))
+        ' A digit after a refused letter passes; a second point does not.
+        Assert.False(durdurur("1.5", "7"c))
+        Assert.True(durdurur("1.5", "."c))
+    End Sub
+
+    ''' <summary>
+    ''' A project row without the fields the insert gives defaults for: date, volume, inside temperature,
+    ''' ventilation type, ceiling and address lines; il is its region (BOLGE_KODU).
+    ''' </summary>
+    Private Shared Function EksikProje(ByVal il As Object) As dsProje
+        Dim ds As New dsProje
+        Dim r As DataRow = ds.Tables(0).NewRow()
+        For Each c As DataColumn In ds.Tables(0).Columns
+            If c.DataType Is GetType(String) Then r(c) = ""
+        Next
+        r("PROJE_ID") = 1 : r("PROJE_ADI") = "Eksik" : r("IL") = "Ankara" : r("BOLGE_KODU") = il : r("BINA_TIPI") = 1
+        For Each ad As String In New String() {"BRUT_HACIM", "IC_SICAKLIK", "HAVALANDIRMA_TIPI", "TAVAN", "ADRES_SATIR1", "ADRES_SATIR2"}
+            r(ad) = DBNull.Value
+        Next
+        ds.Tables(0).Rows.Add(r)
+        Return ds
+    End Function
+
+    <Fact>
+    Public Sub Eksik_alanli_proje_kaydedilir_ve_acilir()
+        ' No region either: insertProje warns once, stores the row and gives its id.
+        Dim id As String = Nothing
+        Dim kutular = KutulariYanitla(DialogResult.OK, Sub() id = TALNORIXUtils.insertProje(EksikProje(DBNull.Value), "TMP_PROJE"))
+        Assert.Contains("İl Bilgisi", kutular.Single())
+        Assert.Equal("1", id)
+        Assert.Empty(KutulariYanitla(DialogResult.OK, Sub() id = TALNORIXUtils.insertProje(EksikProje("Ankara"), "PROJE")))
+        Assert.NotNull(id)
+        ' Opened again: the row without a date reaches the working table.
+        AppMgr.projectId = id
+        Assert.Empty(KutulariYanitla(DialogResult.OK, AddressOf TALNORIXUtils.projeRealtoTemp))
+        Assert.Equal("Eksik", TALNORIXUtils.Tekdeger("TMP_PROJE", "PROJE_ID", "1", "PROJE_ADI"))
+        Assert.Equal(3, AppMgr.bolge)
+    End Sub
+
+    <Fact>
     Public Sub Ana_pencere_menusu_formlari_acar_proje_kapatinca_kapanir()
         ProjeEkle("Menü Projesi", "Ankara", "1000")
         Dim onceki As frmMain = AppMgr.frmMain
