@@ -81,9 +81,10 @@ Partial Module TALNORIXUtils
     End Sub
 
     ''' <summary>
-    ''' Set by a load step whose insert fails, so saveProje does not report the save as done.
+    ''' Set by a load step whose insert fails, so neither saveProje nor the main window counts the
+    ''' save as done.
     ''' </summary>
-    Dim kayitHatasi As Boolean = False
+    Public kayitHatasi As Boolean = False
 
     ''' <summary>
     ''' tmp tablolardaki kayıtları asıl modüle aktarma kısmı.

@@ -59,7 +59,7 @@ Public Class frmMain
     ''' Refreshes the main window after the project was stored under another id or name.
     ''' </summary>
     Public Shared Sub olayitetikle(ByVal s As String)
-        TALNORIXUtils.KayitDegisti_reset()
+        If Not TALNORIXUtils.kayitHatasi Then TALNORIXUtils.KayitDegisti_reset()
         AppMgr.frmMain.Text = "Isı Yalıtımı Programı - " & AppMgr.projeAdi
     End Sub
 
@@ -145,7 +145,7 @@ Public Class frmMain
             farkliKaydet()
         Else
             ilerleyerekCalistir("Proje kaydediliyor", AddressOf TALNORIXUtils.saveProje)
-            TALNORIXUtils.KayitDegisti_reset()
+            If Not TALNORIXUtils.kayitHatasi Then TALNORIXUtils.KayitDegisti_reset()
         End If
     End Sub
 

@@ -70,6 +70,18 @@ Public Class AnaPencereTests
     End Sub
 
     <Fact>
+    Public Sub Kaydet_basarisizsa_degisiklik_kaydedilmemis_kalir()
+        ProjeTests.ProjeGir()
+        KutulariYanitla(DialogResult.Yes, Sub() FormaYanit(Of frmSaveAs)(Sub(s) s.btnOK.PerformClick(), AddressOf ana.mnuFarkliKaydet.PerformClick))
+        Assert.False(TALNORIXUtils.KayitDegistimi())
+        ' A door the save cannot read: Kaydet shows the error and the project stays unsaved.
+        ProjeTests.KapiGir()
+        TALNORIXUtils.Degistir("TMP_KAPI", "PROJE_ID", "1", "KAPI_TIPI", "NULL")
+        KutulariYanitla(DialogResult.OK, AddressOf ana.mnuKaydet.PerformClick)
+        Assert.True(TALNORIXUtils.KayitDegistimi())
+    End Sub
+
+    <Fact>
     Public Sub Q_degeri_yeniden_secilince_projeyi_yeniden_hesaplar()
         ProjeTests.ProjeGir()
         ana.mnuQDegeri.PerformClick()
