@@ -189,11 +189,13 @@ Partial Public Class frmYapiElemanlari
             ' caller would not see them.
             da.Fill(dscYapiBileseniLists, dscYapiBileseniLists.Tables(0).TableName)
             cn.Close()
-            ' On any exception a message is shown and the function returns Nothing, because the
-            ' result is only assigned after a successful fill.
+            ' On any exception a message is shown and the dataset goes back as filled so far.
             selectBilesenFromArsiv = dscYapiBileseniLists
         Catch ex As Exception
             MessageBox.Show("İşleme Devam Edilemiyor " + ex.Message)
+            selectBilesenFromArsiv = dscYapiBileseniLists
+        Finally
+            cn.Close()
         End Try
 
     End Function
@@ -227,6 +229,9 @@ Partial Public Class frmYapiElemanlari
             selectElemanFromArsiv = dscYapiElemanLists
         Catch ex As Exception
             MessageBox.Show("İşleme Devam Edilemiyor " + ex.Message)
+            selectElemanFromArsiv = dscYapiElemanLists
+        Finally
+            cn.Close()
         End Try
 
     End Function
@@ -371,6 +376,8 @@ Partial Public Class frmYapiElemanlari
             cn.Close()
         Catch ex As Exception
             MessageBox.Show("İşleme Devam Edilemiyor " + ex.Message)
+        Finally
+            cn.Close()
         End Try
 
     End Sub
@@ -434,6 +441,8 @@ Partial Public Class frmYapiElemanlari
                 cn.Close()
             Catch ex As Exception
                 MessageBox.Show("İşleme Devam Edilemiyor " + ex.Message)
+            Finally
+                cn.Close()
             End Try
         Next
     End Sub

@@ -14,7 +14,7 @@ Partial Public Class frmYapiElemanlari
     ''' </summary>
     Private Function isBaslik(ByVal id As String) As Boolean
         ' ConnectionString may only be changed while cn is closed, so each method here closes cn
-        ' before it returns normally. Path and file name are joined with no separator added.
+        ' in its Finally, after an error too. Path and file name are joined with no separator added.
         Dim sqlConPath As String = ConfigurationSettings.AppSettings("ConnectionPath").ToString().Trim
         cn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & sqlConPath & mainDB & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
 
@@ -58,7 +58,7 @@ Partial Public Class frmYapiElemanlari
             ' After an error the function ends without Return, so it gives back False.
             MessageBox.Show("İşleme Devam Edilemiyor " & ex.Message)
         Finally
-
+            cn.Close()
         End Try
     End Function
 
@@ -154,7 +154,7 @@ Partial Public Class frmYapiElemanlari
         Catch ex As Exception
             MessageBox.Show("İşleme Devam Edilemiyor " & ex.Message)
         Finally
-
+            cn.Close()
         End Try
     End Sub
 
@@ -406,10 +406,11 @@ Partial Public Class frmYapiElemanlari
             Return dsYapiBilesenleri
 
         Catch ex As Exception
-            ' After an error this returns Nothing instead of a dataset.
+            ' After an error the dataset goes back as filled so far, so the caller lists no more.
             MessageBox.Show("İşleme Devam Edilemiyor " & ex.Message)
+            Return dsYapiBilesenleri
         Finally
-
+            cn.Close()
         End Try
     End Function
     Private Function selectBilesenBaslik() As dsYapiBilesenleriList
@@ -439,10 +440,11 @@ Partial Public Class frmYapiElemanlari
             Return dsYapiBilesenleri
 
         Catch ex As Exception
-            ' After an error this returns Nothing instead of a dataset.
+            ' After an error the dataset goes back as filled so far, so the caller lists no more.
             MessageBox.Show("İşleme Devam Edilemiyor " & ex.Message)
+            Return dsYapiBilesenleri
         Finally
-
+            cn.Close()
         End Try
     End Function
 

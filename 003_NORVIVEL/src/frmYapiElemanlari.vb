@@ -97,6 +97,8 @@ Partial Public Class frmYapiElemanlari
 
             Catch ex As System.Exception
                 MessageBox.Show("İşleme Devam Edilemiyor " & ex.Message)
+            Finally
+                cn.Close()
             End Try
         Next i
     End Sub
@@ -221,6 +223,8 @@ Partial Public Class frmYapiElemanlari
             End If
         Catch ex As System.Exception
             MessageBox.Show("İşleme Devam Edilemiyor " & ex.Message)
+        Finally
+            cn.Close()
         End Try
     End Function
     Private Sub cmbParentEleman_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbParentEleman.SelectedIndexChanged
@@ -532,6 +536,8 @@ Partial Public Class frmYapiElemanlari
 
             MessageBox.Show("İşleme Devam Edilemiyor " & ex.Message)
 
+        Finally
+            cn.Close()
         End Try
 
     End Sub

@@ -231,4 +231,30 @@ Public Class YapiElemanlariTests
         Assert.Equal("12", frm.tbAlan.Text)
     End Sub
 
+    <Fact>
+    Public Sub Listeden_silinen_eleman_secilince_editor_calismayi_surdurur()
+        For Each no As String In New String() {"1", "2"}
+            TALNORIXUtils.Kaydet("TMP_YAPI_ELEMANLARI", _
+                New ArrayList(New String() {"YAPI_ELEMANI_ID", "PROJE_ID", "ELEMAN_NO", "TIPI", "ALAN", "U_DEGERI", "ALPHA_I", "ALPHA_D", "CEPHE_KAPLAMASI", "TIPI_ADI"}), _
+                New ArrayList(New String() {"50" & no, "1", "'" & no & "'", "'DH'", "'" & no & "'", "'1'", "'0,13'", "'0,04'", "'0'", "'Duvar'"}))
+        Next
+        Dim kutular = KutulariYanitla(DialogResult.Yes, Sub()
+                                                            frm.cmbParentEleman.SelectedIndex = 1
+                                                            ' The element is deleted in the list while the editor still offers it.
+                                                            Dim liste As New frmYapiElemanlariList
+                                                            liste.Show()
+                                                            liste.viewProjeYapi.Items(1).Selected = True
+                                                            liste.btnDelete.PerformClick()
+                                                            liste.Close()
+                                                            frm.cmbChildEleman.SelectedItem = "DH-2"
+                                                            frm.cmbParentEleman.SelectedIndex = 2
+                                                            frm.cmbParentEleman.SelectedIndex = 1
+                                                            frm.cmbChildEleman.SelectedItem = "DH-1"
+                                                        End Sub)
+        Assert.Equal(3, kutular.Count)
+        Assert.StartsWith("İşleme Devam Edilemiyor", kutular(2))
+        Assert.Equal(New Object() {"Yeni", "DH-1"}, frm.cmbChildEleman.Items.Cast(Of Object).ToArray)
+        Assert.Equal("1", frm.tbAlan.Text)
+    End Sub
+
 End Class
