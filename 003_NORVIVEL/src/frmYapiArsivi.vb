@@ -50,12 +50,16 @@ Public Class frmYapiArsivi
             cn.Open()
             Dim adapter = New OleDb.OleDbDataAdapter(command)
             ' The rows are filled into the typed table's own name so they can be cast to
-            ' YAPI_ELEMAN_ARSIVRow. On an exception the message is shown and Nothing is returned.
+            ' YAPI_ELEMAN_ARSIVRow. On an exception the message is shown and the dataset goes back
+            ' as filled so far.
             adapter.Fill(ds, ds.Tables(0).TableName)
             cn.Close()
             Return ds
         Catch ex As Exception
             MessageBox.Show("İşleme Devam Edilemiyor " + ex.Message)
+            Return ds
+        Finally
+            cn.Close()
         End Try
     End Function
 
@@ -109,6 +113,9 @@ Public Class frmYapiArsivi
             Return ds
         Catch ex As Exception
             MessageBox.Show("İşleme Devam Edilemiyor " + ex.Message)
+            Return ds
+        Finally
+            cn.Close()
         End Try
 
     End Function
@@ -379,6 +386,8 @@ Public Class frmYapiArsivi
             cn.Close()
         Catch ex As Exception
             MessageBox.Show("İşleme Devam Edilemiyor " + ex.Message)
+        Finally
+            cn.Close()
         End Try
 
     End Sub

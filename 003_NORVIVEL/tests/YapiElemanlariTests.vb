@@ -257,4 +257,32 @@ Public Class YapiElemanlariTests
         Assert.Equal("1", frm.tbAlan.Text)
     End Sub
 
+    <Fact>
+    Public Sub Arsivden_silerken_veritabani_yoksa_liste_bosalir()
+        Dim veri As String = AppMgr.userDB
+        Dim kutular As List(Of String)
+        Dim satir As Integer = -1
+        Try
+            kutular = KutulariYanitla(DialogResult.OK, Sub()
+                                                           DisDuvar()
+                                                           FormaYanit(Of frmArsivAd)(Sub(a)
+                                                                                         a.tbArsivAdi.Text = "Yalıtımlı tuğla duvar"
+                                                                                         a.btnOK.PerformClick()
+                                                                                     End Sub, AddressOf frm.btnArsiveEkle.PerformClick)
+                                                           FormaYanit(Of frmYapiArsivi)(Sub(a)
+                                                                                            a.viewArsivEleman.Items(0).Selected = True
+                                                                                            File.Move(veri, veri & ".yok")
+                                                                                            a.btnDelete.PerformClick()
+                                                                                            satir = a.viewArsivEleman.Items.Count
+                                                                                            a.btnCancel.PerformClick()
+                                                                                        End Sub, AddressOf frm.btnArsivdenSec.PerformClick)
+                                                       End Sub)
+        Finally
+            File.Move(veri & ".yok", veri)
+        End Try
+        Assert.Equal(4, kutular.Count)
+        Assert.StartsWith("İşleme Devam Edilemiyor", kutular(3))
+        Assert.Equal(0, satir)
+    End Sub
+
 End Class
