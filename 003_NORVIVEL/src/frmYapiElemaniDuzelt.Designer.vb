@@ -81,7 +81,7 @@ Partial Class frmYapiElemaniDuzelt
         '
         'frmYapiElemaniDuzelt
         '
-        Me.AcceptButton = Me.btnVazgec
+        Me.AcceptButton = Me.btnOK
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.CancelButton = Me.btnVazgec
         Me.ClientSize = New System.Drawing.Size(600, 86)

@@ -232,6 +232,27 @@ Public Class YapiElemanlariTests
     End Sub
 
     <Fact>
+    Public Sub Ad_degistirmede_Enter_yeni_adi_kaydeder()
+        Dim kutular = KutulariYanitla(DialogResult.OK, Sub()
+                                                           DisDuvar()
+                                                           frm.tbAlan.Text = "10"
+                                                           frm.btnOK.PerformClick()
+                                                           Dim liste As New frmYapiElemanlariList
+                                                           liste.Show()
+                                                           liste.viewProjeYapi.Items(0).Selected = True
+                                                           FormaYanit(Of frmYapiElemaniDuzelt)(Sub(d)
+                                                                                                   d.tbYapiElemani.Text = "Kuzey duvarı"
+                                                                                                   ' Enter in the box, as the message loop hands a key down on.
+                                                                                                   Dim tus As Message = Message.Create(d.tbYapiElemani.Handle, &H100, New IntPtr(Keys.Enter), IntPtr.Zero)
+                                                                                                   d.tbYapiElemani.PreProcessMessage(tus)
+                                                                                               End Sub, AddressOf liste.btnAdDegistir.PerformClick)
+                                                           liste.Close()
+                                                       End Sub)
+        Assert.Equal(New String() {"Yeni ad kaydedildi."}, kutular.ToArray)
+        Assert.Equal("Kuzey duvarı", TALNORIXUtils.Tekdeger("TMP_YAPI_ELEMANLARI", "YAPI_ELEMANI_ID", AppMgr.yapielemaniId, "TIPI_ADI"))
+    End Sub
+
+    <Fact>
     Public Sub Listeden_silinen_eleman_secilince_editor_calismayi_surdurur()
         For Each no As String In New String() {"1", "2"}
             TALNORIXUtils.Kaydet("TMP_YAPI_ELEMANLARI", _
