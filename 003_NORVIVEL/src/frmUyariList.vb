@@ -1,7 +1,6 @@
 Public Class frmUyariList
     Dim mesajTablosu As DataTable
     Dim tablo As New DataTable
-    Dim secili As String = ""
 
     Private Sub frmUyariList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim i As Integer
@@ -55,12 +54,12 @@ Public Class frmUyariList
     End Sub
 
     Private Sub chklistUyari_ItemCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckEventArgs) Handles chklistUyari.ItemCheck
-        If Me.secili <> CStr(chklistUyari.SelectedValue) Then
-            If Tekdeger("MESAJ", "MESAJ_NO", CStr(chklistUyari.SelectedValue), "MESAJ_GERCEK_STATU").ToUpper = "TRUE" Then
-                ' Set before SetItemChecked, which raises ItemCheck again; the nested call sees
-                ' the same value and skips the lookup and message.
-                secili = CStr(chklistUyari.SelectedValue)
-                Me.chklistUyari.SetItemChecked(e.Index, True)
+        ' Only unchecking is guarded, and the row is the one at e.Index, which need not be the
+        ' selected one (Load checks rows itself).
+        If e.NewValue = CheckState.Unchecked Then
+            If Tekdeger("MESAJ", "MESAJ_NO", CStr(tablo.Rows(e.Index)("MESAJ_NO")), "MESAJ_GERCEK_STATU").ToUpper = "TRUE" Then
+                ' The new value is applied after this handler returns, so it is set back here.
+                e.NewValue = CheckState.Checked
 
                 ' Matches btnKyt_Click, which never writes an unchecked mandatory warning.
                 MessageBox.Show("Bu seçenekteki değişikliğiniz kaydedilmeyecek!..")

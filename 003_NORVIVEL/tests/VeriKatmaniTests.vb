@@ -101,4 +101,20 @@ Public Class VeriKatmaniTests
         AppMgr.frmMain = onceki
     End Sub
 
+    <Fact>
+    Public Sub Zorunlu_uyari_kaldirilan_satira_gore_korunur()
+        Dim frm As New frmUyariList
+        frm.Show()
+        Dim satirlar = frm.chklistUyari.Items.Cast(Of DataRowView).ToList
+        Dim zorunlu As Integer = satirlar.FindIndex(Function(r) CInt(r("MESAJ_NO")) = 27)
+        Dim serbest As Integer = satirlar.FindIndex(Function(r) CInt(r("MESAJ_NO")) = 7)
+        ' Another row than the one unchecked is selected.
+        frm.chklistUyari.SelectedIndex = serbest
+        Dim kutular = KutulariYanitla(DialogResult.OK, Sub() frm.chklistUyari.SetItemChecked(zorunlu, False))
+        Assert.Equal(New String() {"Bu seçenekteki değişikliğiniz kaydedilmeyecek!.."}, kutular.ToArray)
+        frm.chklistUyari.SelectedIndex = zorunlu
+        Assert.Empty(KutulariYanitla(DialogResult.OK, Sub() frm.chklistUyari.SetItemChecked(serbest, False)))
+        frm.Close()
+    End Sub
+
 End Class
