@@ -108,6 +108,8 @@ Partial Public Class frmSaveAs
                 cn.Close()
             Catch ex As Exception
                 MessageBox.Show("İşleme Devam Edilemiyor " & ex.Message)
+            Finally
+                cn.Close()
             End Try
 
             Return True

@@ -147,6 +147,8 @@ Public Class frmYapiElemanlariList
             cn.Close()
         Catch ex As Exception
             MessageBox.Show("İşleme Devam Edilemiyor " & ex.Message)
+        Finally
+            cn.Close()
         End Try
 
     End Sub
@@ -242,6 +244,8 @@ Public Class frmYapiElemanlariList
 
             Catch ex As Exception
                 MessageBox.Show("İşleme Devam Edilemiyor " & ex.Message)
+            Finally
+                cn.Close()
             End Try
 
         End If
