@@ -46,8 +46,8 @@ Partial Public Class frmTavsiyePencereU
     ''' and the result goes to AppMgr.PencereUdegeri.
     ''' </summary>
     Private Sub PictureBox1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox1.DoubleClick
-        ' A double-click left of x 85 or above y 46 does nothing, and the form stays open.
-        If x < 85 Or y < 46 Then Exit Sub
+        ' A double-click at or left of x 85, or above y 46, does nothing, and the form stays open.
+        If x <= 85 Or y < 46 Then Exit Sub
 
         ' Column bounds are exclusive and meet at consecutive integers, so an integer position
         ' falls in at most one column. For example, x 114 belongs to this column and x 115 to the
