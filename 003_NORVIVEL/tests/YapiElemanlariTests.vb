@@ -250,4 +250,79 @@ Public Class YapiElemanlariTests
         Assert.Equal("12", frm.tbAlan.Text)
     End Sub
 
+    <Fact>
+    Public Sub Ad_degistirmede_Enter_yeni_adi_kaydeder()
+        Dim kutular = KutulariYanitla(DialogResult.OK, Sub()
+                                                           DisDuvar()
+                                                           frm.tbAlan.Text = "10"
+                                                           frm.btnOK.PerformClick()
+                                                           Dim liste As New frmYapiElemanlariList
+                                                           liste.Show()
+                                                           liste.viewProjeYapi.Items(0).Selected = True
+                                                           FormaYanit(Of frmYapiElemaniDuzelt)(Sub(d)
+                                                                                                   d.tbYapiElemani.Text = "Kuzey duvarı"
+                                                                                                   ' Enter in the box, as the message loop hands a key down on.
+                                                                                                   Dim tus As Message = Message.Create(d.tbYapiElemani.Handle, &H100, New IntPtr(Keys.Enter), IntPtr.Zero)
+                                                                                                   d.tbYapiElemani.PreProcessMessage(tus)
+                                                                                               End Sub, AddressOf liste.btnAdDegistir.PerformClick)
+                                                           liste.Close()
+                                                       End Sub)
+        Assert.Equal(New String() {"Yeni ad kaydedildi."}, kutular.ToArray)
+        Assert.Equal("Kuzey duvarı", TALNORIXUtils.Tekdeger("TMP_YAPI_ELEMANLARI", "YAPI_ELEMANI_ID", AppMgr.yapielemaniId, "TIPI_ADI"))
+    End Sub
+
+    <Fact>
+    Public Sub Listeden_silinen_eleman_secilince_editor_calismayi_surdurur()
+        For Each no As String In New String() {"1", "2"}
+            TALNORIXUtils.Kaydet("TMP_YAPI_ELEMANLARI", _
+                New ArrayList(New String() {"YAPI_ELEMANI_ID", "PROJE_ID", "ELEMAN_NO", "TIPI", "ALAN", "U_DEGERI", "ALPHA_I", "ALPHA_D", "CEPHE_KAPLAMASI", "TIPI_ADI"}), _
+                New ArrayList(New String() {"50" & no, "1", "'" & no & "'", "'DH'", "'" & no & "'", "'1'", "'0,13'", "'0,04'", "'0'", "'Duvar'"}))
+        Next
+        Dim kutular = KutulariYanitla(DialogResult.Yes, Sub()
+                                                            frm.cmbParentEleman.SelectedIndex = 1
+                                                            ' The element is deleted in the list while the editor still offers it.
+                                                            Dim liste As New frmYapiElemanlariList
+                                                            liste.Show()
+                                                            liste.viewProjeYapi.Items(1).Selected = True
+                                                            liste.btnDelete.PerformClick()
+                                                            liste.Close()
+                                                            frm.cmbChildEleman.SelectedItem = "DH-2"
+                                                            frm.cmbParentEleman.SelectedIndex = 2
+                                                            frm.cmbParentEleman.SelectedIndex = 1
+                                                            frm.cmbChildEleman.SelectedItem = "DH-1"
+                                                        End Sub)
+        Assert.Equal(3, kutular.Count)
+        Assert.StartsWith("İşleme Devam Edilemiyor", kutular(2))
+        Assert.Equal(New Object() {"Yeni", "DH-1"}, frm.cmbChildEleman.Items.Cast(Of Object).ToArray)
+        Assert.Equal("1", frm.tbAlan.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Arsivden_silerken_veritabani_yoksa_liste_bosalir()
+        Dim veri As String = AppMgr.userDB
+        Dim kutular As List(Of String)
+        Dim satir As Integer = -1
+        Try
+            kutular = KutulariYanitla(DialogResult.OK, Sub()
+                                                           DisDuvar()
+                                                           FormaYanit(Of frmArsivAd)(Sub(a)
+                                                                                         a.tbArsivAdi.Text = "Yalıtımlı tuğla duvar"
+                                                                                         a.btnOK.PerformClick()
+                                                                                     End Sub, AddressOf frm.btnArsiveEkle.PerformClick)
+                                                           FormaYanit(Of frmYapiArsivi)(Sub(a)
+                                                                                            a.viewArsivEleman.Items(0).Selected = True
+                                                                                            File.Move(veri, veri & ".yok")
+                                                                                            a.btnDelete.PerformClick()
+                                                                                            satir = a.viewArsivEleman.Items.Count
+                                                                                            a.btnCancel.PerformClick()
+                                                                                        End Sub, AddressOf frm.btnArsivdenSec.PerformClick)
+                                                       End Sub)
+        Finally
+            File.Move(veri & ".yok", veri)
+        End Try
+        Assert.Equal(4, kutular.Count)
+        Assert.StartsWith("İşleme Devam Edilemiyor", kutular(3))
+        Assert.Equal(0, satir)
+    End Sub
+
 End Class
