@@ -530,6 +530,8 @@ Partial Module TALNORIXUtils
 
         Dim objApp As Microsoft.Office.Interop.Word.Application
         objApp = New Microsoft.Office.Interop.Word.Application
+        ' Nothing uses the Word instance: it is quit at once, so no hidden Word stays behind.
+        objApp.Quit()
         Try
             Dim rprtName As String = "PencereVeKapiBilgileri.doc"
 

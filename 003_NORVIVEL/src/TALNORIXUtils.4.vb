@@ -216,6 +216,8 @@ Partial Module TALNORIXUtils
         Dim BelgeAdi As String
 
         Dim appWord As New Microsoft.Office.Interop.Word.Application
+        ' Nothing uses the Word instance: it is quit at once, so no hidden Word stays behind.
+        appWord.Quit()
 
 
         If pdfValue = True Then
@@ -395,6 +397,8 @@ Partial Module TALNORIXUtils
         Dim BelgeAdi As String
 
         Dim appWord As New Microsoft.Office.Interop.Word.Application
+        ' Nothing uses the Word instance: it is quit at once, so no hidden Word stays behind.
+        appWord.Quit()
 
 
         BelgeAdi = "Raporlar.doc"

@@ -119,6 +119,8 @@ Public Class frmQDegeri
             ' Any exception here or in calcQDegeri("1") ends in the outer handler's open-document
             ' message.
             Dim wWord As New Word.Application
+            ' Nothing uses the Word instance: it is quit at once, so no hidden Word stays behind.
+            wWord.Quit()
             calcQDegeri("1") 'Raporu doldurmak içinde aynı sonucları kullanıyor.
             Dim Belge_Adi As String = "YillikIsitmaEnerjisiIhtiyaci.doc"
             Dim Yol As String = App_Path() & "temp\" & Belge_Adi
