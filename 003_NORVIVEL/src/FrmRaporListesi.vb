@@ -27,8 +27,9 @@ Public Class frmRaporListesi
 
 
     Private Sub frmRaporListesi_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        ' calistir runs on a worker thread and touches ProgressBar1, btnOK and the form itself.
-        ' With this check on, those calls raise InvalidOperationException under the debugger.
+        ' calistir hands its own controls to the UI thread, but the rptTotal it runs shows the chart
+        ' form on the worker thread, owned by the main window, and disposes it there. With this
+        ' check on, that raises InvalidOperationException.
         Me.CheckForIllegalCrossThreadCalls = False
         pnlFooter.BackColor = AppMgr.colorFooter
     End Sub
@@ -67,21 +68,35 @@ Public Class frmRaporListesi
     End Sub
 
     Private Sub calistir()
-        ProgressBar1.Visible = True
+        ' The worker hands each change of this form's controls to the UI thread.
+        Me.Invoke(New MethodInvoker(AddressOf ProgressBar1.Show))
         Dim tekBir As Boolean = False
         ' The two format handlers keep exactly one box checked, so chkPdf alone decides the
         ' format: PDF when checked, Word otherwise.
         If chkPdf.Checked = True Then
             tekBir = True
         End If
-        TALNORIXUtils.rptTotal(r1, r2, r3, r4, r5, r6, r7, r8, r9, r10, r11, tekBir)
-        btnOK.Enabled = True
+        Try
+            TALNORIXUtils.rptTotal(r1, r2, r3, r4, r5, r6, r7, r8, r9, r10, r11, tekBir)
+        Catch ex As Exception
+            ' An error left on the worker thread would end the program.
+            MsgBox(ex.Message)
+        End Try
         AppMgr.ValueAlt_yazi = ""
         ' Clearing the shared progress values keeps the next dialog's bar from jumping straight to
         ' this run's last value.
         AppMgr.ValueAlt = 0
-        Me.Close()
+        ' A form the user closed during the run has no window left to hand the end to.
+        If IsHandleCreated Then Me.Invoke(New MethodInvoker(AddressOf bitir))
         myThread.Abort()
+    End Sub
+
+    ''' <summary>
+    ''' The end of a run, on the UI thread.
+    ''' </summary>
+    Private Sub bitir()
+        btnOK.Enabled = True
+        Me.Close()
     End Sub
 
     Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click

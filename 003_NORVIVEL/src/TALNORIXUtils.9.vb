@@ -127,9 +127,10 @@ Partial Module TALNORIXUtils
             cn.Close()
 
         Catch ex As Exception
-            ' After a failed query the message is shown and the calculation goes on. That category
-            ' adds 0 to both loss and area, and the returned values still get filled.
+            ' After a failed query the message is shown and the error goes on to the caller: Q and
+            ' Q' without that category's losses and areas would be wrong.
             MessageBox.Show("İşleme Devam Edilemiyor " & ex.Message)
+            Throw
         End Try
 
 
@@ -158,6 +159,7 @@ Partial Module TALNORIXUtils
 
         Catch ex As Exception
             MessageBox.Show("İşleme Devam Edilemiyor " & ex.Message)
+            Throw
         End Try
 
         ''Pencereler========================================================================
@@ -185,6 +187,7 @@ Partial Module TALNORIXUtils
 
         Catch ex As Exception
             MessageBox.Show("İşleme Devam Edilemiyor " & ex.Message)
+            Throw
         End Try
 
         ' Transmission loss Hi in W/K: envelope elements plus windows plus doors.
@@ -214,6 +217,7 @@ Partial Module TALNORIXUtils
 
         Catch ex As Exception
             MessageBox.Show("İşleme Devam Edilemiyor " & ex.Message)
+            Throw
         End Try
 
         ' Total specific loss H = Hi + Hv, printed in the report as "H=Hi + Hv" (W/K). It is used
@@ -237,12 +241,10 @@ Partial Module TALNORIXUtils
         Dim pencere_id As Integer = 0
         Dim gecirgenlik As Object = 0
 
-        ' Publishes the summed area of elements, doors and windows for use elsewhere. The value is
-        ' whatever the three queries managed to add.
+        ' Publishes the summed area of elements, doors and windows for use elsewhere.
         AppMgr.netAlan = totalAlan
 
-        ' Iterates dsP as filled by the window query above. If that query failed, dsP is empty and
-        ' every month's solar gain stays 0.
+        ' Iterates dsP as filled by the window query above.
         For w As Integer = 0 To dsP.Tables(0).Rows.Count - 1
             Dim dr3 As dsPencere.PENCERERow = DirectCast(dsP.Tables(0).Rows(w), dsPencere.PENCERERow)
 

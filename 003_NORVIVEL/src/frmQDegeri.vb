@@ -12,7 +12,14 @@ Public Class frmQDegeri
 
         setBirimLabel()
 
-        Dim array As Double() = calcQDegeri("0") ' [hesaplanan_Q, sinirlandirilan_Q, oran, toplam_isi_kaybi]
+        Dim array As Double() ' [hesaplanan_Q, sinirlandirilan_Q, oran, toplam_isi_kaybi]
+        Try
+            array = calcQDegeri("0")
+        Catch ex As Exception
+            ' calcQDegeri has shown why Q cannot be had: the window closes without values.
+            Close()
+            Exit Sub
+        End Try
 
         lblQDegeri.Text = noktaToVirgul(array(0))
         lblQPrime.Text = noktaToVirgul(array(1))

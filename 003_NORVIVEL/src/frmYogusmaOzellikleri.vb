@@ -11,8 +11,9 @@ Public Class frmYogusmaOzellikleri
 
     Private Sub frmYogusmaOzellikleri_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        ' calistir runs on a worker thread yet sets ProgressBar1 and closes the form, which this
-        ' setting allows without a cross-thread exception.
+        ' calistir hands ProgressBar1 and the closing of the form to the UI thread, but the
+        ' rptTotal it runs shows the chart form on the worker thread, owned by the main window, and
+        ' disposes it there, which this setting allows without a cross-thread exception.
         CheckForIllegalCrossThreadCalls = False
 
     End Sub
@@ -55,6 +56,8 @@ Public Class frmYogusmaOzellikleri
         If r1 = False And r2 = False And r3 = False And r4 = False And r5 = False Then
             MsgBox("En az bir adet rapor seçimi yapmanız gerekmektedir!")
         Else
+            ' Disabled so a second click cannot start another worker thread.
+            btnTamam.Enabled = False
             Timer1.Interval = 1
             Timer1.Enabled = True
 
@@ -69,12 +72,18 @@ Public Class frmYogusmaOzellikleri
 
 
     Private Sub calistir()
-        ProgressBar1.Visible = True
-        TALNORIXUtils.rptTotal(r1, r2, r3, r4, r5)
+        Me.Invoke(New MethodInvoker(AddressOf ProgressBar1.Show))
+        Try
+            TALNORIXUtils.rptTotal(r1, r2, r3, r4, r5)
+        Catch ex As Exception
+            ' An error left on the worker thread would end the program.
+            MsgBox(ex.Message)
+        End Try
         ' Clears the shared progress so the next run starts from zero.
         AppMgr.ValueAlt_yazi = ""
         AppMgr.ValueAlt = 0
-        Me.Close()
+        ' A form the user closed during the run has no window left to hand the closing to.
+        If IsHandleCreated Then Me.Invoke(New MethodInvoker(AddressOf Close))
         myThread.Abort()
 
     End Sub

@@ -108,6 +108,22 @@ Public Class RaporTests
     End Sub
 
     <Fact>
+    Public Sub Q_degeri_okunamayan_kapida_deger_gostermez()
+        ProjeKur()
+        ' A door stored without its U value: the door query's rows cannot be read.
+        TALNORIXUtils.Kaydet("TMP_KAPI", New ArrayList({"KAPI_ID", "PROJE_ID", "SIRA_NO", "TOPLAM_ALAN"}), New ArrayList({"7", "1", "2", "10"}))
+        Dim ana As New Form
+        ana.Show()
+        Dim frm As New frmQDegeri
+        Dim kutular As List(Of String) = KutulariYanitla(DialogResult.OK, Sub() frm.Show())
+        Assert.StartsWith("İşleme Devam Edilemiyor", Assert.Single(kutular))
+        ' No Q, Q' or verdict without the doors: the window is gone, the program goes on.
+        Assert.True(frm.IsDisposed)
+        Assert.False(ana.IsDisposed)
+        ana.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub Pencere_kapi_listesi_alanlari_yazar()
         ProjeKur()
         Dim yol As String = TALNORIXUtils.rptPencereKapiList()

@@ -190,6 +190,59 @@ Public Class YogusmaTests
     End Sub
 
     <Fact>
+    Public Sub Rapor_listesi_denetimlerini_arayuz_is_parcaciginda_degistirir()
+        Dim frm As New frmRaporListesi
+        frm.Show()
+        frm.ckbPencereKapi.Checked = True
+        Dim isParcaciklari As New List(Of Threading.Thread)
+        AddHandler frm.ProgressBar1.VisibleChanged, Sub() isParcaciklari.Add(Threading.Thread.CurrentThread)
+        AddHandler frm.FormClosed, Sub() isParcaciklari.Add(Threading.Thread.CurrentThread)
+        Raporla(frm, frm.btnOK)
+        Assert.Equal({Threading.Thread.CurrentThread, Threading.Thread.CurrentThread}, isParcaciklari)
+    End Sub
+
+    <Fact>
+    Public Sub Rapor_listesi_okunamayan_kapida_raporu_durdurur_ve_kapanir()
+        ' A door stored without its U value: the door query's rows cannot be read, so Q cannot be had.
+        TALNORIXUtils.Kaydet("TMP_KAPI", New ArrayList({"KAPI_ID", "PROJE_ID", "SIRA_NO", "TOPLAM_ALAN"}), New ArrayList({"7", "1", "2", "10"}))
+        Dim frm As New frmRaporListesi
+        frm.Show()
+        frm.ckbYillikIsıtmaIhtiyaci.Checked = True
+        Dim kutular = KutulariYanitla(DialogResult.OK, Sub()
+                                                           frm.btnOK.PerformClick()
+                                                           Dim sinir As Date = Now.AddMinutes(3)
+                                                           Do Until frm.IsDisposed Or Now > sinir
+                                                               Application.DoEvents()
+                                                               Threading.Thread.Sleep(20)
+                                                           Loop
+                                                       End Sub)
+        ' The error, then the run's end with it: no report with the doors left out.
+        Assert.Equal(2, kutular.Count)
+        Assert.Equal("İşleme Devam Edilemiyor " & kutular(1), kutular(0))
+        Assert.True(frm.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub Yogusma_ozellikleri_calisirken_ikinci_rapor_baslamaz()
+        AppMgr.yapielemaniId = Duvar("1", False)
+        Dim frm As New frmYogusmaOzellikleri
+        frm.Show()
+        frm.Chkfiziksel.Checked = True
+        Dim kutular = KutulariYanitla(DialogResult.OK, Sub()
+                                                           frm.btnTamam.PerformClick()
+                                                           ' A second click while the report runs starts no second run.
+                                                           Assert.False(frm.btnTamam.Enabled)
+                                                           frm.btnTamam.PerformClick()
+                                                           Dim sinir As Date = Now.AddMinutes(3)
+                                                           Do Until frm.IsDisposed Or Now > sinir
+                                                               Application.DoEvents()
+                                                               Threading.Thread.Sleep(20)
+                                                           Loop
+                                                       End Sub)
+        Assert.StartsWith("Sisteminizde Word", Assert.Single(kutular))
+    End Sub
+
+    <Fact>
     Public Sub Yogusma_ozellikleri_bes_maddesi_bir_eleman_icin()
         Duvar("1", False)
         AppMgr.yapielemaniId = Duvar("2", True)
