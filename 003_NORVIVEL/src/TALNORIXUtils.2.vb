@@ -27,7 +27,12 @@ Partial Module TALNORIXUtils
         Dim oLEDBCmd As New OleDbCommand(strQuery, cnTalnorix)
 
         Dim dataAdapt As New OleDbDataAdapter(oLEDBCmd)
-        dataAdapt.Fill(ds, "PROJE")
+        Try
+            dataAdapt.Fill(ds, "PROJE")
+        Finally
+            ' The project row is all this connection reads.
+            cnTalnorix.Close()
+        End Try
         '*********************************************************
         '***********************AKTARIMLAR***********************
         '********************************************************
@@ -228,13 +233,13 @@ Partial Module TALNORIXUtils
         Dim baseFileName As String = "IsiİhtiyaciKimlikBelgesi.doc"
         Dim tempFileName As String = appDir & "temp\" & baseFileName
 
-        ' Save fails when the same file is already open. The user is then told, and the function
-        ' exits with Nothing rather than a path.
+        ' Save fails when the same file is already open. The user is then told, with the error's
+        ' own text, and the function exits with Nothing rather than a path.
         Try
             doc.Save(tempFileName)
             result = tempFileName
         Catch ex As Exception
-            MsgBox("Bu rapora ait açık bir Word Belgesi var!")
+            MsgBox("Bu rapora ait açık bir Word Belgesi var!" & ex.Message)
             Exit Function
         End Try
 

@@ -537,12 +537,12 @@ Partial Module TALNORIXUtils
 
             Dim savePath = updatePath & rprtName
             ' Saving fails while the previous report is still open in Word. The message tells the
-            ' user so, and the function then returns Nothing.
+            ' user so, with the error's own text, and the function then returns Nothing.
             doc.Save(savePath)
             rptPencereKapiList = savePath
 
         Catch objError As Exception
-            MsgBox("Bu rapora ait açık bir Word Belgesi var!")
+            MsgBox("Bu rapora ait açık bir Word Belgesi var!" & objError.Message)
         End Try
     End Function
 End Module

@@ -1086,11 +1086,11 @@ Partial Module TALNORIXUtils
             Dim dosyaAdi As String = "YillikIsitmaEnerjisiIhtiyaci.doc"
             Dim dosyaYolu As String = uygulamaDizini & "temp\" & dosyaAdi
 
-            ' Any save failure shows the "open Word document" message, whatever the actual cause.
+            ' A save failure shows the "open Word document" message with the error's own text.
             Try
                 doc.Save(dosyaYolu)
             Catch ex As Exception
-                MsgBox("Bu rapora ait açık bir Word Belgesi var!")
+                MsgBox("Bu rapora ait açık bir Word Belgesi var!" & ex.Message)
             End Try
 
 

@@ -124,7 +124,7 @@ Public Class frmQDegeri
     Private Sub btnRapor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRapor.Click
         Try
             ' Any exception here or in calcQDegeri("1") ends in the outer handler's open-document
-            ' message.
+            ' message, with the error's own text.
             Dim wWord As New Word.Application
             ' Nothing uses the Word instance: it is quit at once, so no hidden Word stays behind.
             wWord.Quit()
@@ -146,7 +146,7 @@ Public Class frmQDegeri
                 End Try
             End Try
         Catch ex As Exception
-            MsgBox("Bu rapora ait açık bir Word Belgesi var!")
+            MsgBox("Bu rapora ait açık bir Word Belgesi var!" & ex.Message)
 
         End Try
     End Sub

@@ -543,10 +543,10 @@ Public Class frmYogusmaGrafikYeni
             mybuharlasmaDoc.Sections(0).Remove()
             mybuharlasmaDoc.Save(tamYol, SaveFormat.Docx)
 
-
+            cn.Close()
             Return tamYol
         Catch myex As Exception
-            MsgBox("Bu rapora ait açık bir Word Belgesi var!")
+            MsgBox("Bu rapora ait açık bir Word Belgesi var!" & myex.Message)
             GoTo son
         End Try
 son:
