@@ -508,7 +508,7 @@ Partial Module TALNORIXUtils
 
             Dim filename As String = "tmp" & index & ".jpg"
             Dim fpath As String = path & "temp/" & filename
-            oBitmapVert.Save(fpath)
+            oBitmapVert.Save(fpath, ImageFormat.Jpeg)
 
             pb.Image = oBitmapVert : oBitmapVert.Dispose()
 

@@ -68,7 +68,7 @@ Partial Module TALNORIXUtils
             Dim aFilename As String = "tmp" & index & ".jpg"
             Dim anImageFilename As String = appath + "temp/" & aFilename
             'save image to application sub dir. named temp
-            mybmp.Save(anImageFilename)
+            mybmp.Save(anImageFilename, Imaging.ImageFormat.Jpeg)
             'picturebox fiiled with drawn temporary image
             myBox.Image = mybmp
 
