@@ -530,17 +530,19 @@ Partial Module TALNORIXUtils
 
         Dim objApp As Microsoft.Office.Interop.Word.Application
         objApp = New Microsoft.Office.Interop.Word.Application
+        ' Nothing uses the Word instance: it is quit at once, so no hidden Word stays behind.
+        objApp.Quit()
         Try
             Dim rprtName As String = "PencereVeKapiBilgileri.doc"
 
             Dim savePath = updatePath & rprtName
             ' Saving fails while the previous report is still open in Word. The message tells the
-            ' user so, and the function then returns Nothing.
+            ' user so, with the error's own text, and the function then returns Nothing.
             doc.Save(savePath)
             rptPencereKapiList = savePath
 
         Catch objError As Exception
-            MsgBox("Bu rapora ait açık bir Word Belgesi var!")
+            MsgBox("Bu rapora ait açık bir Word Belgesi var!" & objError.Message)
         End Try
     End Function
 End Module

@@ -12,7 +12,14 @@ Public Class frmQDegeri
 
         setBirimLabel()
 
-        Dim array As Double() = calcQDegeri("0") ' [hesaplanan_Q, sinirlandirilan_Q, oran, toplam_isi_kaybi]
+        Dim array As Double() ' [hesaplanan_Q, sinirlandirilan_Q, oran, toplam_isi_kaybi]
+        Try
+            array = calcQDegeri("0")
+        Catch ex As Exception
+            ' calcQDegeri has shown why Q cannot be had: the window closes without values.
+            Close()
+            Exit Sub
+        End Try
 
         lblQDegeri.Text = noktaToVirgul(array(0))
         lblQPrime.Text = noktaToVirgul(array(1))
@@ -117,8 +124,10 @@ Public Class frmQDegeri
     Private Sub btnRapor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRapor.Click
         Try
             ' Any exception here or in calcQDegeri("1") ends in the outer handler's open-document
-            ' message.
+            ' message, with the error's own text.
             Dim wWord As New Word.Application
+            ' Nothing uses the Word instance: it is quit at once, so no hidden Word stays behind.
+            wWord.Quit()
             calcQDegeri("1") 'Raporu doldurmak içinde aynı sonucları kullanıyor.
             Dim Belge_Adi As String = "YillikIsitmaEnerjisiIhtiyaci.doc"
             Dim Yol As String = App_Path() & "temp\" & Belge_Adi
@@ -137,7 +146,7 @@ Public Class frmQDegeri
                 End Try
             End Try
         Catch ex As Exception
-            MsgBox("Bu rapora ait açık bir Word Belgesi var!")
+            MsgBox("Bu rapora ait açık bir Word Belgesi var!" & ex.Message)
 
         End Try
     End Sub
