@@ -154,18 +154,26 @@ Public Class YogusmaTests
     End Sub
 
     ''' <summary>
-    ''' Clicks the report button of a report dialog and waits until its worker has closed it; returns the
-    ''' message boxes shown. Nothing here opens the saved file, which the program says once it is written.
+    ''' Runs baslat, which starts a report dialog's run, and waits until its worker has closed the dialog;
+    ''' returns the message boxes shown.
+    ''' </summary>
+    Private Shared Function Bekle(ByVal frm As Form, ByVal baslat As Action) As List(Of String)
+        Return KutulariYanitla(DialogResult.OK, Sub()
+                                                    baslat()
+                                                    Dim sinir As Date = Now.AddMinutes(3)
+                                                    Do Until frm.IsDisposed Or Now > sinir
+                                                        Application.DoEvents()
+                                                        Threading.Thread.Sleep(20)
+                                                    Loop
+                                                End Sub)
+    End Function
+
+    ''' <summary>
+    ''' Clicks the report button of a report dialog and waits until its worker has closed it. Nothing here
+    ''' opens the saved file, which the program says once it is written.
     ''' </summary>
     Private Shared Function Raporla(ByVal frm As Form, ByVal dugme As Button) As String
-        Dim kutular = KutulariYanitla(DialogResult.OK, Sub()
-                                                           dugme.PerformClick()
-                                                           Dim sinir As Date = Now.AddMinutes(3)
-                                                           Do Until frm.IsDisposed Or Now > sinir
-                                                               Application.DoEvents()
-                                                               Threading.Thread.Sleep(20)
-                                                           Loop
-                                                       End Sub)
+        Dim kutular = Bekle(frm, AddressOf dugme.PerformClick)
         Assert.All(kutular, Sub(k) Assert.StartsWith("Sisteminizde Word", k))
         Return AppDomain.CurrentDomain.BaseDirectory & "temp/Raporlar."
     End Function
@@ -208,14 +216,7 @@ Public Class YogusmaTests
         Dim frm As New frmRaporListesi
         frm.Show()
         frm.ckbYillikIsıtmaIhtiyaci.Checked = True
-        Dim kutular = KutulariYanitla(DialogResult.OK, Sub()
-                                                           frm.btnOK.PerformClick()
-                                                           Dim sinir As Date = Now.AddMinutes(3)
-                                                           Do Until frm.IsDisposed Or Now > sinir
-                                                               Application.DoEvents()
-                                                               Threading.Thread.Sleep(20)
-                                                           Loop
-                                                       End Sub)
+        Dim kutular = Bekle(frm, AddressOf frm.btnOK.PerformClick)
         ' The error, then the run's end with it: no report with the doors left out.
         Assert.Equal(2, kutular.Count)
         Assert.Equal("İşleme Devam Edilemiyor " & kutular(1), kutular(0))
@@ -228,17 +229,12 @@ Public Class YogusmaTests
         Dim frm As New frmYogusmaOzellikleri
         frm.Show()
         frm.Chkfiziksel.Checked = True
-        Dim kutular = KutulariYanitla(DialogResult.OK, Sub()
-                                                           frm.btnTamam.PerformClick()
-                                                           ' A second click while the report runs starts no second run.
-                                                           Assert.False(frm.btnTamam.Enabled)
-                                                           frm.btnTamam.PerformClick()
-                                                           Dim sinir As Date = Now.AddMinutes(3)
-                                                           Do Until frm.IsDisposed Or Now > sinir
-                                                               Application.DoEvents()
-                                                               Threading.Thread.Sleep(20)
-                                                           Loop
-                                                       End Sub)
+        Dim kutular = Bekle(frm, Sub()
+                                     frm.btnTamam.PerformClick()
+                                     ' A second click while the report runs starts no second run.
+                                     Assert.False(frm.btnTamam.Enabled)
+                                     frm.btnTamam.PerformClick()
+                                 End Sub)
         Assert.StartsWith("Sisteminizde Word", Assert.Single(kutular))
     End Sub
 
