@@ -114,8 +114,8 @@ Public Class GraphSheet
 
             ' For example, a width of 176, MarginX 0 and XPoints 3 give about 58.67 pixels per
             ' step.
-            Xaxis_scale = CDec((pictureMain.Width - MarginX) / XPoints)
-            Yaxis_scale = CDec((pictureMain.Height - MarginY) / YPoints)
+            Xaxis_scale = (pictureMain.Width - MarginX) / XPoints
+            Yaxis_scale = (pictureMain.Height - MarginY) / YPoints
 
             If showBorder = True Then Me.pictureMain.BorderStyle = Windows.Forms.BorderStyle.FixedSingle
 
@@ -132,9 +132,9 @@ Public Class GraphSheet
                 Next
 
                 For i = 1 To YPoints
-                    oG.DrawLine(New Pen(Color.LightPink), CSng(0 + MarginX), CSng(i * Yaxis_scale), pictureMain.Width, CSng(i * Yaxis_scale))
-                    iX = 0 + MarginX + 2
-                    iY = CSng(i * Yaxis_scale)
+                    oG.DrawLine(New Pen(Color.LightPink), CSng(MarginX), CSng(i * Yaxis_scale), pictureMain.Width, CSng(i * Yaxis_scale))
+                    iX = MarginX + 2
+                    iY = i * Yaxis_scale
                     If displayYUnits = True Then
                         ' This labels the line with the same value that line's position has under
                         ' the mapping in AddPoint.
