@@ -59,7 +59,6 @@ Public Class GraphSheet
     End Enum
 
     Public Function DrawGraph(ByVal PlotType As PlotType, ByVal color As Color, Optional ByVal bMarkPoints As Boolean = True) As Boolean
-        Dim iX, iY As Single
         Try
             If bInitializedSheet = False Then initializeGraphSheet()
             If PlotType = GraphSheet.PlotType.Curve Then
@@ -72,9 +71,7 @@ Public Class GraphSheet
 
             If bMarkPoints = True Then
                 For Each pt As PointF In Points
-                    iX = pt.X : iY = pt.Y
-                    iX = iX - 2 : iY = iY - 2
-                    oG.FillEllipse(New SolidBrush(color), iX, iY, 4, 4)
+                    oG.FillEllipse(New SolidBrush(color), pt.X - 2, pt.Y - 2, 4, 4)
                 Next
             End If
             Invalidate()
