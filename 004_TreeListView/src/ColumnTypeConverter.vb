@@ -18,7 +18,6 @@ Public Class ColumnTypeConverter
 
 	Public Overrides Function ConvertTo(ByVal context As ITypeDescriptorContext, ByVal culture As CultureInfo, ByVal value As Object, ByVal destType As System.Type) As Object
 		If destType Is GetType(InstanceDescriptor) AndAlso TypeOf (value) Is Column Then
-			Dim theColumn As Column = CType(value, Column)
 			Dim ctor As ConstructorInfo = GetType(Column).GetConstructor(New Type() {})
 			' The descriptor names only the parameterless constructor and is marked
 			' incomplete, so the designer writes New Column() and then sets Text and Width

@@ -16,7 +16,6 @@ Public Class ListViewExItemTypeConverter
 
     Public Overloads Overrides Function ConvertTo(ByVal context As ITypeDescriptorContext, ByVal culture As Globalization.CultureInfo, ByVal value As Object, ByVal destType As System.Type) As Object
         If destType Is GetType(InstanceDescriptor) AndAlso TypeOf value Is ListViewExItem Then
-            Dim item As ListViewExItem = CType(value, ListViewExItem)
             Dim ci As Reflection.ConstructorInfo = GetType(ListViewExItem).GetConstructor(New Type() {})
             ' The empty argument array matches the parameterless constructor. False marks the
             ' descriptor incomplete, so the designer also writes the property assignments.

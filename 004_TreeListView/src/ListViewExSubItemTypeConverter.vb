@@ -16,7 +16,6 @@ Public Class ListViewExSubItemTypeConverter
 
     Public Overloads Overrides Function ConvertTo(ByVal context As ITypeDescriptorContext, ByVal culture As Globalization.CultureInfo, ByVal value As Object, ByVal destType As System.Type) As Object
         If destType Is GetType(InstanceDescriptor) AndAlso TypeOf value Is ListViewExSubItem Then
-            Dim subItem As ListViewExSubItem = CType(value, ListViewExSubItem)
             Dim ci As Reflection.ConstructorInfo = GetType(ListViewExSubItem).GetConstructor(New Type() {})
             ' False marks the descriptor incomplete, so properties such as Text are written as
             ' separate assignments after construction.
