@@ -158,18 +158,16 @@ Imports System.Collections
             mSortType = st
         End Sub
         Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements IComparer.Compare
-            Dim x1 As Object = x
-            Dim y1 As Object = y
             ' Nothing sorts after any node.
-            If x1 Is Nothing AndAlso y1 Is Nothing Then
+            If x Is Nothing AndAlso y Is Nothing Then
                 Return 0
-            ElseIf x1 Is Nothing And y1 IsNot Nothing Then
+            ElseIf x Is Nothing And y IsNot Nothing Then
                 Return 1
-            ElseIf x1 IsNot Nothing And y1 Is Nothing Then
+            ElseIf x IsNot Nothing And y Is Nothing Then
                 Return -1
             Else
-                Dim node1 As Node = CType(x1, Node)
-                Dim node2 As Node = CType(y1, Node)
+                Dim node1 As Node = CType(x, Node)
+                Dim node2 As Node = CType(y, Node)
                 Select Case mSortType
                     ' NoSort is ID order, which is creation order within one collection.
                     Case SortType.IDAscending, SortType.NoSort
