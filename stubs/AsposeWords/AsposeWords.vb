@@ -262,7 +262,6 @@ Namespace Global.Aspose.Words
             End If
         End Sub
 
-        ' Named apart from Font: the code's files import this namespace and use System.Drawing.Font.
         Public ReadOnly Property Font As New FontFormat
         Public ReadOnly Property ParagraphFormat As ParagraphFormat
         Public ReadOnly Property RowFormat As New RowFormat
@@ -359,6 +358,7 @@ Namespace Global.Aspose.Words
         End Sub
     End Class
 
+    ' Named apart from Font: the code's files import this namespace and use System.Drawing.Font.
     Public Class FontFormat
         Public Property Name As String = "Times New Roman"
         Public Property Size As Double = 12
