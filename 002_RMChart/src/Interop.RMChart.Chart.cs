@@ -11,10 +11,10 @@ namespace RMChart
 	}
 	/// <summary>
 	/// ComSourceInterfaces takes a null-separated list of event interface names ending in a double
-	/// null, so the trailing "\x0\x0" must stay. ClassInterface 0 is None, so no class interface is
+	/// null, so the trailing "\x0\x0" must stay. ClassInterfaceType.None means no class interface is
 	/// generated and callers reach members only through the interfaces listed here.
 	/// </summary>
-	[ComImport, TypeLibType((short)32), Guid("8E2EA06D-6ACA-4E52-9D5D-3CE2A89A15BE"), ClassInterface((short)0), ComSourceInterfaces("RMChart.__RMChartX\x0\x0")]
+	[ComImport, TypeLibType(TypeLibTypeFlags.FControl), Guid("8E2EA06D-6ACA-4E52-9D5D-3CE2A89A15BE"), ClassInterface(ClassInterfaceType.None), ComSourceInterfaces("RMChart.__RMChartX\x0\x0")]
 	public class RMChartXClass : _RMChartX, RMChartX, __RMChartX_Event
 	{
 		/// <summary>
@@ -191,7 +191,7 @@ namespace RMChart
 	/// This must declare the same members with the same DispIds as RMChartXClass, because the class
 	/// implements it and the control resolves calls by these ids.
 	/// </summary>
-	[ComImport, Guid("7F1FD90B-F2B4-431E-B921-96759DB0C870"), TypeLibType((short)4304)]
+	[ComImport, Guid("7F1FD90B-F2B4-431E-B921-96759DB0C870"), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
 	public interface _RMChartX
 	{
 		[DispId(1610809451)]
@@ -225,10 +225,10 @@ namespace RMChart
 		int WriteRMCFile([Out][In][MarshalAs(UnmanagedType.BStr)] ref string sTarget);
 	}
 	/// <summary>
-	/// InterfaceType 2 makes this a dispatch-only event source. The control fires events by DispId,
+	/// InterfaceIsIDispatch makes this a dispatch-only event source. The control fires events by DispId,
 	/// so ids 1 to 7 and the parameter order must stay as they are.
 	/// </summary>
-	[ComImport, TypeLibType((short)4240), Guid("DFAA2963-00DA-4825-B591-D1AC1F1BB84B"), InterfaceType((short)2)]
+	[ComImport, TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable), Guid("DFAA2963-00DA-4825-B591-D1AC1F1BB84B"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
 	public interface __RMChartX
 	{
 		/// <summary>

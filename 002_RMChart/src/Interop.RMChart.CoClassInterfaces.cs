@@ -24,7 +24,7 @@ namespace RMChart
     /// <summary>
     /// Must stay empty: RMChartXClass implements no events, so any member here fails its build.
     /// </summary>
-    [ComVisible(false), TypeLibType((short)16)]
+    [ComVisible(false), TypeLibType(TypeLibTypeFlags.FHidden)]
     public interface __RMChartX_Event
     {
     }
