@@ -1,5 +1,3 @@
-#pragma warning disable 108, 114
-
 namespace RMChart
 {
 	using global::System;
@@ -363,5 +361,3 @@ namespace RMChart
 			[In] bool nReverse = false);
 	}
 }
-
-#pragma warning restore 108, 114
