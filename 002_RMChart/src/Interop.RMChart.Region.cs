@@ -125,8 +125,8 @@ namespace RMChart
     public class clXYChartClass : _clXYChart, clXYChart
     {
         /// <summary>
-        /// Both axis arguments default to 0 by value rather than a named member, so the series
-        /// binds to whichever axis alignment the enum maps to zero.
+        /// Both axis arguments default to 0 by value rather than a named member; neither alignment
+        /// enum names 0.
         /// </summary>
         [DispId(0x6003000f), MethodImpl(MethodImplOptions.InternalCall)]
         public virtual extern void SetProperties([In] RMC_Colors nColor = RMC_Colors.Default, [In] XYSeriesStyle nStyle = XYSeriesStyle.RMC_XY_LINE, [In] SeriesLineStyles nLineStyle = SeriesLineStyles.RMC_LSTYLE_LINE, [In] SeriesSymbolStyles nSymbolStyle = SeriesSymbolStyles.RMC_SYMBOL_NONE, [In] XAxisAlignment nWhichXAxis = 0, [In] YAxisAlignment nWhichYAxis = 0, [In] ValueLabels nValueLabelOn = ValueLabels.RMC_VLABEL_NONE);
