@@ -70,14 +70,14 @@ Public Class frmRaporListesi
     Private Sub calistir()
         ' The worker hands each change of this form's controls to the UI thread.
         Me.Invoke(New MethodInvoker(AddressOf ProgressBar1.Show))
-        Dim tekBir As Boolean = False
+        Dim pdf As Boolean = False
         ' The two format handlers keep exactly one box checked, so chkPdf alone decides the
         ' format: PDF when checked, Word otherwise.
         If chkPdf.Checked = True Then
-            tekBir = True
+            pdf = True
         End If
         Try
-            TALNORIXUtils.rptTotal(r1, r2, r3, r4, r5, r6, r7, r8, r9, r10, r11, tekBir)
+            TALNORIXUtils.rptTotal(r1, r2, r3, r4, r5, r6, r7, r8, r9, r10, r11, pdf)
         Catch ex As Exception
             ' An error left on the worker thread would end the program.
             MsgBox(ex.Message)

@@ -64,34 +64,34 @@ Public Class frmYapiArsivi
     End Function
 
     Private Function getElemanAdi(ByVal elemanAdi As String) As String
-        Dim statusText As String = ""
+        Dim tipAdi As String = ""
         ' Each text starts with its two-letter code, and viewArsivEleman_Click reads the type back
         ' from the first two characters. New entries must keep that prefix. An unknown code gives
         ' an empty string.
         Select Case elemanAdi
             Case "DH"
-                statusText = "DH – Duvar (Dış Hava Temaslı)"
+                tipAdi = "DH – Duvar (Dış Hava Temaslı)"
             Case "DO"
-                statusText = "DO – Duvar (Isıtılmayan İç Ortamla Bitişik)"
+                tipAdi = "DO – Duvar (Isıtılmayan İç Ortamla Bitişik)"
             Case "DT"
-                statusText = "DT – Duvar (Toprak Temaslı)"
+                tipAdi = "DT – Duvar (Toprak Temaslı)"
             Case "CC"
-                statusText = "CC – Tavan (Üzeri Çatılı)"
+                tipAdi = "CC – Tavan (Üzeri Çatılı)"
             Case "CA"
-                statusText = "CA – Tavan (Üzeri Açık )"
+                tipAdi = "CA – Tavan (Üzeri Açık )"
             Case "TT"
-                statusText = "TT – Taban (Toprak Temaslı)"
+                tipAdi = "TT – Taban (Toprak Temaslı)"
             Case "TO"
-                statusText = "TO – Taban (Isıtılmayan İç Ortamla Bitişik )"
+                tipAdi = "TO – Taban (Isıtılmayan İç Ortamla Bitişik )"
             Case "TG"
-                statusText = "TG – Taban (Açık Geçit Üzeri)"
+                tipAdi = "TG – Taban (Açık Geçit Üzeri)"
             Case "ID"
-                statusText = "ID – Duvar (İç Duvar)"
+                tipAdi = "ID – Duvar (İç Duvar)"
             Case "IT"
-                statusText = "IT – Taban (İç Taban)"
+                tipAdi = "IT – Taban (İç Taban)"
         End Select
 
-        Return statusText
+        Return tipAdi
     End Function
 
     Private Function selectArsivBileseni(ByVal arsivElemanId As String) As dsArsivYapiBileseni

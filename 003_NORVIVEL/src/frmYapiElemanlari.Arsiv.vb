@@ -175,14 +175,14 @@ Partial Public Class frmYapiElemanlari
         strSQL.Append("FROM YAPI_BILESEN_ARSIV ")
         strSQL.Append("WHERE ARSIV_ELEMAN_ID = ?")
 
-        Dim strTableNames As String = strSQL.ToString()
+        Dim sql As String = strSQL.ToString()
 
         Dim cmd As OleDbCommand
-        cmd = New OleDb.OleDbCommand(strTableNames, cn)
+        cmd = New OleDb.OleDbCommand(sql, cn)
         Dim da As OleDb.OleDbDataAdapter
         Try
             cn.Open()
-            da = New OleDbDataAdapter(strTableNames, cn)
+            da = New OleDbDataAdapter(sql, cn)
             da.SelectCommand.Parameters.AddWithValue("?", id)
             ' Filling by the typed table's own name puts the rows into Tables(0). Under the
             ' default name they would land in a new untyped table, and the typed row casts in the
@@ -215,14 +215,14 @@ Partial Public Class frmYapiElemanlari
         strSQL.Append("FROM YAPI_ELEMAN_ARSIV ")
         strSQL.Append("WHERE ARSIV_ELEMAN_ID = ?")
 
-        Dim strTableNames As String = strSQL.ToString()
+        Dim sql As String = strSQL.ToString()
 
         Dim cmd As OleDbCommand
-        cmd = New OleDb.OleDbCommand(strTableNames, cn)
+        cmd = New OleDb.OleDbCommand(sql, cn)
         Dim da As OleDb.OleDbDataAdapter
         Try
             cn.Open()
-            da = New OleDbDataAdapter(strTableNames, cn)
+            da = New OleDbDataAdapter(sql, cn)
             da.SelectCommand.Parameters.AddWithValue("?", id)
             da.Fill(dscYapiElemanLists, dscYapiElemanLists.Tables(0).TableName)
             cn.Close()
@@ -252,14 +252,14 @@ Partial Public Class frmYapiElemanlari
         ' Only rows with PROJE_ID 1 are read.
         strSQL.Append("WHERE PROJE_ID = 1")
 
-        Dim strTableNames As String = strSQL.ToString()
+        Dim sql As String = strSQL.ToString()
 
         Dim cmd As OleDbCommand
-        cmd = New OleDb.OleDbCommand(strTableNames, cn)
+        cmd = New OleDb.OleDbCommand(sql, cn)
         Dim da As OleDb.OleDbDataAdapter
         Try
             cn.Open()
-            da = New OleDbDataAdapter(strTableNames, cn)
+            da = New OleDbDataAdapter(sql, cn)
             da.Fill(dsYapiElemanLists, dsYapiElemanLists.Tables(0).TableName)
             cn.Close()
             selectYapiList = dsYapiElemanLists
@@ -284,14 +284,14 @@ Partial Public Class frmYapiElemanlari
         strSQL.Append("FROM TMP_YAPI_BILESENLERI ")
         strSQL.Append("WHERE PROJE_ID = 1")
 
-        Dim strTableNames As String = strSQL.ToString()
+        Dim sql As String = strSQL.ToString()
 
         Dim cmd As OleDbCommand
-        cmd = New OleDb.OleDbCommand(strTableNames, cn)
+        cmd = New OleDb.OleDbCommand(sql, cn)
         Dim da As OleDb.OleDbDataAdapter
         Try
             cn.Open()
-            da = New OleDbDataAdapter(strTableNames, cn)
+            da = New OleDbDataAdapter(sql, cn)
             da.Fill(dsYapiBileseniLists, dsYapiBileseniLists.Tables(0).TableName)
             cn.Close()
             selectYapibilesenList = dsYapiBileseniLists
@@ -356,10 +356,10 @@ Partial Public Class frmYapiElemanlari
         Else
             strSQL.Append("'0')")
         End If
-        Dim strTableName As String = strSQL.ToString()
+        Dim sql As String = strSQL.ToString()
 
         Dim cmd As OleDbCommand
-        cmd = New OleDb.OleDbCommand(strTableName, cn)
+        cmd = New OleDb.OleDbCommand(sql, cn)
         cmd.Parameters.AddWithValue("?", Convert.ToString(AppMgr.arsivAdi))
         ' ELEMAN_TIPI_KODU takes the number from getElemanNo, while ELEMAN_TIPI_ADI takes the type
         ' code itself. Loading passes ELEMAN_TIPI_ADI to getIndexEleman to reselect the type.
@@ -419,10 +419,10 @@ Partial Public Class frmYapiElemanlari
             strSQL.Append("?,")
             strSQL.Append("?,")
             strSQL.Append("?)")
-            Dim strTableName As String = strSQL.ToString()
+            Dim sql As String = strSQL.ToString()
 
             Dim cmd As OleDbCommand
-            cmd = New OleDb.OleDbCommand(strTableName, cn)
+            cmd = New OleDb.OleDbCommand(sql, cn)
             ' OleDb binds parameters by position, not by the "?" name. This order must follow the
             ' column list above: list ID, thickness, lambda, mu, density, file path, condensation,
             ' name. The list view columns run in a different order, so the sub-item indices are

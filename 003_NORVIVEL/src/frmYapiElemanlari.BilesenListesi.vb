@@ -73,7 +73,7 @@ Partial Public Class frmYapiElemanlari
         calcU_Degeri()
     End Sub
 
-    Private Sub Button8_Click(sender As System.Object, e As System.EventArgs) Handles btnIptal.Click
+    Private Sub btnIptal_Click(sender As System.Object, e As System.EventArgs) Handles btnIptal.Click
 
         ' Closes without asking when nothing is marked for saving or no layer is listed; otherwise
         ' it closes only if mesajVer returns 1.

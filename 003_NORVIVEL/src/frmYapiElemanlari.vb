@@ -522,8 +522,8 @@ Partial Public Class frmYapiElemanlari
                     viewYapiEleman.Items.Add(lst)
                 End If
 
-                Dim ofe As String = TALNORIXUtils.getHavaTabakasiOzellik(row2.BILESEN_LIST_ID)
-                If ofe = "AG" Or ofe = "AT" Or ofe = "AB" Or ofe = "AK" Then
+                Dim ozellik As String = TALNORIXUtils.getHavaTabakasiOzellik(row2.BILESEN_LIST_ID)
+                If ozellik = "AG" Or ozellik = "AT" Or ozellik = "AB" Or ozellik = "AK" Then
                     blnAsmolen = True
                 End If
 

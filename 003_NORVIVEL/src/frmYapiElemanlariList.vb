@@ -281,9 +281,9 @@ Public Class frmYapiElemanlariList
             Return
 
         Else
-            Dim Aciklama As String = viewProjeYapi.SelectedItems.Item(0).Text
+            Dim id As String = viewProjeYapi.SelectedItems.Item(0).Text
 
-            If Aciklama.Length > 0 Then
+            If id.Length > 0 Then
                 Try
 
                     AppMgr.yapiElemaniListSecili = viewProjeYapi.SelectedItems.Item(0).SubItems(0).Text
@@ -341,10 +341,10 @@ Public Class frmYapiElemanlariList
 
     Private Sub viewProjeYapi_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles viewProjeYapi.DoubleClick
 
-        Dim Aciklama As String = viewProjeYapi.SelectedItems.Item(0).Text
+        Dim id As String = viewProjeYapi.SelectedItems.Item(0).Text
 
         ' An empty ID in column 0 opens nothing.
-        If Aciklama.Length > 0 Then
+        If id.Length > 0 Then
             Try
 
                 AppMgr.yapiElemaniListSecili = viewProjeYapi.SelectedItems.Item(0).SubItems(0).Text

@@ -239,19 +239,19 @@ Public Class frmYogusmaGrafikYeni
                     Dim sbk_yazilabilir2 As Boolean = False
                     Dim y As Double = 0
                     Dim yoguma_basinci As Double = 0
-                    Dim bu As Boolean = False
-                    Dim bu2 As Boolean = False
+                    Dim yoguma1_bekliyor As Boolean = False
+                    Dim yoguma2_bekliyor As Boolean = False
                     Dim yoguma1_ilk_indeks As Double = 0
                     Dim yoguma2_ilk_indeks As Double = 0
                     ' Only the last row marked with condition 1 and the last marked with condition
                     ' 2 are kept, and row 0 is never examined.
                     For baslangic_indeksi As Integer = 1 To dsYogusmaHesap.Rows.Count - 1
                         If dsYogusmaHesap.Rows(baslangic_indeksi).Item("YOGUSMA_SARTI") = 1 Then
-                            bu = True
+                            yoguma1_bekliyor = True
                             yoguma1_ilk_indeks = baslangic_indeksi
                         End If
                         If dsYogusmaHesap.Rows(baslangic_indeksi).Item("YOGUSMA_SARTI") = 2 Then
-                            bu2 = True
+                            yoguma2_bekliyor = True
                             yoguma2_ilk_indeks = baslangic_indeksi
                         End If
                     Next
@@ -277,7 +277,7 @@ Public Class frmYogusmaGrafikYeni
                             'Artık kısmı boşaltmaya başladı...
                             'ps birinci noktada azalmıyorsa dur, ilk yoğuşma piki de kaçabilir,
                             'bir de ilk nokta büyükte olabilir
-                            If Not bu And Not bu2 Then
+                            If Not yoguma1_bekliyor And Not yoguma2_bekliyor Then
                                 toplam_Difizyon = 0
                                 For k2 As Integer = 1 To dsYogusmaHesap.Rows.Count - 1
                                     toplam_Difizyon = toplam_Difizyon + TALNORIXUtils.virgulToNokta(dsYogusmaHesap.Rows(k2).Item("YUZEY_DIFIZYON"))
@@ -290,17 +290,17 @@ Public Class frmYogusmaGrafikYeni
                                 ' While a condensation index is pending, rows add no point. At
                                 ' that row the line touches the saturation curve, and afterwards
                                 ' rows follow the partial pressure.
-                                If bu Then '1.yoğuşmanın gerçekleştiği indeks
+                                If yoguma1_bekliyor Then '1.yoğuşmanın gerçekleştiği indeks
                                     If j = yoguma1_ilk_indeks Then
                                         stSd = stSd & "*" & toplam_Difizyon
                                         stPs = stPs & "*" & y
-                                        bu = False
+                                        yoguma1_bekliyor = False
                                     End If
-                                ElseIf bu2 Then
+                                ElseIf yoguma2_bekliyor Then
                                     If j = yoguma2_ilk_indeks Then
                                         stSd = stSd & "*" & toplam_Difizyon
                                         stPs = stPs & "*" & y
-                                        bu2 = False
+                                        yoguma2_bekliyor = False
                                     End If
                                 Else
                                     stSd = stSd & "*" & toplam_Difizyon
@@ -323,9 +323,9 @@ Public Class frmYogusmaGrafikYeni
                     Dim arrPs As Array = stPs.Split("*")
 
 
-                    For sondon_bir_onceki_indeksle_hala_veri_var_mi As Integer = 0 To arrSd.Length - 1
-                        If arrPs(sondon_bir_onceki_indeksle_hala_veri_var_mi).ToString.Trim <> "" And arrSd(sondon_bir_onceki_indeksle_hala_veri_var_mi).ToString.Trim <> "" Then
-                            .Points.AddXY(CDec(arrSd(sondon_bir_onceki_indeksle_hala_veri_var_mi)), CDec(arrPs(sondon_bir_onceki_indeksle_hala_veri_var_mi)))
+                    For nokta As Integer = 0 To arrSd.Length - 1
+                        If arrPs(nokta).ToString.Trim <> "" And arrSd(nokta).ToString.Trim <> "" Then
+                            .Points.AddXY(CDec(arrSd(nokta)), CDec(arrPs(nokta)))
                         End If
                     Next
                 End With
@@ -440,61 +440,61 @@ Public Class frmYogusmaGrafikYeni
                 Dim yoguma_no As Integer = 0
                 Dim bulunduMu As Boolean = False
                 Dim toplamSdgunPs_Degeri As Double = 0
-                Dim toplamedgunPsdeğeriString As String = ""
+                Dim toplamSdString As String = ""
 
                 ' Empty values clear these fields from the template.
-                yogusmaBeginDoc.MailMerge.Execute(New String() {"toplamSd"}, New String() {toplamedgunPsdeğeriString})
+                yogusmaBeginDoc.MailMerge.Execute(New String() {"toplamSd"}, New String() {toplamSdString})
 
                 Dim qTabloString As String = ""
                 yogusmaBeginDoc.MailMerge.Execute(New String() {"q"}, New String() {qTabloString})
                 yogusmaBeginDoc.MailMerge.Execute(New String() {"AY_" + baslik_sayisi.ToString}, New String() {aylar(i)})
 
                 If True Then
-                    Dim createdBy As Object = 0
-                    For bbb As Integer = 0 To son_kayit - 1
-                        If yogusmaDurumu(bbb) = 1 Or yogusmaDurumu(bbb) = 2 Then
-                            createdBy += 1
+                    Dim yogusanKatman As Integer = 0
+                    For j As Integer = 0 To son_kayit - 1
+                        If yogusmaDurumu(j) = 1 Or yogusmaDurumu(j) = 2 Then
+                            yogusanKatman += 1
                         End If
                     Next
                     ' With no flagged layer, bookmarks cell1 to cell33 are emptied. With exactly
                     ' one flagged layer, only the listed cells are emptied.
-                    If createdBy = 0 Then
+                    If yogusanKatman = 0 Then
                         For hucreNo As Integer = 1 To 33
                             Dim bookmarkname As String = "cell" & hucreNo
-                            Dim bookmarkflias As Aspose.Words.Bookmark = yogusmaBeginDoc.Range.Bookmarks(bookmarkname)
-                            If (Not bookmarkflias Is Nothing) Then
-                                bookmarkflias.Text = ""
+                            Dim bookmark As Aspose.Words.Bookmark = yogusmaBeginDoc.Range.Bookmarks(bookmarkname)
+                            If (Not bookmark Is Nothing) Then
+                                bookmark.Text = ""
                             End If
                         Next
-                    ElseIf createdBy = 1 Then
-                        Dim bookmarkflias As Aspose.Words.Bookmark = yogusmaBeginDoc.Range.Bookmarks("cell9")
-                        If (Not bookmarkflias Is Nothing) Then
-                            bookmarkflias.Text = ""
+                    ElseIf yogusanKatman = 1 Then
+                        Dim bookmark As Aspose.Words.Bookmark = yogusmaBeginDoc.Range.Bookmarks("cell9")
+                        If (Not bookmark Is Nothing) Then
+                            bookmark.Text = ""
                         End If
 
-                        bookmarkflias = yogusmaBeginDoc.Range.Bookmarks("cell10")
-                        If (Not bookmarkflias Is Nothing) Then
-                            bookmarkflias.Text = ""
+                        bookmark = yogusmaBeginDoc.Range.Bookmarks("cell10")
+                        If (Not bookmark Is Nothing) Then
+                            bookmark.Text = ""
                         End If
 
-                        bookmarkflias = yogusmaBeginDoc.Range.Bookmarks("cell14")
-                        If (Not bookmarkflias Is Nothing) Then
-                            bookmarkflias.Text = ""
+                        bookmark = yogusmaBeginDoc.Range.Bookmarks("cell14")
+                        If (Not bookmark Is Nothing) Then
+                            bookmark.Text = ""
                         End If
 
-                        bookmarkflias = yogusmaBeginDoc.Range.Bookmarks("cell15")
-                        If (Not bookmarkflias Is Nothing) Then
-                            bookmarkflias.Text = ""
+                        bookmark = yogusmaBeginDoc.Range.Bookmarks("cell15")
+                        If (Not bookmark Is Nothing) Then
+                            bookmark.Text = ""
                         End If
 
-                        bookmarkflias = yogusmaBeginDoc.Range.Bookmarks("cell18")
-                        If (Not bookmarkflias Is Nothing) Then
-                            bookmarkflias.Text = ""
+                        bookmark = yogusmaBeginDoc.Range.Bookmarks("cell18")
+                        If (Not bookmark Is Nothing) Then
+                            bookmark.Text = ""
                         End If
 
-                        bookmarkflias = yogusmaBeginDoc.Range.Bookmarks("cell19")
-                        If (Not bookmarkflias Is Nothing) Then
-                            bookmarkflias.Text = ""
+                        bookmark = yogusmaBeginDoc.Range.Bookmarks("cell19")
+                        If (Not bookmark Is Nothing) Then
+                            bookmark.Text = ""
                         End If
                     End If
                 End If
