@@ -8,8 +8,6 @@ Public Class frmRaporListesi
 
     End Sub
     Dim chekSayi As Integer = 0
-    Dim valAlt As Integer = 0
-    Dim valAlt_yazi As String = 0
     Private myThread As Threading.Thread
     'Rapor için kullanılacak değerler
     Dim r1 As Boolean = False

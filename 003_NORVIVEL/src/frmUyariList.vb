@@ -1,5 +1,4 @@
 Public Class frmUyariList
-    Dim mesajTablosu As DataTable
     Dim tablo As New DataTable
 
     Private Sub frmUyariList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load

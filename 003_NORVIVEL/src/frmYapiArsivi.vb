@@ -6,9 +6,6 @@ Imports System.Drawing.Graphics
 
 Public Class frmYapiArsivi
     Dim cn As New Data.OleDb.OleDbConnection()
-    Dim image As Image = Nothing
-    Private Shared s As [Boolean] = False
-    Private Shared tip As [String] = ""
 
     Public Shared yapielemaniAdi As String = ""
 
@@ -37,7 +34,6 @@ Public Class frmYapiArsivi
         ' because getListSiraKod points it at mainDB while the others use userDB.
         cn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & connectionString & AppMgr.userDB & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
         Dim ds As New dsArsivYapiElemani
-        Dim dt As New DataTable 'data satırına erişmek için aşağıdaki metoda ihtiyac var.
         Dim builder As New StringBuilder
         builder.Append("SELECT * FROM YAPI_ELEMAN_ARSIV WHERE ELEMAN_TIPI_ADI=?")
 
@@ -98,7 +94,6 @@ Public Class frmYapiArsivi
         Dim connectionString As String = System.Configuration.ConfigurationSettings.AppSettings("ConnectionPath").ToString().Trim()
         cn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & connectionString & AppMgr.userDB & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
         Dim ds As New dsArsivYapiBileseni
-        Dim dt As New DataTable 'data satırına erişmek için aşağıdaki metoda ihtiyac var.
         Dim builder As New StringBuilder
         builder.Append("SELECT * FROM YAPI_BILESEN_ARSIV WHERE ARSIV_ELEMAN_ID = ?")
         Dim query As String = builder.ToString()
@@ -139,7 +134,6 @@ Public Class frmYapiArsivi
         'Duvar yapı elemanı için yapı bileşeni ölçekleri düşürülüyor
         Dim fKalinlik As Double = 0 'Buna göre orantı düşülecek
         For i As Integer = 0 To viewArsivBilesen.Items.Count - 1
-            Dim kalinlik As String = TALNORIXUtils.virgulToNokta(viewArsivBilesen.Items(i).SubItems(2).Text)
             Dim orantiKalinlik As Double = TALNORIXUtils.virgulToNokta(viewArsivBilesen.Items(i).SubItems(2).Text)
 
             fKalinlik += orantiKalinlik
@@ -372,12 +366,10 @@ Public Class frmYapiArsivi
     Private Sub arsivYapiElemanDelete()
         Dim connectionString As String = System.Configuration.ConfigurationSettings.AppSettings("ConnectionPath").ToString().Trim()
         cn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & connectionString & AppMgr.userDB & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
-        Dim siraNo As String = "1"
         Dim elemanID As String = viewArsivEleman.SelectedItems(0).Text
         Dim sorgu As String = ""
 
         sorgu = "DELETE FROM YAPI_ELEMAN_ARSIV WHERE ARSIV_ELEMAN_ID = ?"
-        Dim query As String = sorgu.ToString()
         Try
             cn.Open()
             Dim command As New System.Data.OleDb.OleDbCommand(sorgu, cn)

@@ -2,8 +2,6 @@ Imports System.Data.OleDb
 Imports System.Configuration
 Imports System.Text
 
-Imports NORVIVEL.TALNORIXStructure
-
 Partial Public Class frmYapiElemanlari
     Inherits System.Windows.Forms.Form
 
@@ -65,7 +63,6 @@ Partial Public Class frmYapiElemanlari
         End If
         'Arşivden Seçme
         If AppMgr.blnArsivdenSec = True Then
-            Dim formuName As String = ""
             'View Listesi Temizleme
             viewYapiEleman.Items.Clear()
             'Texbox Temizleme
@@ -142,8 +139,7 @@ Partial Public Class frmYapiElemanlari
         End If
         'Yaoı Elemanları Sekmesinden Seçim
         If AppMgr.blnYapiListesindenSec = True Then
-            Dim dt As DataTable = New DataTable
-            dt = TALNORIXUtils.TabloGetirInt("TMP_YAPI_ELEMANLARI", "YAPI_ELEMANI_ID", AppMgr.yapiElemaniListSecili, "TIPI")
+            Dim dt As DataTable = TALNORIXUtils.TabloGetirInt("TMP_YAPI_ELEMANLARI", "YAPI_ELEMANI_ID", AppMgr.yapiElemaniListSecili, "TIPI")
             If dt.Rows.Count > 0 Then
                 Me.cmbParentEleman.SelectedIndex = getIndexEleman(dt.Rows(0).Item("TIPI"))
                 ' The child entry is matched by its text: the type and the element number joined
@@ -168,7 +164,6 @@ Partial Public Class frmYapiElemanlari
 
 
         Dim dscYapiBileseniLists As New dsArsivYapiBileseni
-        Dim dtbYapiBileseniLists As New DataTable
 
         Dim strSQL As New StringBuilder()
         strSQL.Append("SELECT * ")
@@ -177,8 +172,6 @@ Partial Public Class frmYapiElemanlari
 
         Dim sql As String = strSQL.ToString()
 
-        Dim cmd As OleDbCommand
-        cmd = New OleDb.OleDbCommand(sql, cn)
         Dim da As OleDb.OleDbDataAdapter
         Try
             cn.Open()
@@ -208,7 +201,6 @@ Partial Public Class frmYapiElemanlari
 
 
         Dim dscYapiElemanLists As New dsArsivYapiElemani
-        Dim dtbYapiElemanLists As New DataTable
 
         Dim strSQL As New StringBuilder()
         strSQL.Append("SELECT * ")
@@ -217,8 +209,6 @@ Partial Public Class frmYapiElemanlari
 
         Dim sql As String = strSQL.ToString()
 
-        Dim cmd As OleDbCommand
-        cmd = New OleDb.OleDbCommand(sql, cn)
         Dim da As OleDb.OleDbDataAdapter
         Try
             cn.Open()
@@ -244,7 +234,6 @@ Partial Public Class frmYapiElemanlari
 
 
         Dim dsYapiElemanLists As New dsYapiElemanlari
-        Dim dtbYapiElemanLists As New DataTable
 
         Dim strSQL As New StringBuilder()
         strSQL.Append("SELECT * ")
@@ -254,8 +243,6 @@ Partial Public Class frmYapiElemanlari
 
         Dim sql As String = strSQL.ToString()
 
-        Dim cmd As OleDbCommand
-        cmd = New OleDb.OleDbCommand(sql, cn)
         Dim da As OleDb.OleDbDataAdapter
         Try
             cn.Open()
@@ -277,7 +264,6 @@ Partial Public Class frmYapiElemanlari
 
 
         Dim dsYapiBileseniLists As New dsYapiBilesenleri
-        Dim dtbYapiBileseniLists As New DataTable
 
         Dim strSQL As New StringBuilder()
         strSQL.Append("SELECT * ")
@@ -286,8 +272,6 @@ Partial Public Class frmYapiElemanlari
 
         Dim sql As String = strSQL.ToString()
 
-        Dim cmd As OleDbCommand
-        cmd = New OleDb.OleDbCommand(sql, cn)
         Dim da As OleDb.OleDbDataAdapter
         Try
             cn.Open()
@@ -326,7 +310,6 @@ Partial Public Class frmYapiElemanlari
             "Data Source=" + MyConnectionString + AppMgr.userDB + ";" + _
             "Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
 
-        Dim secilen_zone_id As String = "1"
         'Sequence Tablosundan Son Eklenen Elemanın ID'sini Almak
         elemanID = TALNORIXUtils.getSequence("YAPI_ELEMAN_ARSIV") 'seçilen sequence'ın son kodunu almak
 

@@ -19,7 +19,6 @@ Partial Public Class frmYapiElemanlari
         cn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & sqlConPath & mainDB & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
 
         Dim dsYapiBilesenleri As New dsYapiBilesenleriList
-        Dim dtYapiBilesenleri As New DataTable
         Dim strSQL As New System.Text.StringBuilder
         Dim conTableAdapter As OleDbDataAdapter
 
@@ -120,7 +119,6 @@ Partial Public Class frmYapiElemanlari
         ' This update goes to userDB, while the catalogue reads use mainDB.
         cn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & sqlConPath & userDB & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
 
-        Dim Sira As String = "1"
         Dim strSQL As New System.Text.StringBuilder
         Dim sql As String
 
@@ -386,7 +384,6 @@ Partial Public Class frmYapiElemanlari
         cn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & sqlConPath & mainDB & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
 
         Dim dsYapiBilesenleri As New dsYapiBilesenleriList
-        Dim dtYapiBilesenleri As New DataTable
         Dim strSQL As New System.Text.StringBuilder
         Dim conTableAdapter As OleDbDataAdapter
 
@@ -419,7 +416,6 @@ Partial Public Class frmYapiElemanlari
         cn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & sqlConPath & mainDB & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
 
         Dim dsYapiBilesenleri As New dsYapiBilesenleriList
-        Dim dtYapiBilesenleri As New DataTable
         Dim strSQL As New System.Text.StringBuilder
         Dim conTableAdapter As OleDbDataAdapter
 
@@ -430,7 +426,6 @@ Partial Public Class frmYapiElemanlari
         strSQL.Append("SELECT * FROM YAPI_BILESENLERI_LIST  where BASLIK = '2' ORDER BY YAPI_BILESENI_LIST_ID")
         sql = strSQL.ToString
 
-        Dim cmdYapiBilesenleri As New OleDbCommand(sql, cn)
         Try
             cn.Open()
             conTableAdapter = New OleDbDataAdapter(sql, cn)

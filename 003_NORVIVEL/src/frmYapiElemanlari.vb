@@ -207,12 +207,10 @@ Partial Public Class frmYapiElemanlari
         cn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & conPath & AppMgr.userDB & ";Jet OLEDB:Database Password=DB_PASSWORD;"
 
         Dim SQLstring As String = ""
-        Dim command As OleDbCommand = New OleDbCommand(SQLstring, cn)
         Dim da As OleDbDataAdapter
         Try
             cn.Open()
             SQLstring = "select * from TMP_YAPI_ELEMANLARI where TIPI ='" + Replace(elemanTipi, "'", "''") + "' AND PROJE_ID = 1 ORDER BY ELEMAN_NO"
-            Dim commd As OleDbCommand = New OleDbCommand(SQLstring, cn)
             da = New OleDbDataAdapter(SQLstring, cn)
             da.Fill(ds)
             cn.Close()
@@ -429,7 +427,6 @@ Partial Public Class frmYapiElemanlari
 
         Dim dsYapiBilesenleri As New dsYapiBilesenleri
 
-        Dim tablo As New DataTable
         Dim sSQL As New StringBuilder
 
         sSQL.Append("SELECT * FROM TMP_YAPI_ELEMANLARI  where PROJE_ID = 1 AND ")

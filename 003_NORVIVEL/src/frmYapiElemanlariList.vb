@@ -192,7 +192,6 @@ Public Class frmYapiElemanlariList
 
             Try
                 Dim myCommand As OleDb.OleDbCommand
-                Dim lvItems As ListViewItem = viewProjeYapi.SelectedItems.Item(0)
                 ' Index 7 holds the kind marker written by loadview: "E" for elements, "P" for
                 ' windows, "K" for doors. It picks the delete branch, and any other value deletes
                 ' nothing.

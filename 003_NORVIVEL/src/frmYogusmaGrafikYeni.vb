@@ -16,17 +16,12 @@ Imports System.Drawing
 Public Class frmYogusmaGrafikYeni
 
 
-    Dim dsYogusma As New DataSet
-    Dim dsBuharlasma As New DataSet
-    Dim Sd As Double = 0
-
     ''' <summary>
     ''' "0" covers all elements. "1" and "2" restrict the report to the current element and choose
     ''' which half-year is appended.
     ''' </summary>
     Dim donem As String = "0"
     Dim cn As New OleDbConnection
-    Dim Hesaplar As New Hesaplamalar
 
     Public Sub New()
 
@@ -63,7 +58,6 @@ Public Class frmYogusmaGrafikYeni
 
         Dim yogusmaBeginDoc As Document
         Dim yukleme_basinc As Double, kismi_boslaltma_basinc As Double
-        Dim strSql As String = ""
         Dim baslik_sayisi As Integer = 0
         ' Index i matches the month queried as AY = i + 1.
         Dim aylar() As String = {"Eylül", "Ekim", "Kasım", "Aralık", "Ocak", "Şubat", "Mart", "Nisan", "Mayıs", "Haziran", "Temmuz", "Ağustos"}
@@ -78,7 +72,6 @@ Public Class frmYogusmaGrafikYeni
             ilaveWhere = " and YAPI_ELEMANI_ID=?"
         End If
         Dim ds As New dsYapiElemanlari
-        Dim dsExcel As New DataSet
         Dim sqlSelect As New StringBuilder
         ' The inner join drops element types that have no RAPOR_SIRA row. Elements come out in
         ' report sequence order.
@@ -113,17 +106,15 @@ Public Class frmYogusmaGrafikYeni
             For i As Integer = 0 To 11
                 Dim baslik As String = ""
 
-                Dim yogusma_sonu As Integer = 0
                 Dim yogusmaDurumu(50) As Integer
                 Dim toplam_Difizyon As Double = 0, maxPs As Double = 0
-                Dim maxPs_sbk As Double = 0, toplam_yuzey_difizyon As Double = 0
+                Dim maxPs_sbk As Double = 0
 
 
                 Dim dsYogusmaHesap As DataTable = TALNORIXUtils.TabloGetirInt("YOGUSMA_HESAP_TABLOSU", "YAPI_ELEMANI_ID", ds.Tables("TMP_YAPI_ELEMANLARI").Rows(k).Item("YAPI_ELEMANI_ID") & " AND AY=" & i + 1, "KAYIT_ID")
                 ' The last row is left out of the blue curve and the axis ranges. With fewer than
                 ' two rows the loops below do not run.
                 Dim son_kayit As Integer = dsYogusmaHesap.Rows.Count - 2
-                Dim alt_sinir As Integer = son_kayit - 5
 
                 Dim Ps_difizyon As Double
 
@@ -139,7 +130,6 @@ Public Class frmYogusmaGrafikYeni
                     toplam_Difizyon = toplam_Difizyon + TALNORIXUtils.virgulToNokta(dsYogusmaHesap.Rows(j).Item("YUZEY_DIFIZYON"))
                     If Ps_difizyon > maxPs Then maxPs = Ps_difizyon
                 Next
-                toplam_yuzey_difizyon = toplam_Difizyon
                 Dim stSd As String = "", stPs As String = ""
 
                 '###########################################################################
@@ -205,9 +195,6 @@ Public Class frmYogusmaGrafikYeni
                 Dim s2 As Series
                 s2 = Chart1.Series("2")
 
-                Dim buSd_sayi As Double = 0
-                Dim buPs_sayi As Double = 0
-
                 With s2
                     .Color = Color.Red
                     .ChartType = DataVisualization.Charting.SeriesChartType.Line
@@ -223,20 +210,8 @@ Public Class frmYogusmaGrafikYeni
                     yukleme_basinc *= TALNORIXUtils.virgulToNokta(AppMgr.yBagilIc) / 100
                     kismi_boslaltma_basinc *= TALNORIXUtils.virgulToNokta(AppMgr.yDisBagilNemDizi(i)) / 100
 
-                    Dim dx As Double = toplam_Difizyon
-                    Dim hesapSd As Double = 0
-                    Dim baslangicSd As Double = 0
-
-                    Dim yPs As Double = kismi_boslaltma_basinc - yukleme_basinc
-                    Dim xSd As Double = dx - 0
-
-                    hesapSd = (baslangicSd + xSd * yukleme_basinc) / xSd
-
-
                     toplam_Difizyon = 0
                     stSd = "" : stPs = ""
-                    Dim sbk_yazilabilir As Boolean = False
-                    Dim sbk_yazilabilir2 As Boolean = False
                     Dim y As Double = 0
                     Dim yoguma_basinci As Double = 0
                     Dim yoguma1_bekliyor As Boolean = False
@@ -377,14 +352,7 @@ Public Class frmYogusmaGrafikYeni
 
                 End If
                 toplam_Difizyon = 0
-                toplam_yuzey_difizyon = 0
                 'antet rapor oluşturma
-                Dim yogusma_yazildi_mi As Integer = 0
-                Dim alt_sinir_assagi_cizgi As Integer = son_kayit - 6
-                Dim bundan_sonra_1_dan_baslasin_assagi_cizgi As Integer = alt_sinir + 1
-                Dim dYpsilon As Double = 1
-                Dim duvarKatSd As Double = 1
-                Dim varmiPs As Double = 0, varmiSd As Double = 0
 
                 Dim rapor_new_Path As String = ""
                 If TALNORIXUtils.Tekdeger("TMP_YAPI_ELEMANLARI", "YAPI_ELEMANI_ID", ds.Tables("TMP_YAPI_ELEMANLARI").Rows(k).Item("YAPI_ELEMANI_ID"), "LAST_UPDATE_STATU_R").ToUpper <> "FALSE" Then
@@ -436,10 +404,6 @@ Public Class frmYogusmaGrafikYeni
 
                 yogusmaBeginDocBuilder.RowFormat.AllowAutoFit = True
 
-                Dim yukleme_no As Integer = 0
-                Dim yoguma_no As Integer = 0
-                Dim bulunduMu As Boolean = False
-                Dim toplamSdgunPs_Degeri As Double = 0
                 Dim toplamSdString As String = ""
 
                 ' Empty values clear these fields from the template.
@@ -498,14 +462,6 @@ Public Class frmYogusmaGrafikYeni
                         End If
                     End If
                 End If
-
-                Dim projeAdi As String = AppMgr.projeAdi
-                Dim kurulusAd As String = AppMgr.kurulusAd
-                Dim kurulusAdres1 As String = AppMgr.kurulusAdres1
-                Dim kurulusAdres2 As String = AppMgr.kurulusAdres2
-                Dim kurulusTel As String = AppMgr.kurulusTel
-                Dim kurulusFaks As String = AppMgr.kurulusFaks
-                Dim kurulusEPosta As String = AppMgr.kurulusEPosta
 
                 baslik = ds.Tables("TMP_YAPI_ELEMANLARI").Rows(k).Item("TIPI_ADI").ToString.Trim & " " & ds.Tables("TMP_YAPI_ELEMANLARI").Rows(k).Item("TIPI") & " - " & ds.Tables("TMP_YAPI_ELEMANLARI").Rows(k).Item("ELEMAN_NO")
                 yogusmaBeginDoc.MailMerge.Execute(New String() {"YapiElemani"}, New String() {baslik})

@@ -1,7 +1,4 @@
 Public Class frmYogusmaOzellikleri
-    Dim Sd As Double = 0
-    Dim valAlt As Integer = 0
-    Dim valAlt_yazi As String = CStr(0)
     Dim myThread As Threading.Thread
     Dim r1 As Boolean = False
     Dim r2 As Boolean = False

@@ -1,6 +1,4 @@
 Public Class progresbar
-    Dim min As Int32 = 0
-    Dim max As Int32 = 100
     Dim valAlt As Int32 = 0
     Dim valUst As Int32 = 0
     Dim valAlt_yazi As String = ""
