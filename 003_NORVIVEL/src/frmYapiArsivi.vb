@@ -21,10 +21,10 @@ Public Class frmYapiArsivi
             ' starts empty. Column 0 is the hidden ID, column 1 the type, column 2 the name and
             ' column 3 the U value. ColumnHeader3 has DisplayIndex 2, so the type column is shown
             ' after the name.
-            viewArsivEleman.Items.Add(rowData.ARSIV_ELEMAN_ID).ToString()
-            viewArsivEleman.Items(rowIndex).SubItems.Add(getElemanAdi(rowData.ELEMAN_TIPI_ADI)).ToString()
-            viewArsivEleman.Items(rowIndex).SubItems.Add(rowData.ARSIV_ADI).ToString()
-            viewArsivEleman.Items(rowIndex).SubItems.Add(rowData.U_DEGERI).ToString()
+            viewArsivEleman.Items.Add(rowData.ARSIV_ELEMAN_ID)
+            viewArsivEleman.Items(rowIndex).SubItems.Add(getElemanAdi(rowData.ELEMAN_TIPI_ADI))
+            viewArsivEleman.Items(rowIndex).SubItems.Add(rowData.ARSIV_ADI)
+            viewArsivEleman.Items(rowIndex).SubItems.Add(rowData.U_DEGERI)
         Next
     End Sub
 
@@ -351,10 +351,10 @@ Public Class frmYapiArsivi
                 For rowIndex = 0 To dsYapi.Tables(0).Rows.Count - 1
                     Dim rowData As dsArsivYapiElemani.YAPI_ELEMAN_ARSIVRow
                     rowData = CType(dsYapi.Tables(0).Rows(rowIndex), dsArsivYapiElemani.YAPI_ELEMAN_ARSIVRow)
-                    viewArsivEleman.Items.Add(rowData.ARSIV_ELEMAN_ID).ToString()
-                    viewArsivEleman.Items(rowIndex).SubItems.Add(getElemanAdi(rowData.ELEMAN_TIPI_ADI)).ToString()
-                    viewArsivEleman.Items(rowIndex).SubItems.Add(rowData.ARSIV_ADI).ToString()
-                    viewArsivEleman.Items(rowIndex).SubItems.Add(rowData.U_DEGERI).ToString()
+                    viewArsivEleman.Items.Add(rowData.ARSIV_ELEMAN_ID)
+                    viewArsivEleman.Items(rowIndex).SubItems.Add(getElemanAdi(rowData.ELEMAN_TIPI_ADI))
+                    viewArsivEleman.Items(rowIndex).SubItems.Add(rowData.ARSIV_ADI)
+                    viewArsivEleman.Items(rowIndex).SubItems.Add(rowData.U_DEGERI)
                 Next
 
             ElseIf res = DialogResult.Cancel Then
@@ -420,31 +420,31 @@ Public Class frmYapiArsivi
             ' and the image path from index 8. BILESEN_LIST_ID fills the two hidden ListID and ID1
             ' columns. The Yogusma column gets no value.
             If id = "0" Then
-                viewArsivBilesen.Items.Add("KTB").ToString()
-                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.BILESEN_ADI).ToString()
-                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.KALINLIK).ToString()
-                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.YOGUNLUK).ToString()
-                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.LAMBDA).ToString()
-                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.MU).ToString()
-                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.BILESEN_LIST_ID).ToString()
-                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.BILESEN_LIST_ID).ToString()
-                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.DOSYA_YOLU).ToString()
+                viewArsivBilesen.Items.Add("KTB")
+                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.BILESEN_ADI)
+                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.KALINLIK)
+                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.YOGUNLUK)
+                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.LAMBDA)
+                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.MU)
+                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.BILESEN_LIST_ID)
+                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.BILESEN_LIST_ID)
+                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.DOSYA_YOLU)
             Else
-                viewArsivBilesen.Items.Add(id).ToString()
-                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.BILESEN_ADI).ToString()
-                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.KALINLIK).ToString()
-                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.YOGUNLUK).ToString()
-                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.LAMBDA).ToString()
-                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.MU).ToString()
-                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.BILESEN_LIST_ID).ToString()
-                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.BILESEN_LIST_ID).ToString()
-                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.DOSYA_YOLU).ToString()
+                viewArsivBilesen.Items.Add(id)
+                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.BILESEN_ADI)
+                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.KALINLIK)
+                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.YOGUNLUK)
+                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.LAMBDA)
+                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.MU)
+                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.BILESEN_LIST_ID)
+                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.BILESEN_LIST_ID)
+                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.DOSYA_YOLU)
             End If
         Next
         viewArsivBilesen.Refresh()
 
         'Seçilen yapı elemanı için çizilecek resminin yolu belirleniyor
-        Dim elemanTipi As String = viewArsivEleman.SelectedItems(0).SubItems(1).Text.ToString().Substring(0, 2)
+        Dim elemanTipi As String = viewArsivEleman.SelectedItems(0).SubItems(1).Text.Substring(0, 2)
 
         ' Label1 sits above the picture on the left, Label2 above it on the right, and Label3
         ' below it. Row 0 is drawn on the "İç Ortam" side in all three drawings. ID and IT have no

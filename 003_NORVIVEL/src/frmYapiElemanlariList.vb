@@ -46,13 +46,13 @@ Public Class frmYapiElemanlariList
 
                 ' Column 0 (width 0) holds the record ID that the delete and editor paths read
                 ' back.
-                viewProjeYapi.Items.Add(rw.YAPI_ELEMANI_ID).ToString()
+                viewProjeYapi.Items.Add(rw.YAPI_ELEMANI_ID)
                 ' A 1-based running number across elements, windows and doors.
-                viewProjeYapi.Items(sayac1).SubItems.Add(sayac1 + 1).ToString()
-                viewProjeYapi.Items(sayac1).SubItems.Add(rw.TIPI & "-" & rw.ELEMAN_NO).ToString()
-                viewProjeYapi.Items(sayac1).SubItems.Add(rw.TIPI_ADI).ToString()
-                viewProjeYapi.Items(sayac1).SubItems.Add(rw.ALAN).ToString()
-                viewProjeYapi.Items(sayac1).SubItems.Add(rw.U_DEGERI).ToString() ' yapi elemanları u değerleri ( puantaj kadar)
+                viewProjeYapi.Items(sayac1).SubItems.Add(sayac1 + 1)
+                viewProjeYapi.Items(sayac1).SubItems.Add(rw.TIPI & "-" & rw.ELEMAN_NO)
+                viewProjeYapi.Items(sayac1).SubItems.Add(rw.TIPI_ADI)
+                viewProjeYapi.Items(sayac1).SubItems.Add(rw.ALAN)
+                viewProjeYapi.Items(sayac1).SubItems.Add(rw.U_DEGERI) ' yapi elemanları u değerleri ( puantaj kadar)
 
                 ' Only the codes listed get a factor below 1. Every other TIPI keeps 1.
                 Dim Faktor As Double = 1
@@ -73,11 +73,11 @@ Public Class frmYapiElemanlariList
                 ' area 20 and TIPI "DO" (factor 0.5) gives 5. Windows and doors use no factor.
                 viewProjeYapi.Items(sayac1).SubItems.Add(noktaToVirgul(Math.Round(CDbl(virgulToNokta(rw.U_DEGERI)) _
                                                                                             * CDbl(virgulToNokta(rw.ALAN)) _
-                                                                                            * Faktor, 2))).ToString() ' Isı kaybi
-                viewProjeYapi.Items(sayac1).SubItems.Add("E").ToString()
-                viewProjeYapi.Items(sayac1).SubItems.Add("TMP_YAPI_ELEMANLARI").ToString()
-                viewProjeYapi.Items(sayac1).SubItems.Add("TMP_YAPI_ELEMANLARI").ToString()
-                viewProjeYapi.Items(sayac1).SubItems.Add("TMP_YAPI_ELEMANLARI").ToString()
+                                                                                            * Faktor, 2))) ' Isı kaybi
+                viewProjeYapi.Items(sayac1).SubItems.Add("E")
+                viewProjeYapi.Items(sayac1).SubItems.Add("TMP_YAPI_ELEMANLARI")
+                viewProjeYapi.Items(sayac1).SubItems.Add("TMP_YAPI_ELEMANLARI")
+                viewProjeYapi.Items(sayac1).SubItems.Add("TMP_YAPI_ELEMANLARI")
 
             Next
 
@@ -98,17 +98,17 @@ Public Class frmYapiElemanlariList
             For sayac = sayac1 To DS_DB_TMP_PENCERE.Tables(0).Rows.Count - 1 + sayac1
                 Dim rw As dsPencere.PENCERERow = _
                           CType(DS_DB_TMP_PENCERE.Tables(0).Rows(sayac - sayac1), dsPencere.PENCERERow)
-                viewProjeYapi.Items.Add(rw.PENCERE_ID).ToString()
-                viewProjeYapi.Items(sayac).SubItems.Add(sayac + 1).ToString()
-                viewProjeYapi.Items(sayac).SubItems.Add(rw.TIPI).ToString()
-                viewProjeYapi.Items(sayac).SubItems.Add(rw.TIPI).ToString()
-                viewProjeYapi.Items(sayac).SubItems.Add(rw.TOPLAM_ALAN).ToString()
-                viewProjeYapi.Items(sayac).SubItems.Add(rw.U_DEGERI).ToString() ' pencere u degeri
+                viewProjeYapi.Items.Add(rw.PENCERE_ID)
+                viewProjeYapi.Items(sayac).SubItems.Add(sayac + 1)
+                viewProjeYapi.Items(sayac).SubItems.Add(rw.TIPI)
+                viewProjeYapi.Items(sayac).SubItems.Add(rw.TIPI)
+                viewProjeYapi.Items(sayac).SubItems.Add(rw.TOPLAM_ALAN)
+                viewProjeYapi.Items(sayac).SubItems.Add(rw.U_DEGERI) ' pencere u degeri
 
                 viewProjeYapi.Items(sayac).SubItems.Add(noktaToVirgul(Math.Round(CDbl(virgulToNokta(rw.U_DEGERI)) _
-                                                                                            * CDbl(virgulToNokta(rw.TOPLAM_ALAN)), 2))).ToString() ' Isı kaybi
-                viewProjeYapi.Items(sayac).SubItems.Add("P").ToString()
-                viewProjeYapi.Items(sayac).SubItems.Add("TMP_PENCERE").ToString()
+                                                                                            * CDbl(virgulToNokta(rw.TOPLAM_ALAN)), 2))) ' Isı kaybi
+                viewProjeYapi.Items(sayac).SubItems.Add("P")
+                viewProjeYapi.Items(sayac).SubItems.Add("TMP_PENCERE")
 
 
             Next
@@ -129,18 +129,18 @@ Public Class frmYapiElemanlariList
             For sayac2 = sayac To DS_DB_TMP_KAPI.Tables(0).Rows.Count - 1 + sayac
                 Dim rw As dsKapi.KAPIRow = _
                           CType(DS_DB_TMP_KAPI.Tables(0).Rows(sayac2 - sayac), dsKapi.KAPIRow)
-                viewProjeYapi.Items.Add(rw.KAPI_ID).ToString()
-                viewProjeYapi.Items(sayac2).SubItems.Add(sayac2 + 1).ToString()
-                viewProjeYapi.Items(sayac2).SubItems.Add(rw.TIPI).ToString()
-                viewProjeYapi.Items(sayac2).SubItems.Add(rw.TIPI).ToString()
-                viewProjeYapi.Items(sayac2).SubItems.Add(rw.TOPLAM_ALAN).ToString()
-                viewProjeYapi.Items(sayac2).SubItems.Add(rw.U_DEGERI).ToString() ' kapi u degeri
+                viewProjeYapi.Items.Add(rw.KAPI_ID)
+                viewProjeYapi.Items(sayac2).SubItems.Add(sayac2 + 1)
+                viewProjeYapi.Items(sayac2).SubItems.Add(rw.TIPI)
+                viewProjeYapi.Items(sayac2).SubItems.Add(rw.TIPI)
+                viewProjeYapi.Items(sayac2).SubItems.Add(rw.TOPLAM_ALAN)
+                viewProjeYapi.Items(sayac2).SubItems.Add(rw.U_DEGERI) ' kapi u degeri
 
                 viewProjeYapi.Items(sayac2).SubItems.Add(noktaToVirgul(Math.Round(CDbl(virgulToNokta(rw.U_DEGERI)) _
-                                                                                            * CDbl(virgulToNokta(rw.TOPLAM_ALAN)), 2))).ToString() ' Isı kaybi
+                                                                                            * CDbl(virgulToNokta(rw.TOPLAM_ALAN)), 2))) ' Isı kaybi
 
-                viewProjeYapi.Items(sayac2).SubItems.Add("K").ToString()
-                viewProjeYapi.Items(sayac2).SubItems.Add("TMP_KAPI").ToString()
+                viewProjeYapi.Items(sayac2).SubItems.Add("K")
+                viewProjeYapi.Items(sayac2).SubItems.Add("TMP_KAPI")
 
             Next
 
@@ -195,10 +195,10 @@ Public Class frmYapiElemanlariList
                 ' Index 7 holds the kind marker written by loadview: "E" for elements, "P" for
                 ' windows, "K" for doors. It picks the delete branch, and any other value deletes
                 ' nothing.
-                Dim Tipi As String = viewProjeYapi.SelectedItems(0).SubItems(7).Text.ToString()
-                If Tipi = "TMP_YAPI_ELEMANLARI" Then Tipi = viewProjeYapi.SelectedItems(0).SubItems(10).Text.ToString()
+                Dim Tipi As String = viewProjeYapi.SelectedItems(0).SubItems(7).Text
+                If Tipi = "TMP_YAPI_ELEMANLARI" Then Tipi = viewProjeYapi.SelectedItems(0).SubItems(10).Text
 
-                Dim no As String = viewProjeYapi.SelectedItems(0).Text.ToString()
+                Dim no As String = viewProjeYapi.SelectedItems(0).Text
                 If Tipi = "E" Then
                     cn.Open()
                     ' The sub-records are removed before the element itself, so no
