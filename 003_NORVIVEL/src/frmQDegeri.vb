@@ -133,7 +133,7 @@ Public Class frmQDegeri
             Dim Yol As String = App_Path() & "temp\" & Belge_Adi
             Dim komutsatiri As Object = Yol
             ' Quotes keep a path with spaces as one argument.
-            komutsatiri = Chr(34) & komutsatiri & Chr(34)
+            komutsatiri = ControlChars.Quote & komutsatiri & ControlChars.Quote
             Try
                 ' The Word viewer is tried first, then WINWORD.EXE.
                 Process.Start("Wordview.exe", CStr(komutsatiri))
