@@ -6,9 +6,6 @@ Imports System.Drawing.Graphics
 
 Public Class frmYapiArsivi
     Dim cn As New Data.OleDb.OleDbConnection()
-    Dim image As Image = Nothing
-    Private Shared s As [Boolean] = False
-    Private Shared tip As [String] = ""
 
     Public Shared yapielemaniAdi As String = ""
 
@@ -24,10 +21,10 @@ Public Class frmYapiArsivi
             ' starts empty. Column 0 is the hidden ID, column 1 the type, column 2 the name and
             ' column 3 the U value. ColumnHeader3 has DisplayIndex 2, so the type column is shown
             ' after the name.
-            viewArsivEleman.Items.Add(rowData.ARSIV_ELEMAN_ID).ToString()
-            viewArsivEleman.Items(rowIndex).SubItems.Add(getElemanAdi(rowData.ELEMAN_TIPI_ADI)).ToString()
-            viewArsivEleman.Items(rowIndex).SubItems.Add(rowData.ARSIV_ADI).ToString()
-            viewArsivEleman.Items(rowIndex).SubItems.Add(rowData.U_DEGERI).ToString()
+            viewArsivEleman.Items.Add(rowData.ARSIV_ELEMAN_ID)
+            viewArsivEleman.Items(rowIndex).SubItems.Add(getElemanAdi(rowData.ELEMAN_TIPI_ADI))
+            viewArsivEleman.Items(rowIndex).SubItems.Add(rowData.ARSIV_ADI)
+            viewArsivEleman.Items(rowIndex).SubItems.Add(rowData.U_DEGERI)
         Next
     End Sub
 
@@ -37,7 +34,6 @@ Public Class frmYapiArsivi
         ' because getListSiraKod points it at mainDB while the others use userDB.
         cn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & connectionString & AppMgr.userDB & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
         Dim ds As New dsArsivYapiElemani
-        Dim dt As New DataTable 'data satırına erişmek için aşağıdaki metoda ihtiyac var.
         Dim builder As New StringBuilder
         builder.Append("SELECT * FROM YAPI_ELEMAN_ARSIV WHERE ELEMAN_TIPI_ADI=?")
 
@@ -64,41 +60,40 @@ Public Class frmYapiArsivi
     End Function
 
     Private Function getElemanAdi(ByVal elemanAdi As String) As String
-        Dim statusText As String = ""
+        Dim tipAdi As String = ""
         ' Each text starts with its two-letter code, and viewArsivEleman_Click reads the type back
         ' from the first two characters. New entries must keep that prefix. An unknown code gives
         ' an empty string.
         Select Case elemanAdi
             Case "DH"
-                statusText = "DH – Duvar (Dış Hava Temaslı)"
+                tipAdi = "DH – Duvar (Dış Hava Temaslı)"
             Case "DO"
-                statusText = "DO – Duvar (Isıtılmayan İç Ortamla Bitişik)"
+                tipAdi = "DO – Duvar (Isıtılmayan İç Ortamla Bitişik)"
             Case "DT"
-                statusText = "DT – Duvar (Toprak Temaslı)"
+                tipAdi = "DT – Duvar (Toprak Temaslı)"
             Case "CC"
-                statusText = "CC – Tavan (Üzeri Çatılı)"
+                tipAdi = "CC – Tavan (Üzeri Çatılı)"
             Case "CA"
-                statusText = "CA – Tavan (Üzeri Açık )"
+                tipAdi = "CA – Tavan (Üzeri Açık )"
             Case "TT"
-                statusText = "TT – Taban (Toprak Temaslı)"
+                tipAdi = "TT – Taban (Toprak Temaslı)"
             Case "TO"
-                statusText = "TO – Taban (Isıtılmayan İç Ortamla Bitişik )"
+                tipAdi = "TO – Taban (Isıtılmayan İç Ortamla Bitişik )"
             Case "TG"
-                statusText = "TG – Taban (Açık Geçit Üzeri)"
+                tipAdi = "TG – Taban (Açık Geçit Üzeri)"
             Case "ID"
-                statusText = "ID – Duvar (İç Duvar)"
+                tipAdi = "ID – Duvar (İç Duvar)"
             Case "IT"
-                statusText = "IT – Taban (İç Taban)"
+                tipAdi = "IT – Taban (İç Taban)"
         End Select
 
-        Return statusText
+        Return tipAdi
     End Function
 
     Private Function selectArsivBileseni(ByVal arsivElemanId As String) As dsArsivYapiBileseni
         Dim connectionString As String = System.Configuration.ConfigurationSettings.AppSettings("ConnectionPath").ToString().Trim()
         cn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & connectionString & AppMgr.userDB & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
         Dim ds As New dsArsivYapiBileseni
-        Dim dt As New DataTable 'data satırına erişmek için aşağıdaki metoda ihtiyac var.
         Dim builder As New StringBuilder
         builder.Append("SELECT * FROM YAPI_BILESEN_ARSIV WHERE ARSIV_ELEMAN_ID = ?")
         Dim query As String = builder.ToString()
@@ -139,7 +134,6 @@ Public Class frmYapiArsivi
         'Duvar yapı elemanı için yapı bileşeni ölçekleri düşürülüyor
         Dim fKalinlik As Double = 0 'Buna göre orantı düşülecek
         For i As Integer = 0 To viewArsivBilesen.Items.Count - 1
-            Dim kalinlik As String = TALNORIXUtils.virgulToNokta(viewArsivBilesen.Items(i).SubItems(2).Text)
             Dim orantiKalinlik As Double = TALNORIXUtils.virgulToNokta(viewArsivBilesen.Items(i).SubItems(2).Text)
 
             fKalinlik += orantiKalinlik
@@ -357,10 +351,10 @@ Public Class frmYapiArsivi
                 For rowIndex = 0 To dsYapi.Tables(0).Rows.Count - 1
                     Dim rowData As dsArsivYapiElemani.YAPI_ELEMAN_ARSIVRow
                     rowData = CType(dsYapi.Tables(0).Rows(rowIndex), dsArsivYapiElemani.YAPI_ELEMAN_ARSIVRow)
-                    viewArsivEleman.Items.Add(rowData.ARSIV_ELEMAN_ID).ToString()
-                    viewArsivEleman.Items(rowIndex).SubItems.Add(getElemanAdi(rowData.ELEMAN_TIPI_ADI)).ToString()
-                    viewArsivEleman.Items(rowIndex).SubItems.Add(rowData.ARSIV_ADI).ToString()
-                    viewArsivEleman.Items(rowIndex).SubItems.Add(rowData.U_DEGERI).ToString()
+                    viewArsivEleman.Items.Add(rowData.ARSIV_ELEMAN_ID)
+                    viewArsivEleman.Items(rowIndex).SubItems.Add(getElemanAdi(rowData.ELEMAN_TIPI_ADI))
+                    viewArsivEleman.Items(rowIndex).SubItems.Add(rowData.ARSIV_ADI)
+                    viewArsivEleman.Items(rowIndex).SubItems.Add(rowData.U_DEGERI)
                 Next
 
             ElseIf res = DialogResult.Cancel Then
@@ -372,12 +366,10 @@ Public Class frmYapiArsivi
     Private Sub arsivYapiElemanDelete()
         Dim connectionString As String = System.Configuration.ConfigurationSettings.AppSettings("ConnectionPath").ToString().Trim()
         cn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & connectionString & AppMgr.userDB & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
-        Dim siraNo As String = "1"
         Dim elemanID As String = viewArsivEleman.SelectedItems(0).Text
         Dim sorgu As String = ""
 
         sorgu = "DELETE FROM YAPI_ELEMAN_ARSIV WHERE ARSIV_ELEMAN_ID = ?"
-        Dim query As String = sorgu.ToString()
         Try
             cn.Open()
             Dim command As New System.Data.OleDb.OleDbCommand(sorgu, cn)
@@ -428,31 +420,31 @@ Public Class frmYapiArsivi
             ' and the image path from index 8. BILESEN_LIST_ID fills the two hidden ListID and ID1
             ' columns. The Yogusma column gets no value.
             If id = "0" Then
-                viewArsivBilesen.Items.Add("KTB").ToString()
-                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.BILESEN_ADI).ToString()
-                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.KALINLIK).ToString()
-                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.YOGUNLUK).ToString()
-                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.LAMBDA).ToString()
-                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.MU).ToString()
-                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.BILESEN_LIST_ID).ToString()
-                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.BILESEN_LIST_ID).ToString()
-                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.DOSYA_YOLU).ToString()
+                viewArsivBilesen.Items.Add("KTB")
+                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.BILESEN_ADI)
+                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.KALINLIK)
+                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.YOGUNLUK)
+                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.LAMBDA)
+                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.MU)
+                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.BILESEN_LIST_ID)
+                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.BILESEN_LIST_ID)
+                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.DOSYA_YOLU)
             Else
-                viewArsivBilesen.Items.Add(id).ToString()
-                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.BILESEN_ADI).ToString()
-                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.KALINLIK).ToString()
-                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.YOGUNLUK).ToString()
-                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.LAMBDA).ToString()
-                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.MU).ToString()
-                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.BILESEN_LIST_ID).ToString()
-                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.BILESEN_LIST_ID).ToString()
-                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.DOSYA_YOLU).ToString()
+                viewArsivBilesen.Items.Add(id)
+                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.BILESEN_ADI)
+                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.KALINLIK)
+                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.YOGUNLUK)
+                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.LAMBDA)
+                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.MU)
+                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.BILESEN_LIST_ID)
+                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.BILESEN_LIST_ID)
+                viewArsivBilesen.Items(rowIndex).SubItems.Add(rowData.DOSYA_YOLU)
             End If
         Next
         viewArsivBilesen.Refresh()
 
         'Seçilen yapı elemanı için çizilecek resminin yolu belirleniyor
-        Dim elemanTipi As String = viewArsivEleman.SelectedItems(0).SubItems(1).Text.ToString().Substring(0, 2)
+        Dim elemanTipi As String = viewArsivEleman.SelectedItems(0).SubItems(1).Text.Substring(0, 2)
 
         ' Label1 sits above the picture on the left, Label2 above it on the right, and Label3
         ' below it. Row 0 is drawn on the "İç Ortam" side in all three drawings. ID and IT have no

@@ -16,17 +16,12 @@ Imports System.Drawing
 Public Class frmYogusmaGrafikYeni
 
 
-    Dim dsYogusma As New DataSet
-    Dim dsBuharlasma As New DataSet
-    Dim Sd As Double = 0
-
     ''' <summary>
     ''' "0" covers all elements. "1" and "2" restrict the report to the current element and choose
     ''' which half-year is appended.
     ''' </summary>
     Dim donem As String = "0"
     Dim cn As New OleDbConnection
-    Dim Hesaplar As New Hesaplamalar
 
     Public Sub New()
 
@@ -63,7 +58,6 @@ Public Class frmYogusmaGrafikYeni
 
         Dim yogusmaBeginDoc As Document
         Dim yukleme_basinc As Double, kismi_boslaltma_basinc As Double
-        Dim strSql As String = ""
         Dim baslik_sayisi As Integer = 0
         ' Index i matches the month queried as AY = i + 1.
         Dim aylar() As String = {"Eylül", "Ekim", "Kasım", "Aralık", "Ocak", "Şubat", "Mart", "Nisan", "Mayıs", "Haziran", "Temmuz", "Ağustos"}
@@ -78,7 +72,6 @@ Public Class frmYogusmaGrafikYeni
             ilaveWhere = " and YAPI_ELEMANI_ID=?"
         End If
         Dim ds As New dsYapiElemanlari
-        Dim dsExcel As New DataSet
         Dim sqlSelect As New StringBuilder
         ' The inner join drops element types that have no RAPOR_SIRA row. Elements come out in
         ' report sequence order.
@@ -113,17 +106,15 @@ Public Class frmYogusmaGrafikYeni
             For i As Integer = 0 To 11
                 Dim baslik As String = ""
 
-                Dim yogusma_sonu As Integer = 0
                 Dim yogusmaDurumu(50) As Integer
                 Dim toplam_Difizyon As Double = 0, maxPs As Double = 0
-                Dim maxPs_sbk As Double = 0, toplam_yuzey_difizyon As Double = 0
+                Dim maxPs_sbk As Double = 0
 
 
                 Dim dsYogusmaHesap As DataTable = TALNORIXUtils.TabloGetirInt("YOGUSMA_HESAP_TABLOSU", "YAPI_ELEMANI_ID", ds.Tables("TMP_YAPI_ELEMANLARI").Rows(k).Item("YAPI_ELEMANI_ID") & " AND AY=" & i + 1, "KAYIT_ID")
                 ' The last row is left out of the blue curve and the axis ranges. With fewer than
                 ' two rows the loops below do not run.
                 Dim son_kayit As Integer = dsYogusmaHesap.Rows.Count - 2
-                Dim alt_sinir As Integer = son_kayit - 5
 
                 Dim Ps_difizyon As Double
 
@@ -139,7 +130,6 @@ Public Class frmYogusmaGrafikYeni
                     toplam_Difizyon = toplam_Difizyon + TALNORIXUtils.virgulToNokta(dsYogusmaHesap.Rows(j).Item("YUZEY_DIFIZYON"))
                     If Ps_difizyon > maxPs Then maxPs = Ps_difizyon
                 Next
-                toplam_yuzey_difizyon = toplam_Difizyon
                 Dim stSd As String = "", stPs As String = ""
 
                 '###########################################################################
@@ -205,9 +195,6 @@ Public Class frmYogusmaGrafikYeni
                 Dim s2 As Series
                 s2 = Chart1.Series("2")
 
-                Dim buSd_sayi As Double = 0
-                Dim buPs_sayi As Double = 0
-
                 With s2
                     .Color = Color.Red
                     .ChartType = DataVisualization.Charting.SeriesChartType.Line
@@ -223,35 +210,23 @@ Public Class frmYogusmaGrafikYeni
                     yukleme_basinc *= TALNORIXUtils.virgulToNokta(AppMgr.yBagilIc) / 100
                     kismi_boslaltma_basinc *= TALNORIXUtils.virgulToNokta(AppMgr.yDisBagilNemDizi(i)) / 100
 
-                    Dim dx As Double = toplam_Difizyon
-                    Dim hesapSd As Double = 0
-                    Dim baslangicSd As Double = 0
-
-                    Dim yPs As Double = kismi_boslaltma_basinc - yukleme_basinc
-                    Dim xSd As Double = dx - 0
-
-                    hesapSd = (baslangicSd + xSd * yukleme_basinc) / xSd
-
-
                     toplam_Difizyon = 0
                     stSd = "" : stPs = ""
-                    Dim sbk_yazilabilir As Boolean = False
-                    Dim sbk_yazilabilir2 As Boolean = False
                     Dim y As Double = 0
                     Dim yoguma_basinci As Double = 0
-                    Dim bu As Boolean = False
-                    Dim bu2 As Boolean = False
+                    Dim yoguma1_bekliyor As Boolean = False
+                    Dim yoguma2_bekliyor As Boolean = False
                     Dim yoguma1_ilk_indeks As Double = 0
                     Dim yoguma2_ilk_indeks As Double = 0
                     ' Only the last row marked with condition 1 and the last marked with condition
                     ' 2 are kept, and row 0 is never examined.
                     For baslangic_indeksi As Integer = 1 To dsYogusmaHesap.Rows.Count - 1
                         If dsYogusmaHesap.Rows(baslangic_indeksi).Item("YOGUSMA_SARTI") = 1 Then
-                            bu = True
+                            yoguma1_bekliyor = True
                             yoguma1_ilk_indeks = baslangic_indeksi
                         End If
                         If dsYogusmaHesap.Rows(baslangic_indeksi).Item("YOGUSMA_SARTI") = 2 Then
-                            bu2 = True
+                            yoguma2_bekliyor = True
                             yoguma2_ilk_indeks = baslangic_indeksi
                         End If
                     Next
@@ -277,7 +252,7 @@ Public Class frmYogusmaGrafikYeni
                             'Artık kısmı boşaltmaya başladı...
                             'ps birinci noktada azalmıyorsa dur, ilk yoğuşma piki de kaçabilir,
                             'bir de ilk nokta büyükte olabilir
-                            If Not bu And Not bu2 Then
+                            If Not yoguma1_bekliyor And Not yoguma2_bekliyor Then
                                 toplam_Difizyon = 0
                                 For k2 As Integer = 1 To dsYogusmaHesap.Rows.Count - 1
                                     toplam_Difizyon = toplam_Difizyon + TALNORIXUtils.virgulToNokta(dsYogusmaHesap.Rows(k2).Item("YUZEY_DIFIZYON"))
@@ -290,17 +265,17 @@ Public Class frmYogusmaGrafikYeni
                                 ' While a condensation index is pending, rows add no point. At
                                 ' that row the line touches the saturation curve, and afterwards
                                 ' rows follow the partial pressure.
-                                If bu Then '1.yoğuşmanın gerçekleştiği indeks
+                                If yoguma1_bekliyor Then '1.yoğuşmanın gerçekleştiği indeks
                                     If j = yoguma1_ilk_indeks Then
                                         stSd = stSd & "*" & toplam_Difizyon
                                         stPs = stPs & "*" & y
-                                        bu = False
+                                        yoguma1_bekliyor = False
                                     End If
-                                ElseIf bu2 Then
+                                ElseIf yoguma2_bekliyor Then
                                     If j = yoguma2_ilk_indeks Then
                                         stSd = stSd & "*" & toplam_Difizyon
                                         stPs = stPs & "*" & y
-                                        bu2 = False
+                                        yoguma2_bekliyor = False
                                     End If
                                 Else
                                     stSd = stSd & "*" & toplam_Difizyon
@@ -323,9 +298,9 @@ Public Class frmYogusmaGrafikYeni
                     Dim arrPs As Array = stPs.Split("*")
 
 
-                    For sondon_bir_onceki_indeksle_hala_veri_var_mi As Integer = 0 To arrSd.Length - 1
-                        If arrPs(sondon_bir_onceki_indeksle_hala_veri_var_mi).ToString.Trim <> "" And arrSd(sondon_bir_onceki_indeksle_hala_veri_var_mi).ToString.Trim <> "" Then
-                            .Points.AddXY(CDec(arrSd(sondon_bir_onceki_indeksle_hala_veri_var_mi)), CDec(arrPs(sondon_bir_onceki_indeksle_hala_veri_var_mi)))
+                    For nokta As Integer = 0 To arrSd.Length - 1
+                        If arrPs(nokta).ToString.Trim <> "" And arrSd(nokta).ToString.Trim <> "" Then
+                            .Points.AddXY(CDec(arrSd(nokta)), CDec(arrPs(nokta)))
                         End If
                     Next
                 End With
@@ -377,14 +352,7 @@ Public Class frmYogusmaGrafikYeni
 
                 End If
                 toplam_Difizyon = 0
-                toplam_yuzey_difizyon = 0
                 'antet rapor oluşturma
-                Dim yogusma_yazildi_mi As Integer = 0
-                Dim alt_sinir_assagi_cizgi As Integer = son_kayit - 6
-                Dim bundan_sonra_1_dan_baslasin_assagi_cizgi As Integer = alt_sinir + 1
-                Dim dYpsilon As Double = 1
-                Dim duvarKatSd As Double = 1
-                Dim varmiPs As Double = 0, varmiSd As Double = 0
 
                 Dim rapor_new_Path As String = ""
                 If TALNORIXUtils.Tekdeger("TMP_YAPI_ELEMANLARI", "YAPI_ELEMANI_ID", ds.Tables("TMP_YAPI_ELEMANLARI").Rows(k).Item("YAPI_ELEMANI_ID"), "LAST_UPDATE_STATU_R").ToUpper <> "FALSE" Then
@@ -436,76 +404,64 @@ Public Class frmYogusmaGrafikYeni
 
                 yogusmaBeginDocBuilder.RowFormat.AllowAutoFit = True
 
-                Dim yukleme_no As Integer = 0
-                Dim yoguma_no As Integer = 0
-                Dim bulunduMu As Boolean = False
-                Dim toplamSdgunPs_Degeri As Double = 0
-                Dim toplamedgunPsdeğeriString As String = ""
+                Dim toplamSdString As String = ""
 
                 ' Empty values clear these fields from the template.
-                yogusmaBeginDoc.MailMerge.Execute(New String() {"toplamSd"}, New String() {toplamedgunPsdeğeriString})
+                yogusmaBeginDoc.MailMerge.Execute(New String() {"toplamSd"}, New String() {toplamSdString})
 
                 Dim qTabloString As String = ""
                 yogusmaBeginDoc.MailMerge.Execute(New String() {"q"}, New String() {qTabloString})
                 yogusmaBeginDoc.MailMerge.Execute(New String() {"AY_" + baslik_sayisi.ToString}, New String() {aylar(i)})
 
                 If True Then
-                    Dim createdBy As Object = 0
-                    For bbb As Integer = 0 To son_kayit - 1
-                        If yogusmaDurumu(bbb) = 1 Or yogusmaDurumu(bbb) = 2 Then
-                            createdBy += 1
+                    Dim yogusanKatman As Integer = 0
+                    For j As Integer = 0 To son_kayit - 1
+                        If yogusmaDurumu(j) = 1 Or yogusmaDurumu(j) = 2 Then
+                            yogusanKatman += 1
                         End If
                     Next
                     ' With no flagged layer, bookmarks cell1 to cell33 are emptied. With exactly
                     ' one flagged layer, only the listed cells are emptied.
-                    If createdBy = 0 Then
+                    If yogusanKatman = 0 Then
                         For hucreNo As Integer = 1 To 33
                             Dim bookmarkname As String = "cell" & hucreNo
-                            Dim bookmarkflias As Aspose.Words.Bookmark = yogusmaBeginDoc.Range.Bookmarks(bookmarkname)
-                            If (Not bookmarkflias Is Nothing) Then
-                                bookmarkflias.Text = ""
+                            Dim bookmark As Aspose.Words.Bookmark = yogusmaBeginDoc.Range.Bookmarks(bookmarkname)
+                            If (Not bookmark Is Nothing) Then
+                                bookmark.Text = ""
                             End If
                         Next
-                    ElseIf createdBy = 1 Then
-                        Dim bookmarkflias As Aspose.Words.Bookmark = yogusmaBeginDoc.Range.Bookmarks("cell9")
-                        If (Not bookmarkflias Is Nothing) Then
-                            bookmarkflias.Text = ""
+                    ElseIf yogusanKatman = 1 Then
+                        Dim bookmark As Aspose.Words.Bookmark = yogusmaBeginDoc.Range.Bookmarks("cell9")
+                        If (Not bookmark Is Nothing) Then
+                            bookmark.Text = ""
                         End If
 
-                        bookmarkflias = yogusmaBeginDoc.Range.Bookmarks("cell10")
-                        If (Not bookmarkflias Is Nothing) Then
-                            bookmarkflias.Text = ""
+                        bookmark = yogusmaBeginDoc.Range.Bookmarks("cell10")
+                        If (Not bookmark Is Nothing) Then
+                            bookmark.Text = ""
                         End If
 
-                        bookmarkflias = yogusmaBeginDoc.Range.Bookmarks("cell14")
-                        If (Not bookmarkflias Is Nothing) Then
-                            bookmarkflias.Text = ""
+                        bookmark = yogusmaBeginDoc.Range.Bookmarks("cell14")
+                        If (Not bookmark Is Nothing) Then
+                            bookmark.Text = ""
                         End If
 
-                        bookmarkflias = yogusmaBeginDoc.Range.Bookmarks("cell15")
-                        If (Not bookmarkflias Is Nothing) Then
-                            bookmarkflias.Text = ""
+                        bookmark = yogusmaBeginDoc.Range.Bookmarks("cell15")
+                        If (Not bookmark Is Nothing) Then
+                            bookmark.Text = ""
                         End If
 
-                        bookmarkflias = yogusmaBeginDoc.Range.Bookmarks("cell18")
-                        If (Not bookmarkflias Is Nothing) Then
-                            bookmarkflias.Text = ""
+                        bookmark = yogusmaBeginDoc.Range.Bookmarks("cell18")
+                        If (Not bookmark Is Nothing) Then
+                            bookmark.Text = ""
                         End If
 
-                        bookmarkflias = yogusmaBeginDoc.Range.Bookmarks("cell19")
-                        If (Not bookmarkflias Is Nothing) Then
-                            bookmarkflias.Text = ""
+                        bookmark = yogusmaBeginDoc.Range.Bookmarks("cell19")
+                        If (Not bookmark Is Nothing) Then
+                            bookmark.Text = ""
                         End If
                     End If
                 End If
-
-                Dim projeAdi As String = AppMgr.projeAdi
-                Dim kurulusAd As String = AppMgr.kurulusAd
-                Dim kurulusAdres1 As String = AppMgr.kurulusAdres1
-                Dim kurulusAdres2 As String = AppMgr.kurulusAdres2
-                Dim kurulusTel As String = AppMgr.kurulusTel
-                Dim kurulusFaks As String = AppMgr.kurulusFaks
-                Dim kurulusEPosta As String = AppMgr.kurulusEPosta
 
                 baslik = ds.Tables("TMP_YAPI_ELEMANLARI").Rows(k).Item("TIPI_ADI").ToString.Trim & " " & ds.Tables("TMP_YAPI_ELEMANLARI").Rows(k).Item("TIPI") & " - " & ds.Tables("TMP_YAPI_ELEMANLARI").Rows(k).Item("ELEMAN_NO")
                 yogusmaBeginDoc.MailMerge.Execute(New String() {"YapiElemani"}, New String() {baslik})

@@ -2,8 +2,6 @@ Imports System.Data.OleDb
 Imports System.Configuration
 Imports System.Text
 
-Imports NORVIVEL.TALNORIXStructure
-
 Partial Public Class frmYapiElemanlari
     Inherits System.Windows.Forms.Form
 
@@ -65,7 +63,6 @@ Partial Public Class frmYapiElemanlari
         End If
         'Arşivden Seçme
         If AppMgr.blnArsivdenSec = True Then
-            Dim formuName As String = ""
             'View Listesi Temizleme
             viewYapiEleman.Items.Clear()
             'Texbox Temizleme
@@ -142,8 +139,7 @@ Partial Public Class frmYapiElemanlari
         End If
         'Yaoı Elemanları Sekmesinden Seçim
         If AppMgr.blnYapiListesindenSec = True Then
-            Dim dt As DataTable = New DataTable
-            dt = TALNORIXUtils.TabloGetirInt("TMP_YAPI_ELEMANLARI", "YAPI_ELEMANI_ID", AppMgr.yapiElemaniListSecili, "TIPI")
+            Dim dt As DataTable = TALNORIXUtils.TabloGetirInt("TMP_YAPI_ELEMANLARI", "YAPI_ELEMANI_ID", AppMgr.yapiElemaniListSecili, "TIPI")
             If dt.Rows.Count > 0 Then
                 Me.cmbParentEleman.SelectedIndex = getIndexEleman(dt.Rows(0).Item("TIPI"))
                 ' The child entry is matched by its text: the type and the element number joined
@@ -168,21 +164,18 @@ Partial Public Class frmYapiElemanlari
 
 
         Dim dscYapiBileseniLists As New dsArsivYapiBileseni
-        Dim dtbYapiBileseniLists As New DataTable
 
         Dim strSQL As New StringBuilder()
         strSQL.Append("SELECT * ")
         strSQL.Append("FROM YAPI_BILESEN_ARSIV ")
         strSQL.Append("WHERE ARSIV_ELEMAN_ID = ?")
 
-        Dim strTableNames As String = strSQL.ToString()
+        Dim sql As String = strSQL.ToString()
 
-        Dim cmd As OleDbCommand
-        cmd = New OleDb.OleDbCommand(strTableNames, cn)
         Dim da As OleDb.OleDbDataAdapter
         Try
             cn.Open()
-            da = New OleDbDataAdapter(strTableNames, cn)
+            da = New OleDbDataAdapter(sql, cn)
             da.SelectCommand.Parameters.AddWithValue("?", id)
             ' Filling by the typed table's own name puts the rows into Tables(0). Under the
             ' default name they would land in a new untyped table, and the typed row casts in the
@@ -208,21 +201,18 @@ Partial Public Class frmYapiElemanlari
 
 
         Dim dscYapiElemanLists As New dsArsivYapiElemani
-        Dim dtbYapiElemanLists As New DataTable
 
         Dim strSQL As New StringBuilder()
         strSQL.Append("SELECT * ")
         strSQL.Append("FROM YAPI_ELEMAN_ARSIV ")
         strSQL.Append("WHERE ARSIV_ELEMAN_ID = ?")
 
-        Dim strTableNames As String = strSQL.ToString()
+        Dim sql As String = strSQL.ToString()
 
-        Dim cmd As OleDbCommand
-        cmd = New OleDb.OleDbCommand(strTableNames, cn)
         Dim da As OleDb.OleDbDataAdapter
         Try
             cn.Open()
-            da = New OleDbDataAdapter(strTableNames, cn)
+            da = New OleDbDataAdapter(sql, cn)
             da.SelectCommand.Parameters.AddWithValue("?", id)
             da.Fill(dscYapiElemanLists, dscYapiElemanLists.Tables(0).TableName)
             cn.Close()
@@ -244,7 +234,6 @@ Partial Public Class frmYapiElemanlari
 
 
         Dim dsYapiElemanLists As New dsYapiElemanlari
-        Dim dtbYapiElemanLists As New DataTable
 
         Dim strSQL As New StringBuilder()
         strSQL.Append("SELECT * ")
@@ -252,14 +241,12 @@ Partial Public Class frmYapiElemanlari
         ' Only rows with PROJE_ID 1 are read.
         strSQL.Append("WHERE PROJE_ID = 1")
 
-        Dim strTableNames As String = strSQL.ToString()
+        Dim sql As String = strSQL.ToString()
 
-        Dim cmd As OleDbCommand
-        cmd = New OleDb.OleDbCommand(strTableNames, cn)
         Dim da As OleDb.OleDbDataAdapter
         Try
             cn.Open()
-            da = New OleDbDataAdapter(strTableNames, cn)
+            da = New OleDbDataAdapter(sql, cn)
             da.Fill(dsYapiElemanLists, dsYapiElemanLists.Tables(0).TableName)
             cn.Close()
             selectYapiList = dsYapiElemanLists
@@ -277,21 +264,18 @@ Partial Public Class frmYapiElemanlari
 
 
         Dim dsYapiBileseniLists As New dsYapiBilesenleri
-        Dim dtbYapiBileseniLists As New DataTable
 
         Dim strSQL As New StringBuilder()
         strSQL.Append("SELECT * ")
         strSQL.Append("FROM TMP_YAPI_BILESENLERI ")
         strSQL.Append("WHERE PROJE_ID = 1")
 
-        Dim strTableNames As String = strSQL.ToString()
+        Dim sql As String = strSQL.ToString()
 
-        Dim cmd As OleDbCommand
-        cmd = New OleDb.OleDbCommand(strTableNames, cn)
         Dim da As OleDb.OleDbDataAdapter
         Try
             cn.Open()
-            da = New OleDbDataAdapter(strTableNames, cn)
+            da = New OleDbDataAdapter(sql, cn)
             da.Fill(dsYapiBileseniLists, dsYapiBileseniLists.Tables(0).TableName)
             cn.Close()
             selectYapibilesenList = dsYapiBileseniLists
@@ -326,7 +310,6 @@ Partial Public Class frmYapiElemanlari
             "Data Source=" + MyConnectionString + AppMgr.userDB + ";" + _
             "Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
 
-        Dim secilen_zone_id As String = "1"
         'Sequence Tablosundan Son Eklenen Elemanın ID'sini Almak
         elemanID = TALNORIXUtils.getSequence("YAPI_ELEMAN_ARSIV") 'seçilen sequence'ın son kodunu almak
 
@@ -356,10 +339,10 @@ Partial Public Class frmYapiElemanlari
         Else
             strSQL.Append("'0')")
         End If
-        Dim strTableName As String = strSQL.ToString()
+        Dim sql As String = strSQL.ToString()
 
         Dim cmd As OleDbCommand
-        cmd = New OleDb.OleDbCommand(strTableName, cn)
+        cmd = New OleDb.OleDbCommand(sql, cn)
         cmd.Parameters.AddWithValue("?", Convert.ToString(AppMgr.arsivAdi))
         ' ELEMAN_TIPI_KODU takes the number from getElemanNo, while ELEMAN_TIPI_ADI takes the type
         ' code itself. Loading passes ELEMAN_TIPI_ADI to getIndexEleman to reselect the type.
@@ -419,10 +402,10 @@ Partial Public Class frmYapiElemanlari
             strSQL.Append("?,")
             strSQL.Append("?,")
             strSQL.Append("?)")
-            Dim strTableName As String = strSQL.ToString()
+            Dim sql As String = strSQL.ToString()
 
             Dim cmd As OleDbCommand
-            cmd = New OleDb.OleDbCommand(strTableName, cn)
+            cmd = New OleDb.OleDbCommand(sql, cn)
             ' OleDb binds parameters by position, not by the "?" name. This order must follow the
             ' column list above: list ID, thickness, lambda, mu, density, file path, condensation,
             ' name. The list view columns run in a different order, so the sub-item indices are
