@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 5's jobs through the entry forms' own save paths: a new project, its windows, doors and ventilation,
+''' Project entry through the entry forms' own save paths: a new project, its windows, doors and ventilation,
 ''' and a saved project opened again from the project list.
 ''' </summary>
 Public Class ProjeTests

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 6's jobs: the reports whose producers exist, written from a project entered through the program's
+''' The reports whose producers exist, written from a project entered through the program's
 ''' forms, read back from the files they write (XHTML for the Word formats, PDFsharp for the PDF).
 ''' </summary>
 Public Class RaporTests

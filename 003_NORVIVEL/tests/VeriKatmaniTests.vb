@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 3's jobs: the databases through the module's own helpers, ids, messages and their preferences,
+''' The databases through the module's own helpers, ids, messages and their preferences,
 ''' and the main window's menu over a project stored with the module's insert function.
 ''' </summary>
 Public Class VeriKatmaniTests

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Issue 7's jobs: the Glaser check of TopluHesap in a project's climate, the report parts it feeds and the
+''' The Glaser check of TopluHesap in a project's climate, the report parts it feeds and the
 ''' full report list.
 ''' </summary>
 Public Class YogusmaTests
