@@ -2,7 +2,6 @@ Option Strict Off
 Option Explicit On
 
 Imports System.IO
-Imports ModifyMemory
 Imports System.Data.OleDb
 Imports System.Text
 Imports System.Configuration

@@ -3,9 +3,7 @@ Imports System.Text
 Imports Microsoft.VisualBasic.ApplicationServices
 Imports Microsoft.VisualBasic.FileIO
 Imports System.Data.SqlClient
-Imports ModifyMemory
 Imports NORVIVEL.AppMgr
-Imports NORVIVEL.frmEkran
 
 Partial Module TALNORIXUtils
 #Region "Mesaj"

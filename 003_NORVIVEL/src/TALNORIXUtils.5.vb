@@ -1,12 +1,10 @@
 Imports NORVIVEL.AppMgr
-Imports NORVIVEL.GlobalMgr
 Imports NORVIVEL.TALNORIXUtils
 Imports System.Configuration
 Imports System.Data.OleDb
 Imports System.Data
 Imports System.Windows.Forms
 Imports System.Drawing
-Imports ModifyMemory.MemoryModifier
 
 Partial Module TALNORIXUtils
 
