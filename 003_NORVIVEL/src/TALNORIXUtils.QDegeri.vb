@@ -43,8 +43,8 @@ Partial Module TALNORIXUtils
         Dim QValues(4) As Double
 
         Dim alan As Double = 0
-        Dim fiDegeri As Double
-        Dim QYapiElemail As Double = 0
+        Dim uDeger As Double
+        Dim QYapiElemani As Double = 0
         Dim QKapi As Double = 0
         Dim QPencere As Double = 0
         Dim QH As Double = 0
@@ -52,7 +52,7 @@ Partial Module TALNORIXUtils
         Dim QH1 As Double = 0
         Dim QH2 As Double = 0
 
-        Dim QFark As Double = 0
+        Dim HToplam As Double = 0
 
         Dim totalAlan As Object = 0
 
@@ -67,16 +67,16 @@ Partial Module TALNORIXUtils
         Dim pvda(12) As Double
         Dim phv(12) As Double
 
-        Dim KitleIsiKazanci(12) As Double
+        Dim GunesIsiKazanci(12) As Double
 
-        Dim pkd(12) As Double
-        Dim sigmaKVFaktoru(12) As Double
+        Dim kazancKayipOrani(12) As Double
+        Dim kazancKullanimFaktoru(12) As Double
 
         Dim i As Integer
 
         For i = 0 To 11
             ''initialization
-            KitleIsiKazanci(i) = 0
+            GunesIsiKazanci(i) = 0
         Next
 
         ''YAPI ELEMANLARI========================================================================
@@ -93,34 +93,34 @@ Partial Module TALNORIXUtils
 
             Dim dr As dsYapiElemanlari.TMP_YAPI_ELEMANLARIRow
 
-            Dim BolgeFaktoru As Double
+            Dim tipFaktoru As Double
 
             For r As Integer = 0 To ds.Tables(0).Rows.Count - 1
                 dr = ds.Tables(0).Rows(r)
 
                 ' Stored values go through virgulToNokta before use as numbers.
-                alan = virgulToNokta(CType(dr.ALAN, String))
-                fiDegeri = virgulToNokta(CType(dr.U_DEGERI, String))
+                alan = virgulToNokta(dr.ALAN)
+                uDeger = virgulToNokta(dr.U_DEGERI)
 
-                BolgeFaktoru = 1
+                tipFaktoru = 1
 
                 ' Types DO, TT, TO and DT are weighted 0.5, CC is weighted 0.8, and every other
                 ' type counts in full. Example: a 20 m² DO element with U 0.6 adds 20 × 0.6 × 0.5
                 ' = 6 W/K.
                 Select Case dr.TIPI
                     Case "DO"
-                        BolgeFaktoru = 0.5
+                        tipFaktoru = 0.5
                     Case "CC"
-                        BolgeFaktoru = 0.8
+                        tipFaktoru = 0.8
                     Case "TT"
-                        BolgeFaktoru = 0.5
+                        tipFaktoru = 0.5
                     Case "TO"
-                        BolgeFaktoru = 0.5
+                        tipFaktoru = 0.5
                     Case "DT"
-                        BolgeFaktoru = 0.5
+                        tipFaktoru = 0.5
                 End Select
 
-                QYapiElemail = QYapiElemail + (alan * fiDegeri * BolgeFaktoru)
+                QYapiElemani = QYapiElemani + (alan * uDeger * tipFaktoru)
                 totalAlan = totalAlan + alan
             Next r
 
@@ -148,10 +148,10 @@ Partial Module TALNORIXUtils
             For r As Integer = 0 To dsK.Tables(0).Rows.Count - 1
                 drK = dsK.Tables(0).Rows(r)
 
-                alan = virgulToNokta(CType(drK.TOPLAM_ALAN, String))
-                fiDegeri = virgulToNokta(CType(drK.U_DEGERI, String))
+                alan = virgulToNokta(drK.TOPLAM_ALAN)
+                uDeger = virgulToNokta(drK.U_DEGERI)
 
-                QKapi = QKapi + (alan * fiDegeri)
+                QKapi = QKapi + (alan * uDeger)
                 totalAlan = totalAlan + alan
             Next r
 
@@ -176,10 +176,10 @@ Partial Module TALNORIXUtils
             For r As Integer = 0 To dsP.Tables(0).Rows.Count - 1
                 drP = dsP.Tables(0).Rows(r)
 
-                alan = virgulToNokta(CType(drP.TOPLAM_ALAN, String))
-                fiDegeri = virgulToNokta(CType(drP.U_DEGERI, String))
+                alan = virgulToNokta(drP.TOPLAM_ALAN)
+                uDeger = virgulToNokta(drP.U_DEGERI)
 
-                QPencere = QPencere + (alan * fiDegeri)
+                QPencere = QPencere + (alan * uDeger)
                 totalAlan = totalAlan + alan
             Next r
 
@@ -191,7 +191,7 @@ Partial Module TALNORIXUtils
         End Try
 
         ' Transmission loss Hi in W/K: envelope elements plus windows plus doors.
-        QH1 = QYapiElemail + QPencere + QKapi
+        QH1 = QYapiElemani + QPencere + QKapi
 
         ''Havalandirma========================================================================
         Try
@@ -210,7 +210,7 @@ Partial Module TALNORIXUtils
 
                 ' Each row overwrites QH2, so only the last ventilation row's loss counts. An
                 ' empty table leaves it 0.
-                QH2 = virgulToNokta(CType(drH.ISI_KAYBI, String))
+                QH2 = virgulToNokta(drH.ISI_KAYBI)
             Next r
 
             cn.Close()
@@ -222,7 +222,7 @@ Partial Module TALNORIXUtils
 
         ' Total specific loss H = Hi + Hv, printed in the report as "H=Hi + Hv" (W/K). It is used
         ' in every month's loss.
-        QFark = QH2 + QH1
+        HToplam = QH2 + QH1
 
         ' Internal gain Φi in W. Example: fiIc 5 and volume 1000 give 5 × 1000 × 0.32 = 1600 W.
         ' The same value applies to all twelve months.
@@ -248,7 +248,7 @@ Partial Module TALNORIXUtils
         For w As Integer = 0 To dsP.Tables(0).Rows.Count - 1
             Dim dr3 As dsPencere.PENCERERow = DirectCast(dsP.Tables(0).Rows(w), dsPencere.PENCERERow)
 
-            pencere_id = CInt(dr3.PENCERE_ID)
+            pencere_id = dr3.PENCERE_ID
             gecirgenlik = CDbl(virgulToNokta(dr3.GECIRME_FAKTORU))
             dsPY = getPencereYon(pencere_id)
 
@@ -273,9 +273,7 @@ Partial Module TALNORIXUtils
                         ' Monthly solar gain for one window face is shading × transmittance ×
                         ' monthly value × area × 0.8. Example: 0.8 × 0.75 × 100 × 2 × 0.8 = 96 W.
                         ' Gains from every face of every window add into the same month slot.
-                        KitleIsiKazanci(i) = KitleIsiKazanci(i) + (golgeP * gecirgenlik * vdegP(i) * alanP * 0.8)
-                        Dim asd As Double = vdegP(i)
-                        Dim asd2 As Double = KitleIsiKazanci(i)
+                        GunesIsiKazanci(i) = GunesIsiKazanci(i) + (golgeP * gecirgenlik * vdegP(i) * alanP * 0.8)
                     Next
                 End If
 
@@ -285,7 +283,7 @@ Partial Module TALNORIXUtils
 
         cn.Close()
 
-        ''start calculations To form pkd and deltaT =========================================================
+        ''start calculations To form kazancKayipOrani and deltaT ===========================================
 
         Dim m As Integer = 0
         ' Gain/loss ratio γ = (Φi + Φg) / (H × (Ti − Td)). Example: 2000 W / (300 × 15) = 0.444.
@@ -294,25 +292,25 @@ Partial Module TALNORIXUtils
         ' division is on Doubles.
         While m <= 11
             If tde(m) < AppMgr.Ti Then
-                Dim toplam As Double = icIsiKazanci + KitleIsiKazanci(m)
-                Dim payda As Double = QFark * (AppMgr.Ti - tde(m))
-                pkd(m) = toplam / payda
+                Dim toplam As Double = icIsiKazanci + GunesIsiKazanci(m)
+                Dim payda As Double = HToplam * (AppMgr.Ti - tde(m))
+                kazancKayipOrani(m) = toplam / payda
             Else
-                pkd(m) = -1
+                kazancKayipOrani(m) = -1
             End If
             m = m + 1
         End While
 
-        ' Produces the same pkd values as the loop above. If the formula changes, both loops must
+        ' Produces the same γ values as the loop above. If the formula changes, both loops must
         ' stay the same.
         Dim n As Integer = 0
         While n <= 11
             If tde(n) < AppMgr.Ti Then
-                Dim toplam As Double = icIsiKazanci + KitleIsiKazanci(n)
-                Dim payda As Double = QFark * (AppMgr.Ti - tde(n))
-                pkd(n) = toplam / payda
+                Dim toplam As Double = icIsiKazanci + GunesIsiKazanci(n)
+                Dim payda As Double = HToplam * (AppMgr.Ti - tde(n))
+                kazancKayipOrani(n) = toplam / payda
             Else
-                pkd(n) = -1
+                kazancKayipOrani(n) = -1
             End If
             n = n + 1
         End While
@@ -322,12 +320,12 @@ Partial Module TALNORIXUtils
         ' for them. When γ is 0, −1/0 is −Infinity and η comes out as exactly 1.
         Dim p As Integer = 0
         While p <= 11
-            If pkd(p) = -1.0 Then
-                sigmaKVFaktoru(p) = -1
-            ElseIf pkd(p) >= 2.5 Then
-                sigmaKVFaktoru(p) = -1
+            If kazancKayipOrani(p) = -1.0 Then
+                kazancKullanimFaktoru(p) = -1
+            ElseIf kazancKayipOrani(p) >= 2.5 Then
+                kazancKullanimFaktoru(p) = -1
             Else
-                sigmaKVFaktoru(p) = (1.0 - (Math.E ^ ((-1 / pkd(p)))))
+                kazancKullanimFaktoru(p) = (1.0 - (Math.E ^ ((-1 / kazancKayipOrani(p)))))
             End If
             p = p + 1
         End While
@@ -337,13 +335,13 @@ Partial Module TALNORIXUtils
             ' A month adds to QH only when it is heated and η is not the −1 marker. The report's
             ' Q_ay column blanks the same months, so its month values add up to the yearly total
             ' before rounding.
-            If tde(ay) > AppMgr.Ti Or sigmaKVFaktoru(ay) = -1.0 Then
+            If tde(ay) > AppMgr.Ti Or kazancKullanimFaktoru(ay) = -1.0 Then
                 QH = QH + 0.0
             Else
                 ' Multiplying watts by 2592 gives kJ for a 30-day month: 30 × 86 400 s = 2 592 000
                 ' J per W = 2592 kJ. Example: H 300 W/K, Ti − Td 15 K, η 0.895, gains 2000 W gives
                 ' (4500 − 1790) × 2592 = 7 024 320 kJ.
-                QH = QH + (2592 * (QFark * (AppMgr.Ti - tde(ay)) - (sigmaKVFaktoru(ay) * (icIsiKazanci + KitleIsiKazanci(ay)))))
+                QH = QH + (2592 * (HToplam * (AppMgr.Ti - tde(ay)) - (kazancKullanimFaktoru(ay) * (icIsiKazanci + GunesIsiKazanci(ay)))))
             End If
             ay = ay + 1
         End While
@@ -352,18 +350,18 @@ Partial Module TALNORIXUtils
         ' 0.000278 ≈ 1952.8 kWh.
         QHkWh = QH * 0.278 * 0.001
 
-        Dim yakitMiktariKirec As Double
+        Dim QYil As Double
 
         ' "B" divides the yearly kWh by gross volume (kWh/m³). "K" divides it by 0.32 × volume
         ' rounded to two decimals (kWh/m²), e.g. 1000 m³ → 320. Any other tavan leaves the result
         ' 0. The units printed further down follow the same split.
         If AppMgr.tavan = "B" Then
-            yakitMiktariKirec = QHkWh / virgulToNokta(AppMgr.brutHacim)
+            QYil = QHkWh / virgulToNokta(AppMgr.brutHacim)
         ElseIf AppMgr.tavan = "K" Then
             ' The product is passed through noktaToVirgul and back through virgulToNokta before
             ' the division, so the two-decimal rounding is applied first.
-            Dim brutHakimKirec As String = noktaToVirgul(CType(Math.Round((virgulToNokta(AppMgr.brutHacim) * 0.32), 2), String))
-            yakitMiktariKirec = QHkWh / virgulToNokta(brutHakimKirec)
+            Dim kullanimAlani As String = noktaToVirgul(CType(Math.Round((virgulToNokta(AppMgr.brutHacim) * 0.32), 2), String))
+            QYil = QHkWh / virgulToNokta(kullanimAlani)
         End If
 
         'Q_Prime Calculation
@@ -619,7 +617,7 @@ Partial Module TALNORIXUtils
                                     oDB.Font.Bold = False
                                     ' H is the same for every month, so each month row shows the
                                     ' same rounded value.
-                                    oDB.Write(noktaToVirgul(Math.Round(QFark)))
+                                    oDB.Write(noktaToVirgul(Math.Round(HToplam)))
                             End Select
                         Case 2
                             oDB.Font.Size = 10
@@ -696,7 +694,7 @@ Partial Module TALNORIXUtils
                                     oDB.Font.Size = "10"
                                 Case Else
                                     If AppMgr.Ti > tde(satir - 4) Then
-                                        Dim temp As String = noktaToVirgul(Math.Round(QFark * (AppMgr.Ti - tde(satir - 4))))
+                                        Dim temp As String = noktaToVirgul(Math.Round(HToplam * (AppMgr.Ti - tde(satir - 4))))
                                         ' FormatNumber adds digit grouping, and the Replace turns
                                         ' any comma it emits into a dot. With comma grouping, 4500
                                         ' prints as "4.500".
@@ -776,7 +774,7 @@ Partial Module TALNORIXUtils
                                     oDB.Font.Size = "10"
                                 Case Else
                                     oDB.Font.Bold = False
-                                    Dim temp As String = noktaToVirgul(Math.Round(KitleIsiKazanci(satir - 4)))
+                                    Dim temp As String = noktaToVirgul(Math.Round(GunesIsiKazanci(satir - 4)))
                                     temp = FormatNumber(temp, 0, TriState.False, TriState.True, TriState.UseDefault)
                                     temp = temp.Replace(",", ".")
                                     oDB.Write(temp)
@@ -825,7 +823,7 @@ Partial Module TALNORIXUtils
                                     oDB.Font.Size = "10"
                                 Case Else
                                     oDB.Font.Bold = False
-                                    Dim temp As String = noktaToVirgul(Math.Round(icIsiKazanci + KitleIsiKazanci(satir - 4)))
+                                    Dim temp As String = noktaToVirgul(Math.Round(icIsiKazanci + GunesIsiKazanci(satir - 4)))
                                     temp = FormatNumber(temp, 0, TriState.False, TriState.True, TriState.UseDefault)
                                     temp = temp.Replace(",", ".")
                                     oDB.Write(temp)
@@ -862,10 +860,10 @@ Partial Module TALNORIXUtils
                                     oDB.Font.Size = "10"
                                 Case Else
                                     oDB.Font.Bold = False
-                                    If pkd(satir - 4) <> -1 Then
+                                    If kazancKayipOrani(satir - 4) <> -1 Then
 
                                         Dim temp As String
-                                        temp = noktaToVirgul(Math.Round(pkd(satir - 4), 2))
+                                        temp = noktaToVirgul(Math.Round(kazancKayipOrani(satir - 4), 2))
                                         Dim virgulYeri As Integer = temp.IndexOf(",")
                                         ' Pads a one-digit fraction to two. Example: "0,5" has
                                         ' length 3 and comma index 1, so 3 − 1 = 2 and it becomes
@@ -909,8 +907,8 @@ Partial Module TALNORIXUtils
                                     oDB.Font.Size = "10"
                                 Case Else
                                     oDB.Font.Bold = False
-                                    If sigmaKVFaktoru(satir - 4) <> -1 Then
-                                        oDB.Write(noktaToVirgul(Math.Round(sigmaKVFaktoru(satir - 4), 3)))
+                                    If kazancKullanimFaktoru(satir - 4) <> -1 Then
+                                        oDB.Write(noktaToVirgul(Math.Round(kazancKullanimFaktoru(satir - 4), 3)))
                                     Else
                                         oDB.Write("(-)")
                                     End If
@@ -949,7 +947,7 @@ Partial Module TALNORIXUtils
                                     If tde(satir - 4) > AppMgr.Ti Then
                                         tempDeltaT = 0.0
 
-                                        If pkd(satir - 4) >= 2.5 Then
+                                        If kazancKayipOrani(satir - 4) >= 2.5 Then
                                             tempDeltaT = 0.0
                                         End If
                                     Else
@@ -959,22 +957,22 @@ Partial Module TALNORIXUtils
 
                                     Dim tempAYCAL As Double = 0.0
 
-                                    If sigmaKVFaktoru(satir - 4) = -1 Then
+                                    If kazancKullanimFaktoru(satir - 4) = -1 Then
                                         tempAYCAL = 0.0
                                     Else
-                                        tempAYCAL = sigmaKVFaktoru(satir - 4)
+                                        tempAYCAL = kazancKullanimFaktoru(satir - 4)
                                     End If
 
                                     ' The blank condition must match the skip rule in the annual
                                     ' loop, or the printed months will not add up to the "toplam"
                                     ' field.
-                                    If sigmaKVFaktoru(satir - 4) = -1 Then
+                                    If kazancKullanimFaktoru(satir - 4) = -1 Then
                                         oDB.Write("")
-                                    ElseIf pkd(satir - 4) >= 2.5 Then
+                                    ElseIf kazancKayipOrani(satir - 4) >= 2.5 Then
                                         oDB.Write("")
                                     Else
 
-                                        Dim tempQH As String = noktaToVirgul(Math.Round(2592 * (QFark * tempDeltaT - (tempAYCAL * (icIsiKazanci + KitleIsiKazanci(satir - 4))))))
+                                        Dim tempQH As String = noktaToVirgul(Math.Round(2592 * (HToplam * tempDeltaT - (tempAYCAL * (icIsiKazanci + GunesIsiKazanci(satir - 4))))))
 
                                         tempQH = FormatNumber(tempQH, 0, TriState.False, TriState.True, TriState.UseDefault)
                                         tempQH = tempQH.Replace(",", ".")
@@ -997,7 +995,7 @@ Partial Module TALNORIXUtils
             ' Report figures are rounded and then passed through noktaToVirgul before they go into
             ' the merge fields.
             Dim QPrime As String = noktaToVirgul(CType(Math.Round(Q_Prime, 2), String))
-            Dim Q As String = noktaToVirgul(CType(Math.Round(yakitMiktariKirec, 2), String))
+            Dim Q As String = noktaToVirgul(CType(Math.Round(QYil, 2), String))
             Dim YToplam As String = noktaToVirgul(CType(Math.Round(QHkWh), String))
             Dim toplam As String = noktaToVirgul(CType(Math.Round(QH), String))
 
@@ -1097,7 +1095,7 @@ Partial Module TALNORIXUtils
         End If
         ' Results are rounded to two decimals. Slot 0 is Q per unit, 1 is limit Q', 2 is A/V and 3
         ' is yearly kWh. They are returned whether or not a report was written.
-        QValues(0) = Math.Round(yakitMiktariKirec, 2)
+        QValues(0) = Math.Round(QYil, 2)
         QValues(1) = Math.Round(Q_Prime, 2)
         QValues(2) = Math.Round(A_Bina, 2)
         QValues(3) = Math.Round(QHkWh, 2)
