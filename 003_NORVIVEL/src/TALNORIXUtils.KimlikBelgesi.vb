@@ -66,7 +66,7 @@ Partial Module TALNORIXUtils
         Dim ilce As String = row.ILCE
         Dim il As String = row.IL
         Dim semt As String = row.SEMT
-        Dim isindirmaAlan As Double = 0
+        Dim miktar As Double = 0
 
         Dim bruthacim As String = row.BRUT_HACIM
         Dim netalan As String = noktaToVirgul(AppMgr.netAlan)
@@ -91,18 +91,18 @@ Partial Module TALNORIXUtils
         If row.YAKIT_KODU = 1 Then
             yakit_turu = "Doğalgaz"
             ' m3 cinsinden
-            isindirmaAlan = 860 * arr(0) / 7360
+            miktar = 860 * arr(0) / 7360
         ElseIf row.YAKIT_KODU = 2 Then
             yakit_turu = "Kömür"
             ' kg cinsinden
-            isindirmaAlan = 860 * arr(0) / 5040
+            miktar = 860 * arr(0) / 5040
         ElseIf row.YAKIT_KODU = 3 Then
             yakit_turu = "Fuel Oil"
             ' kg cinsinden
-            isindirmaAlan = 860 * arr(0) / 8200
+            miktar = 860 * arr(0) / 8200
         End If
         ' Rounded here so the merged yakit_miktari shows at most two decimals.
-        isindirmaAlan = Math.Round(isindirmaAlan, 2)
+        miktar = Math.Round(miktar, 2)
 
 
         Dim bolge_kodu As String = row.BOLGE_KODU
@@ -190,22 +190,22 @@ Partial Module TALNORIXUtils
         doc.MailMerge.Execute(New String() {"unvan"}, New String() {meslegi})
 
         '*****QYil/QPrime oranı*****
-        Dim bolge_cel As Double = CDbl(arr(0)) / CDbl(arr(1))
+        Dim sinifOrani As Double = arr(0) / arr(1)
         ' Class ratio is QYil / QPrime rounded to 4 places; 80 / 100 gives 0.8, which marks the
         ' middle class. At 0.9999 or above, no branch runs and all three marks stay empty strings.
-        bolge_cel = Math.Round(bolge_cel, 4)
+        sinifOrani = Math.Round(sinifOrani, 4)
 
-        If bolge_cel < 0.8 Then
+        If sinifOrani < 0.8 Then
             strc1 = "X"
             strb1 = " "
             stra1 = " "
 
-        ElseIf bolge_cel >= 0.8 And bolge_cel < 0.9 Then
+        ElseIf sinifOrani >= 0.8 And sinifOrani < 0.9 Then
             strc1 = " "
             strb1 = "X"
             stra1 = " "
 
-        ElseIf bolge_cel >= 0.9 And bolge_cel < 0.9999 Then
+        ElseIf sinifOrani >= 0.9 And sinifOrani < 0.9999 Then
             strc1 = " "
             strb1 = " "
             stra1 = "X"
@@ -214,7 +214,7 @@ Partial Module TALNORIXUtils
         End If
 
 
-        Dim yakit_miktari As String = noktaToVirgul(isindirmaAlan)
+        Dim yakit_miktari As String = noktaToVirgul(miktar)
 
         ' Fields are crossed on purpose by value: a ratio below 0.8 marks a1, and 0.9 up to 0.9999
         ' marks c1.

@@ -58,13 +58,13 @@ Partial Module TALNORIXUtils
             ' Tables(0) is taken to be the PENCERE table filled just above.
             pencereSayi = dsPencere.Tables(0).Rows.Count
             For p As Integer = 0 To pencereSayi - 1
-                Dim qqq As dsPencere.PENCERERow
+                Dim pencereRow As dsPencere.PENCERERow
                 With dsPencere.Tables(0)
-                    qqq = CType(.Rows(p), dsPencere.PENCERERow)
+                    pencereRow = CType(.Rows(p), dsPencere.PENCERERow)
                 End With
                 Dim rowp As DataRow = data.NewRow
                 rowp(0) = "B"
-                rowp(1) = "PENCERE - " & qqq.SIRA_NO
+                rowp(1) = "PENCERE - " & pencereRow.SIRA_NO
                 rowp(2) = " "
                 rowp(3) = " "
                 rowp(4) = " "
@@ -78,14 +78,14 @@ Partial Module TALNORIXUtils
                 data.Rows.Add(rowp1)
                 Dim row As DataRow = data.NewRow
                 row(0) = "A"
-                row(1) = qqq.TOPLAM_ALAN
+                row(1) = pencereRow.TOPLAM_ALAN
                 ' The stored area text goes through virgulToNokta before it is added to the
                 ' running total printed in the toplamPencere field.
-                toplamPencereAlan = toplamPencereAlan + virgulToNokta(qqq.TOPLAM_ALAN)
-                row(2) = qqq.U_DEGERI
+                toplamPencereAlan = toplamPencereAlan + virgulToNokta(pencereRow.TOPLAM_ALAN)
+                row(2) = pencereRow.U_DEGERI
                 ' The factor is matched as exact text with a comma decimal. "0,50" or "0.5" will
                 ' not match and fall through to the user-defined label.
-                Select Case qqq.GECIRME_FAKTORU
+                Select Case pencereRow.GECIRME_FAKTORU
                     Case "0,85"
                         row(3) = "Tek Katlı Cam (0,85)"
                     Case "0,75"
@@ -93,7 +93,7 @@ Partial Module TALNORIXUtils
                     Case "0,5"
                         row(3) = "<2W/m2K Üniteler (0,5)"
                     Case Else
-                        row(3) = "Kullanıcı Tanımlı - " & qqq.GECIRME_FAKTORU
+                        row(3) = "Kullanıcı Tanımlı - " & pencereRow.GECIRME_FAKTORU
                 End Select
                 row(4) = " "
                 data.Rows.Add(row)
@@ -110,20 +110,20 @@ Partial Module TALNORIXUtils
                 ' match the placeholders.
                 strSQL = "SELECT * FROM TMP_PENCERE_YON WHERE PROJE_ID = 1 AND PENCERE_ID = ? ORDER BY YON_ID"
                 Dim cmd2 As New OleDbCommand(strSQL, cn)
-                cmd2.Parameters.AddWithValue("PENCERE_ID", qqq.PENCERE_ID)
+                cmd2.Parameters.AddWithValue("PENCERE_ID", pencereRow.PENCERE_ID)
                 Dim da2 As New OleDbDataAdapter(cmd2)
                 da2.Fill(dsYon, "PENCERE_YON")
                 yonSayi = dsYon.Tables(0).Rows.Count
                 For y As Integer = 0 To yonSayi - 1
-                    Dim qqqy As dsPencereYon.PENCERE_YONRow
+                    Dim yonRow As dsPencereYon.PENCERE_YONRow
                     With dsYon.Tables(0)
-                        qqqy = CType(.Rows(y), dsPencereYon.PENCERE_YONRow)
+                        yonRow = CType(.Rows(y), dsPencereYon.PENCERE_YONRow)
                     End With
                     Dim rowy As DataRow = data.NewRow
                     rowy(0) = "Y"
 
                     ' Only ids 1 to 4 get a direction name.
-                    Select Case qqqy.YON_ID
+                    Select Case yonRow.YON_ID
                         Case 1
                             rowy(1) = "Güney"
                         Case 2
@@ -133,10 +133,10 @@ Partial Module TALNORIXUtils
                         Case 4
                             rowy(1) = "Batı"
                     End Select
-                    rowy(2) = qqqy.ALAN
+                    rowy(2) = yonRow.ALAN
                     ' Any shading factor other than the three listed texts leaves the description
                     ' blank.
-                    Select Case qqqy.GOLGE_FAKTORU
+                    Select Case yonRow.GOLGE_FAKTORU
                         Case "0,8"
                             rowy(3) = "Ayrık Binalı Bölgeler (0,8)"
                         Case "0,6"
@@ -158,13 +158,13 @@ Partial Module TALNORIXUtils
             da3.Fill(dsKapi, "KAPI")
             kapiSayi = dsKapi.Tables(0).Rows.Count
             For k As Integer = 0 To kapiSayi - 1
-                Dim qqqk As dsKapi.KAPIRow
+                Dim kapiRow As dsKapi.KAPIRow
                 With dsKapi.Tables(0)
-                    qqqk = CType(.Rows(k), dsKapi.KAPIRow)
+                    kapiRow = CType(.Rows(k), dsKapi.KAPIRow)
                 End With
                 Dim rowk As DataRow = data2.NewRow
                 rowk(0) = "B"
-                rowk(1) = "KAPI - " & qqqk.SIRA_NO
+                rowk(1) = "KAPI - " & kapiRow.SIRA_NO
                 rowk(2) = " "
                 data2.Rows.Add(rowk)
                 Dim rowk1 As DataRow = data2.NewRow
@@ -174,11 +174,11 @@ Partial Module TALNORIXUtils
                 data2.Rows.Add(rowk1)
                 Dim row As DataRow = data2.NewRow
                 row(0) = "B1"
-                toplamKapıAlan = toplamKapıAlan + virgulToNokta(qqqk.TOPLAM_ALAN)
-                row(1) = qqqk.TOPLAM_ALAN
+                toplamKapıAlan = toplamKapıAlan + virgulToNokta(kapiRow.TOPLAM_ALAN)
+                row(1) = kapiRow.TOPLAM_ALAN
                 ' U-values are matched as text, so "4,0" needs its trailing zero. Any other value
                 ' is shown as user-defined with the raw text.
-                Select Case qqqk.U_DEGERI
+                Select Case kapiRow.U_DEGERI
                     Case "3,5"
                         row(2) = "Ağaç - Plastik, Dış(3,5)"
                     Case "5,5"
@@ -188,7 +188,7 @@ Partial Module TALNORIXUtils
                     Case "2,0"
                         row(2) = "Isıtılmayan İç Ortama Açılan Kapı, (2,0)"
                     Case Else
-                        row(2) = "Kullanıcı Tanımlı - " & qqqk.U_DEGERI
+                        row(2) = "Kullanıcı Tanımlı - " & kapiRow.U_DEGERI
                 End Select
 
                 data2.Rows.Add(row)

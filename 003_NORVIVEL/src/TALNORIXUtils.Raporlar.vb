@@ -246,8 +246,8 @@ Partial Module TALNORIXUtils
                     Process.Start(s)
                 Else
 
-                    Dim smKapsamNotice = New ProcessStartInfo("WINWORD.EXE", s.ToString)
-                    Process.Start(smKapsamNotice)
+                    Dim wordBaslat = New ProcessStartInfo("WINWORD.EXE", s.ToString)
+                    Process.Start(wordBaslat)
 
                 End If
 
@@ -418,8 +418,8 @@ Partial Module TALNORIXUtils
             Catch ex As Exception
                 Try
 
-                    Dim smKapsamNotice = New ProcessStartInfo("WINWORD.EXE", s.ToString)
-                    Process.Start(smKapsamNotice)
+                    Dim wordBaslat = New ProcessStartInfo("WINWORD.EXE", s.ToString)
+                    Process.Start(wordBaslat)
 
                 Catch ex2 As Exception
                     MsgBox("Sisteminizde Word uygulamasının yüklü olması gerekmektedir!")
@@ -553,13 +553,13 @@ Partial Module TALNORIXUtils
                     Dim _x As Double = virgulToNokta(.KALINLIK)
                     ' Each layer's height is its share of 270. For thicknesses 5, 10 and 12 the
                     ' total is 27, giving 50, 100 and 120 pixels.
-                    Dim _width As Double = (270 * _x) / total
+                    Dim _height As Double = (270 * _x) / total
 
 
                     Dim ob As Bitmap = New Bitmap(path & _resimPath)
                     ' Here the layer image is stretched to the full 400 width and to the computed
                     ' height.
-                    oGraphicsVert.DrawImage(ob, New Rectangle(0, yapiY, 400, _width))
+                    oGraphicsVert.DrawImage(ob, New Rectangle(0, yapiY, 400, _height))
 
                     Dim oPenBorder As Pen = Pens.DarkRed
                     Dim oRecBounds As New Rectangle(0, yapiY, ob.Width, ob.Height)
@@ -571,7 +571,7 @@ Partial Module TALNORIXUtils
 
                     ' Rounding happens each time the height is added to the Integer yapiY, so the
                     ' layers can end a pixel or two away from 270.
-                    yapiY = yapiY + _width
+                    yapiY = yapiY + _height
 
                     ob.Dispose()
                 End With
