@@ -67,15 +67,15 @@ Partial Module TALNORIXUtils
                     sbSQL.Append(AddSqlValue(sqlValues, .KAPI_TIPI) & ")")
 
                 End With
-                Dim sCommandYBile As String = sbSQL.ToString
-                Dim cmdYbilesenleri As New OleDbCommand(sCommandYBile, cn)
+                Dim sCommandKapi As String = sbSQL.ToString
+                Dim cmdKapi As New OleDbCommand(sCommandKapi, cn)
                 ' OleDb ignores parameter names and binds "?" placeholders strictly by position.
                 ' Every AddSqlValue call must therefore sit in the same order as its placeholder
                 ' in the column list. Values spliced straight into the text add no entry.
                 For Each sqlValue As Object In sqlValues
-                    cmdYbilesenleri.Parameters.AddWithValue("?", sqlValue)
+                    cmdKapi.Parameters.AddWithValue("?", sqlValue)
                 Next
-                cmdYbilesenleri.ExecuteNonQuery()
+                cmdKapi.ExecuteNonQuery()
             Next
             ' An insert failure jumps past this Close. The next routine closes the connection
             ' before setting its ConnectionString again.
@@ -157,12 +157,12 @@ Partial Module TALNORIXUtils
                     sbSQL.Append(AddSqlValue(sqlValues, .ISI_KAZANIM_VERIMI) & ",")
                     sbSQL.Append(AddSqlValue(sqlValues, .ACIK_YUZEY) & ")")
                 End With
-                Dim sCommandYBile As String = sbSQL.ToString
-                Dim cmdYbilesenleri As New OleDbCommand(sCommandYBile, cn)
+                Dim sCommandHavalandirma As String = sbSQL.ToString
+                Dim cmdHavalandirma As New OleDbCommand(sCommandHavalandirma, cn)
                 For Each sqlValue As Object In sqlValues
-                    cmdYbilesenleri.Parameters.AddWithValue("?", sqlValue)
+                    cmdHavalandirma.Parameters.AddWithValue("?", sqlValue)
                 Next
-                cmdYbilesenleri.ExecuteNonQuery()
+                cmdHavalandirma.ExecuteNonQuery()
             Next
             cn.Close()
         Catch ex As Exception
@@ -395,12 +395,12 @@ Partial Module TALNORIXUtils
                     sbSQL.Append(AddSqlValue(sqlValues, .TIPI_ADI) & ")")
 
                 End With
-                Dim sCommandYBile As String = sbSQL.ToString
-                Dim cmdYbilesenleri As New OleDbCommand(sCommandYBile, cn)
+                Dim sCommandYEleman As String = sbSQL.ToString
+                Dim cmdYelemanlari As New OleDbCommand(sCommandYEleman, cn)
                 For Each sqlValue As Object In sqlValues
-                    cmdYbilesenleri.Parameters.AddWithValue("?", sqlValue)
+                    cmdYelemanlari.Parameters.AddWithValue("?", sqlValue)
                 Next
-                cmdYbilesenleri.ExecuteNonQuery()
+                cmdYelemanlari.ExecuteNonQuery()
             Next
         Catch ex As Exception
             MessageBox.Show("İşleme Devam Edilemiyor " & ex.Message)
@@ -694,12 +694,12 @@ Partial Module TALNORIXUtils
                 AppMgr.frmMain.Text = "OBNEZO Isı Yalıtımı Programı - " & AppMgr.projeAdi
             End With
             Dim total As Double = 0
-            Dim sCommandYBile As String = sbSQL.ToString
-            Dim cmdYbilesenleri As New OleDbCommand(sCommandYBile, cn)
+            Dim sCommandProje As String = sbSQL.ToString
+            Dim cmdProje As New OleDbCommand(sCommandProje, cn)
             For Each sqlValue As Object In sqlValues
-                cmdYbilesenleri.Parameters.AddWithValue("?", sqlValue)
+                cmdProje.Parameters.AddWithValue("?", sqlValue)
             Next
-            cmdYbilesenleri.ExecuteNonQuery()
+            cmdProje.ExecuteNonQuery()
 
             cn.Close()
             ' This runs only after the insert succeeds. AppMgr.il, first set to IL above, now

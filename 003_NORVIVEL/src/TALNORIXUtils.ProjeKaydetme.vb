@@ -728,7 +728,7 @@ Partial Module TALNORIXUtils
             Dim da As OleDbDataAdapter = New OleDbDataAdapter(cmd)
             da.Fill(ds, "PENCERE")
 
-            Dim penceneId As Integer
+            Dim pencereId As Integer
             For x As Integer = 0 To ds.Tables(0).Rows.Count - 1
 
                 If cn.State = ConnectionState.Closed Then
@@ -764,14 +764,14 @@ Partial Module TALNORIXUtils
                     sqlText.Append("'" & sqlEscape(.UG) & "',")
                     sqlText.Append("'" & sqlEscape(.CERCEVE) & "')")
 
-                    penceneId = .PENCERE_ID
+                    pencereId = .PENCERE_ID
                 End With
 
                 Dim sql_koşulu As String = sqlText.ToString
                 Dim oleCmd As New OleDbCommand(sql_koşulu, cn)
                 oleCmd.ExecuteNonQuery()
                 cn.Close()
-                loadPencereYon(CStr(penceneId))
+                loadPencereYon(CStr(pencereId))
             Next
             If cn.State = ConnectionState.Open Then
                 cn.Close()
