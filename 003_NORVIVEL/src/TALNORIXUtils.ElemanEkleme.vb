@@ -238,7 +238,6 @@ Partial Module TALNORIXUtils
     Public Function insertYapiElemanlari(ByVal row As dsYapiElemanlari.TMP_YAPI_ELEMANLARIRow, ByVal table_name As String) As String
 
         Dim path As String = System.Configuration.ConfigurationSettings.AppSettings("ConnectionPath").ToString().Trim()
-        Dim strLogQuery As String = ""
 
         Try
 
@@ -350,7 +349,6 @@ Partial Module TALNORIXUtils
     Public Sub insertYapiBilesenleri(ByVal row As dsYapiBilesenleri.TMP_YAPI_BILESENLERIRow, ByVal table_name As String)
 
         Dim path As String = System.Configuration.ConfigurationSettings.AppSettings("ConnectionPath").ToString().Trim()
-        Dim strLogQuery As String = ""
         Try
 
             Dim qry As New System.Text.StringBuilder()
@@ -426,7 +424,6 @@ Partial Module TALNORIXUtils
     Public Sub insertKapi(ByVal row As dsKapi.KAPIRow, ByVal table_name As String)
 
         Dim path As String = System.Configuration.ConfigurationSettings.AppSettings("ConnectionPath").ToString().Trim()
-        Dim strLogQuery As String = ""
 
         Try
 
@@ -491,7 +488,6 @@ Partial Module TALNORIXUtils
     Public Function insertPencere(ByVal row As dsPencere.PENCERERow, ByVal table_name As String) As String
 
         Dim path As String = System.Configuration.ConfigurationSettings.AppSettings("ConnectionPath").ToString().Trim()
-        Dim strLogQuery As String = ""
 
         Try
 
@@ -563,7 +559,6 @@ Partial Module TALNORIXUtils
     Public Sub insertPencereYon(ByVal row As dsPencereYon.PENCERE_YONRow, ByVal table_name As String)
 
         Dim path As String = System.Configuration.ConfigurationSettings.AppSettings("ConnectionPath").ToString().Trim()
-        Dim strLogQuery As String = ""
         Try
 
             Dim qry As New System.Text.StringBuilder()

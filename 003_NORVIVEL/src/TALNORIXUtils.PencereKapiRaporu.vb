@@ -219,7 +219,6 @@ Partial Module TALNORIXUtils
         builder.Font.Bold = FALSE
         builder.ParagraphFormat.Alignment = ParagraphAlignment.Center
         builder.RowFormat.AllowAutoFit = TRUE
-        Dim cellCount As Integer = AppMgr.dtYapiEleman.Rows.Count
 
         ' Border and merge settings on builder.CellFormat carry over to every later cell. This is
         ' why each cell below sets HorizontalMerge explicitly.
@@ -227,9 +226,6 @@ Partial Module TALNORIXUtils
         builder.CellFormat.Borders(BorderType.Left).LineStyle = LineStyle.Single
         builder.CellFormat.Borders(BorderType.Right).LineStyle = LineStyle.Single
         builder.CellFormat.Borders(BorderType.Top).LineStyle = LineStyle.Single
-        Dim rowcount = 0
-        Dim cellcount1 = 0
-        Dim useforelse = False
         ' Each data row becomes one four-cell table row. B spans all four cells. B1 and A merge
         ' cells 0 and 1 for the area and keep U and g separate. B2 merges cells 0–1 and 2–3. Y
         ' keeps the direction and area separate and merges cells 2–3 for the shading text. This

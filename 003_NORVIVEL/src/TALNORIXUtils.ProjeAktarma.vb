@@ -693,7 +693,6 @@ Partial Module TALNORIXUtils
                 ' The main window title shows the name of the project just loaded.
                 AppMgr.frmMain.Text = "OBNEZO Isı Yalıtımı Programı - " & AppMgr.projeAdi
             End With
-            Dim total As Double = 0
             Dim sCommandProje As String = sbSQL.ToString
             Dim cmdProje As New OleDbCommand(sCommandProje, cn)
             For Each sqlValue As Object In sqlValues

@@ -56,8 +56,6 @@ Partial Module TALNORIXUtils
 
         Dim totalAlan As Object = 0
 
-        Dim phi As Double = 0
-
         Dim QHkWh As Double = 0
         Dim icIsiKazanci As Double = 0
 
@@ -235,8 +233,6 @@ Partial Module TALNORIXUtils
         pkda = GetIYon(1)
         phv = GetIYon(3)
         pvda = GetIYon(3)
-
-        Dim rowCount As Integer = dsP.Tables(0).Rows.Count
 
         Dim pencere_id As Integer = 0
         Dim gecirgenlik As Object = 0
@@ -479,9 +475,6 @@ Partial Module TALNORIXUtils
 
             oDB.RowFormat.AllowAutoFit = True
 
-            ''row
-            Dim rowCnt As Integer = AppMgr.dtYapiEleman.Rows.Count
-
             ''add cell borders
             oDB.CellFormat.Borders(Aspose.Words.BorderType.Bottom).LineStyle = Aspose.Words.LineStyle.Single
             oDB.CellFormat.Borders(Aspose.Words.BorderType.Left).LineStyle = Aspose.Words.LineStyle.Single
@@ -496,7 +489,6 @@ Partial Module TALNORIXUtils
 
             Dim satir As Integer = 0
             Dim kolon As Integer = 0
-            Dim veri As Boolean = False
 
             ' 16 rows × 10 columns. Rows 0–3 are headers, and rows 4–15 are the months, so month
             ' data is read at index satir − 4.

@@ -9,8 +9,6 @@ Partial Module TALNORIXUtils
 #Region "Mesaj"
     Public Sub mesajTercihDegistir_true(MESAJ_NO As String)
         Dim DataBaseName As String = System.Configuration.ConfigurationSettings.AppSettings("ConnectionPath").ToString.Trim
-        Dim Sql As String = ""
-        Dim ds As New DataSet
         Dim Sorgu As String = ""
         If cn.State = ConnectionState.Open Then
             cn.Close()
@@ -34,11 +32,9 @@ Partial Module TALNORIXUtils
         End If
         cn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & DataBaseName & AppMgr.userDB & ";Jet OLEDB:Database Password=DB_PASSWORD;"
         Dim Ds As New DataTable
-        Dim dr As New DataTable
         Dim sb As New StringBuilder()
         sb.Append("SELECT *  FROM MESAJ ORDER BY MESAJ_GRUP ")
         Dim Sorgu = sb.ToString()
-        Dim command As New OleDbCommand(Sorgu, cn)
         Try
             If cn.State = ConnectionState.Closed Then
                 cn.Open()
@@ -55,8 +51,6 @@ Partial Module TALNORIXUtils
 
     Public Sub KayitDegisti()
         Dim DataBaseName As String = System.Configuration.ConfigurationSettings.AppSettings("ConnectionPath").ToString.Trim
-        Dim Sql As String = ""
-        Dim ds As New DataSet
         Dim Sorgu As String = ""
         If cn.State = ConnectionState.Open Then
             cn.Close()
@@ -78,8 +72,6 @@ Partial Module TALNORIXUtils
 
     Public Sub KayitDegisti_reset()
         Dim DataBaseName As String = System.Configuration.ConfigurationSettings.AppSettings("ConnectionPath").ToString.Trim
-        Dim Sql As String = ""
-        Dim ds As New DataSet
         Dim Sorgu As String = ""
         If cn.State = ConnectionState.Open Then
             cn.Close()
@@ -110,8 +102,6 @@ Partial Module TALNORIXUtils
 
 #Region "Kayıt Sil"
     Public Sub KayitSil(TabloAdi As String, silinecekKolon As String, silinecekVeri As String)
-        Dim Sql As String = ""
-        Dim ds As New DataSet
         Dim Sorgu As String = "Delete  from  " & TabloAdi & "  WHERE " & silinecekKolon & "=" & silinecekVeri
         If silinecekKolon = "" Then Sorgu = "Delete  from  " & TabloAdi
         Dim command As New OleDbCommand(Sorgu, ConnectionStart)
@@ -155,7 +145,6 @@ Partial Module TALNORIXUtils
     Public Function Tekdeger(Tablo As String, bakilacakkolon As String, bakilacakverino As String, GelecekKolon As String) As String
         Try
             Dim sorgu As String = ""
-            Dim connstr As String = ""
 
             sorgu = "select " + GelecekKolon + " from " & Tablo & " where " & bakilacakkolon & " = " & bakilacakverino & ""
 
@@ -315,7 +304,6 @@ Partial Module TALNORIXUtils
 #Region "Degistir"
     Public Sub Degistir(Tablo As String, Referekolon As String, Refereveri As String, Kolon As String, Veri As String)
 
-        Dim ds As New DataTable
         Dim sorgu As String = ""
         Dim cn As OleDbConnection = Nothing
         Try
@@ -348,7 +336,6 @@ Partial Module TALNORIXUtils
 #Region "Kaydet"
     Public Sub Kaydet(Tablo As String, Kolon As String, Veri As String, Kolon2 As String, Veri2 As String)
 
-        Dim ds As New DataTable
         Dim cn As OleDbConnection = Nothing
         Try
             Dim sorgu As String = ""
@@ -375,7 +362,6 @@ Partial Module TALNORIXUtils
     End Sub
     Public Sub Kaydet(Tablo As String, Kolonlist As ArrayList, Verilist As ArrayList)
 
-        Dim ds As New DataTable
         Dim error_ As String = ""
         Dim cn As OleDbConnection = Nothing
         Try

@@ -308,7 +308,6 @@ End Function
                                 Dim drWD As dsYapiBilesenleri.TMP_YAPI_BILESENLERIRow = CType(dsYapiBilesen.Tables(0).Rows(i - 4), dsYapiBilesenleri.TMP_YAPI_BILESENLERIRow)
 
                                 Dim cn1 As New OleDb.OleDbConnection()
-                                Dim path1 As String = ConfigurationSettings.AppSettings("ConnectionPath").ToString().Trim()
                                 Dim codeOfBilesenList As String = ""
                                 Dim newSql As String
                                 cn1.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & path & mainDB & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
@@ -543,7 +542,6 @@ End Function
         Dim path As String = ConfigurationSettings.AppSettings("ConnectionPath").ToString().Trim()
 
         Dim sql1 As String = ""
-        Dim ds As DataSet = New DataSet
         If cn.State = ConnectionState.Open Then
             cn.Close()
         End If
@@ -577,7 +575,6 @@ End Function
         Dim path As String = ConfigurationSettings.AppSettings("ConnectionPath").ToString().Trim()
 
         Dim sql1 As String = ""
-        Dim ds As DataSet = New DataSet
         If cn.State = ConnectionState.Open Then
             cn.Close()
         End If

@@ -162,7 +162,6 @@ Partial Module TALNORIXUtils
         End If
         cn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & connectPath & AppMgr.userDB & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
         Dim strSql As String = ""
-        Dim oleCmd As OleDbCommand = New OleDbCommand(strSql, cn)
         Try
             If cn.State = ConnectionState.Closed Then
                 cn.Open()
@@ -201,7 +200,6 @@ Partial Module TALNORIXUtils
         End If
         cn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & connectPath & AppMgr.userDB & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
         Dim strSql As String = ""
-        Dim oleCmd As OleDbCommand = New OleDbCommand(strSql, cn)
         Try
             If cn.State = ConnectionState.Closed Then
                 cn.Open()
@@ -419,13 +417,11 @@ Partial Module TALNORIXUtils
         If (cn.State = ConnectionState.Open) Then cn.Close()
         cn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & connectPath & AppMgr.userDB & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
         Dim dr As New dsProje
-        Dim dt As New DataTable
         Dim strBuilder As New StringBuilder
 
         strBuilder.Append("SELECT *  FROM TMP_PROJE WHERE PROJE_ID =" & projeID)
         Dim strSql As String = strBuilder.ToString
 
-        Dim oleCmd As OleDbCommand = New OleDbCommand(strSql, cn)
         Try
             If (cn.State = ConnectionState.Closed) Then cn.Open()
             Dim oleDataAdapter As OleDbDataAdapter = New OleDbDataAdapter(strSql, cn)
@@ -447,13 +443,11 @@ Partial Module TALNORIXUtils
         If (cn.State = ConnectionState.Open) Then cn.Close()
         cn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & connectPath & AppMgr.userDB & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
         Dim dr As New dsProje
-        Dim dt As New DataTable
         Dim strBuilder As New StringBuilder
 
         strBuilder.Append("SELECT *  FROM PROJE WHERE PROJE_ID =" & projeID)
         Dim strSql As String = strBuilder.ToString
 
-        Dim oleCmd As OleDbCommand = New OleDbCommand(strSql, cn)
         Try
             If (cn.State = ConnectionState.Closed) Then cn.Open()
             Dim oleDataAdapter As OleDbDataAdapter = New OleDbDataAdapter(strSql, cn)
@@ -477,11 +471,9 @@ Partial Module TALNORIXUtils
         If (cn.State = ConnectionState.Open) Then cn.Close()
         cn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & connectPath & AppMgr.userDB & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
         Dim drKapi As New dsKapi
-        Dim dt As New DataTable
         Dim strBuilder As New StringBuilder
         strBuilder.Append("SELECT * FROM TMP_KAPI WHERE PROJE_ID =" & projeID)
         Dim strSql As String = strBuilder.ToString
-        Dim oleCmd As OleDbCommand = New OleDbCommand(strSql, cn)
         Try
             If (cn.State = ConnectionState.Closed) Then cn.Open()
             Dim oleDataAdapter As OleDbDataAdapter = New OleDbDataAdapter(strSql, cn)
@@ -501,11 +493,9 @@ Partial Module TALNORIXUtils
         If (cn.State = ConnectionState.Open) Then cn.Close()
         cn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & connectPath & AppMgr.userDB & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
         Dim drKapi As New dsKapi
-        Dim dt As New DataTable
         Dim strBuilder As New StringBuilder
         strBuilder.Append("SELECT * FROM KAPI WHERE PROJE_ID =" & projeID)
         Dim strSql As String = strBuilder.ToString
-        Dim oleCmd As OleDbCommand = New OleDbCommand(strSql, cn)
         Try
             If (cn.State = ConnectionState.Closed) Then cn.Open()
             Dim oleDataAdapter As OleDbDataAdapter = New OleDbDataAdapter(strSql, cn)
@@ -530,11 +520,9 @@ Partial Module TALNORIXUtils
         If (cn.State = ConnectionState.Open) Then cn.Close()
         cn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & connectPath & AppMgr.userDB & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
         Dim drKapi As New dsPencere
-        Dim dt As New DataTable
         Dim strBuilder As New StringBuilder
         strBuilder.Append("SELECT * FROM TMP_PENCERE WHERE PROJE_ID =" & projeID)
         Dim strSql As String = strBuilder.ToString
-        Dim oleCmd As OleDbCommand = New OleDbCommand(strSql, cn)
         Try
             If (cn.State = ConnectionState.Closed) Then cn.Open()
             Dim oleDataAdapter As OleDbDataAdapter = New OleDbDataAdapter(strSql, cn)
@@ -554,11 +542,9 @@ Partial Module TALNORIXUtils
         If (cn.State = ConnectionState.Open) Then cn.Close()
         cn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & connectPath & AppMgr.userDB & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
         Dim drKapi As New dsPencere
-        Dim dt As New DataTable
         Dim strBuilder As New StringBuilder
         strBuilder.Append("SELECT * FROM PENCERE WHERE PROJE_ID =" & projeID)
         Dim strSql As String = strBuilder.ToString
-        Dim oleCmd As OleDbCommand = New OleDbCommand(strSql, cn)
         Try
             If (cn.State = ConnectionState.Closed) Then cn.Open()
             Dim oleDataAdapter As OleDbDataAdapter = New OleDbDataAdapter(strSql, cn)
