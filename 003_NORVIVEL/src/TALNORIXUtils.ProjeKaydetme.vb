@@ -48,7 +48,7 @@ Partial Module TALNORIXUtils
                 Dim sira As String = getListSiraKod(CStr(yapiBilesenleriRow.BILESEN_LIST_ID))
                 If sira = "0" Then sira = "KTB"
                 mygrp.DrawString(sira, _
-           New Font("Veranda", 8, FontStyle.Bold), _
+           New Font("Verdana", 8, FontStyle.Bold), _
            New SolidBrush(Color.Black), _
             5, uptoTotalKalinlik)
 

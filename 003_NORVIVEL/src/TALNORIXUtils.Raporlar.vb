@@ -567,7 +567,7 @@ Partial Module TALNORIXUtils
 
                     Dim listSiraKod As String = getListSiraKod(.BILESEN_LIST_ID)
                     If listSiraKod = "0" Then listSiraKod = "KTB"
-                    oGraphicsVert.DrawString(listSiraKod, New Font("Veranda", 8, FontStyle.Bold), New SolidBrush(Color.Black), 5, yapiY)
+                    oGraphicsVert.DrawString(listSiraKod, New Font("Verdana", 8, FontStyle.Bold), New SolidBrush(Color.Black), 5, yapiY)
 
                     ' Rounding happens each time the height is added to the Integer yapiY, so the
                     ' layers can end a pixel or two away from 270.
