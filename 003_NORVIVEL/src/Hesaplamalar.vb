@@ -103,7 +103,7 @@ Public Class Hesaplamalar
             k.d.Add(d)
             k.Lambda.Add(r("LAMBDA").ToString)
             ' An air layer has no lambda: it counts with the resistance its list entry gives, as in calcU_Degeri.
-            k.R.Add(If(Sayi(r("LAMBDA")) = 0, Sayi(TALNORIXUtils.getHavaTabakasıUDegeri(r("BILESEN_LIST_ID").ToString)), d / Sayi(r("LAMBDA"))))
+            k.R.Add(If(Sayi(r("LAMBDA")) = 0, Sayi(TALNORIXUtils.getHavaTabakasiRDegeri(r("BILESEN_LIST_ID").ToString)), d / Sayi(r("LAMBDA"))))
             k.Sd.Add(Sayi(r("MU")) * d)
             k.Sinif.Add(r("YOGUSMA").ToString.Trim)
         Next

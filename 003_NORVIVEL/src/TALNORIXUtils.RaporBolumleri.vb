@@ -91,7 +91,7 @@ Partial Module TALNORIXUtils
             For Each b As DataRow In ds.Tables(0).Rows
                 Dim d As Double = Hesaplamalar.Sayi(b("KALINLIK")) / 100
                 ' An air layer has no lambda and counts with its list resistance, as in calcU_Degeri.
-                Dim rb As Double = If(Hesaplamalar.Sayi(b("LAMBDA")) = 0, Hesaplamalar.Sayi(getHavaTabakasıUDegeri(b("BILESEN_LIST_ID").ToString)), d / Hesaplamalar.Sayi(b("LAMBDA")))
+                Dim rb As Double = If(Hesaplamalar.Sayi(b("LAMBDA")) = 0, Hesaplamalar.Sayi(getHavaTabakasiRDegeri(b("BILESEN_LIST_ID").ToString)), d / Hesaplamalar.Sayi(b("LAMBDA")))
                 toplamR += rb
                 satirlar.Add(New String() {WordBasimi.Kod(b("BILESEN_LIST_ID").ToString), b("BILESEN_ADI").ToString.Trim, WordBasimi.Yaz(d, 3), _
                                            If(b("LAMBDA").ToString = "", "-", b("LAMBDA").ToString), WordBasimi.Yaz(rb, 3)})

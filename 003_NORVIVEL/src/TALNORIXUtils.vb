@@ -356,10 +356,10 @@ Partial Module TALNORIXUtils
 
     End Function
     ''' <summary>
-    ''' Despite the name, this returns the YOGUNLUK column, with "0" for an empty value or a missing
-    ''' row.
+    ''' The resistance R of an air layer, which its list row keeps in the YOGUNLUK column; "0" for an
+    ''' empty value or a missing row.
     ''' </summary>
-    Function getHavaTabakasıUDegeri(ByVal id As String) As String
+    Function getHavaTabakasiRDegeri(ByVal id As String) As String
         Dim connectPath As String = ConfigurationSettings.AppSettings.Item("ConnectionPath").ToString.Trim
         cn1.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & connectPath & AppMgr.mainDB & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD;"
         Dim ds As New DataSet

@@ -117,7 +117,7 @@ Partial Public Class frmYapiElemanlari
         Dim toplamR As Double = CDbl(TALNORIXUtils.virgulToNokta(tbAlphai.Text)) + CDbl(TALNORIXUtils.virgulToNokta(tbAlphad.Text))
         For Each item As ListViewItem In viewYapiEleman.Items
             If havaTabakasimi(item.SubItems(6).Text) Then
-                toplamR += CDbl(TALNORIXUtils.virgulToNokta(TALNORIXUtils.getHavaTabakasıUDegeri(item.SubItems(6).Text)))
+                toplamR += CDbl(TALNORIXUtils.virgulToNokta(TALNORIXUtils.getHavaTabakasiRDegeri(item.SubItems(6).Text)))
             Else
                 toplamR += CDbl(TALNORIXUtils.virgulToNokta(item.SubItems(2).Text)) / 100 / CDbl(TALNORIXUtils.virgulToNokta(item.SubItems(4).Text))
             End If
