@@ -286,9 +286,9 @@ Public Class frmYapiElemanlariList
                 Try
 
                     AppMgr.yapiElemaniListSecili = viewProjeYapi.SelectedItems.Item(0).SubItems(0).Text
-                    ' The editor is chosen by case-sensitive text in column 2. "Pencere" is tested
-                    ' before "Kap", and anything else opens the element editor.
-                    If viewProjeYapi.SelectedItems.Item(0).SubItems(2).Text.IndexOf("Pencere") >= 0 Then
+                    ' The editor is chosen by the row's kind in column 7: "P" a window, "K" a door,
+                    ' anything else opens the element editor.
+                    If viewProjeYapi.SelectedItems.Item(0).SubItems(7).Text = "P" Then
                         AppMgr.blnPencereListesindenSec = True
                         AppMgr.pencereAdi = viewProjeYapi.SelectedItems.Item(0).SubItems(2).Text
                         ' One editor instance is kept in AppMgr. It is created and owned by the
@@ -302,7 +302,7 @@ Public Class frmYapiElemanlariList
                             AppMgr.frmPencere.Activate()
                             AppMgr.frmPencere.listedenYukle()
                         End If
-                    ElseIf viewProjeYapi.SelectedItems.Item(0).SubItems(2).Text.IndexOf("Kap") >= 0 Then
+                    ElseIf viewProjeYapi.SelectedItems.Item(0).SubItems(7).Text = "K" Then
                         AppMgr.blnKapiListesindenSec = True
                         AppMgr.KapiAdi = viewProjeYapi.SelectedItems.Item(0).SubItems(2).Text
                         If AppMgr.frmKapi Is Nothing Then
@@ -347,7 +347,7 @@ Public Class frmYapiElemanlariList
             Try
 
                 AppMgr.yapiElemaniListSecili = viewProjeYapi.SelectedItems.Item(0).SubItems(0).Text
-                If viewProjeYapi.SelectedItems.Item(0).SubItems(2).Text.IndexOf("Pencere") >= 0 Then
+                If viewProjeYapi.SelectedItems.Item(0).SubItems(7).Text = "P" Then
                     AppMgr.blnPencereListesindenSec = True
                     AppMgr.pencereAdi = viewProjeYapi.SelectedItems.Item(0).SubItems(2).Text
                     If AppMgr.frmPencere Is Nothing Then
@@ -358,7 +358,7 @@ Public Class frmYapiElemanlariList
                         AppMgr.frmPencere.Activate()
                         AppMgr.frmPencere.listedenYukle()
                     End If
-                ElseIf viewProjeYapi.SelectedItems.Item(0).SubItems(2).Text.IndexOf("Kap") >= 0 Then
+                ElseIf viewProjeYapi.SelectedItems.Item(0).SubItems(7).Text = "K" Then
                     AppMgr.blnKapiListesindenSec = True
                     AppMgr.KapiAdi = viewProjeYapi.SelectedItems.Item(0).SubItems(2).Text
                     If AppMgr.frmKapi Is Nothing Then

@@ -20,7 +20,7 @@ Public Class ProjeTests
     ''' <summary>
     ''' A window of 100 m², 60 to the south and 40 to the east, the east one shaded by trees.
     ''' </summary>
-    Private Shared Sub PencereGir()
+    Friend Shared Sub PencereGir()
         Dim frm As New frmPencere
         frm.Show()
         frm.tbUDegeri.Text = "2,4" : frm.cmbGecirme.SelectedIndex = 1

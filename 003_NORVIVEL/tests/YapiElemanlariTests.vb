@@ -17,6 +17,7 @@ Public Class YapiElemanlariTests
     Public Sub Dispose() Implements IDisposable.Dispose
         frm.Dispose()
         If AppMgr.frmYapiElemanlari IsNot Nothing Then AppMgr.frmYapiElemanlari.Dispose()
+        If AppMgr.frmPencere IsNot Nothing Then AppMgr.frmPencere.Dispose()
         ' A choice from the list that no editor took over would be loaded by the next test's editor.
         AppMgr.blnYapiListesindenSec = False
     End Sub
@@ -269,6 +270,27 @@ Public Class YapiElemanlariTests
                                                        End Sub)
         Assert.Equal(New String() {"Yeni ad kaydedildi."}, kutular.ToArray)
         Assert.Equal("Kuzey duvarı", TALNORIXUtils.Tekdeger("TMP_YAPI_ELEMANLARI", "YAPI_ELEMANI_ID", AppMgr.yapielemaniId, "TIPI_ADI"))
+    End Sub
+
+    <Fact>
+    Public Sub Listede_adi_degisen_pencere_kendi_formunda_acilir()
+        ProjeTests.ProjeGir()
+        ProjeTests.PencereGir()
+        Dim kutular = KutulariYanitla(DialogResult.OK, Sub()
+                                                           Dim liste As New frmYapiElemanlariList
+                                                           liste.Show()
+                                                           liste.viewProjeYapi.Items(0).Selected = True
+                                                           FormaYanit(Of frmYapiElemaniDuzelt)(Sub(d)
+                                                                                                   d.tbYapiElemani.Text = "Salon penceresi"
+                                                                                                   d.btnOK.PerformClick()
+                                                                                               End Sub, AddressOf liste.btnAdDegistir.PerformClick)
+                                                           liste.viewProjeYapi.Items(0).Selected = True
+                                                           liste.btnYapiElemanlarinaGit.PerformClick()
+                                                       End Sub)
+        Assert.Equal(New String() {"Yeni ad kaydedildi."}, kutular.ToArray)
+        ' The window of the list's id: its name in the title, its U value in the form.
+        Assert.Equal("Pencere - Salon penceresi", AppMgr.frmPencere.Text)
+        Assert.Equal("2,4", AppMgr.frmPencere.tbUDegeri.Text)
     End Sub
 
     <Fact>
